@@ -1,0 +1,54 @@
+Partial Class Lista_00
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabControl As TabControl
+    Friend WithEvents TabPage_Conditions As TabPage
+    Friend WithEvents TabPage_PipeItems As TabPage
+    Friend WithEvents TabPage_ProjectData As TabPage
+    Friend WithEvents GroupBox_PipeItemsList As GroupBox
+    Friend WithEvents GroupBox_Factor As GroupBox
+    Friend WithEvents TextBox_Temperature As TextBox
+    Friend WithEvents TextBox_Pressure As TextBox
+    Friend WithEvents Label_Temperature As Label
+    Friend WithEvents Label_Pressure As Label
+    Friend WithEvents TextBox_C2 As TextBox
+    Friend WithEvents TextBox_C0 As TextBox
+    Friend WithEvents Label_C2 As Label
+    Friend WithEvents Label_C0 As Label
+    Friend WithEvents GroupBox_Clasification As GroupBox
+    Friend WithEvents RadioButton_Group02 As RadioButton
+    Friend WithEvents RadioButton_Group01 As RadioButton
+    Friend WithEvents GroupBox_MediumClass As GroupBox
+    Friend WithEvents RadioButton_Liquid As RadioButton
+    Friend WithEvents RadioButton_Gas As RadioButton
+    Friend WithEvents GroupBox_TAGNumber As GroupBox
+    Friend WithEvents TextBox_PipeName As TextBox
+    Friend WithEvents Label_PipeName As Label
+    Friend WithEvents TextBox_TAGNumber As TextBox
+    Friend WithEvents Label_TAGNumber As Label
+    Friend WithEvents TabPage_Remarks As TabPage
+    Friend WithEvents GroupBox_RemarksList As GroupBox
+    Friend WithEvents DataGridView_Remarks As DataGridView
+    Friend WithEvents GroupBox_PED As GroupBox
+    Friend WithEvents PictureBox_CEStatus As PictureBox
+    Friend WithEvents TextBox_PSxDNFactor As TextBox
+    Friend WithEvents TextBox_MainDimeter As TextBox
+    Friend WithEvents Label_PSxDNFactor As Label
+    Friend WithEvents Label_MainDimeter As Label
+    Friend WithEvents TextBox_PEDCat As TextBox
+    Friend WithEvents Label_PEDCat As Label
+    Friend WithEvents GroupBox_Fluid As GroupBox
+    Friend WithEvents Button_Fluid As Button
+    Friend WithEvents TextBox_FluidDensity As TextBox
+    Friend WithEvents TextBox_FluidName As TextBox
+    Friend WithEvents Label_FluidDensity As Label
+    Friend WithEvents Label_FluidName As Label
+    Friend WithEvents TextBox_Insulation As TextBox
+    Friend WithEvents Label_Insulation As Label
+    Friend WithEvents GroupBox_Create As GroupBox
+    Friend WithEvents TextBox_Revision As TextBox
+    Friend WithEvents Label_Revision As Label
+    Friend WithEvents TextBox_RevDescription As TextBox
+    Friend WithEvents Label_RevDescription As Label
+    Friend WithEvents PictureBox_Create As PictureBox
+End Class

@@ -1,0 +1,402 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Norma_Luk
+    Inherits System.Windows.Forms.Form
+
+    'Form przesłania metodę dispose, aby wyczyścić listę składników.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Wymagane przez Projektanta formularzy systemu Windows
+    Private components As System.ComponentModel.IContainer
+
+    'UWAGA: następująca procedura jest wymagana przez Projektanta formularzy systemu Windows
+    'Możesz to zmodyfikować, używając Projektanta formularzy systemu Windows.  
+    'Nie należy tego modyfikować w edytorze kodu.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.ComboBox_ElbowType = New System.Windows.Forms.ComboBox()
+        Me.Label_ElbowType = New System.Windows.Forms.Label()
+        Me.GroupBox_Dimension = New System.Windows.Forms.GroupBox()
+        Me.ComboBox_R1 = New System.Windows.Forms.ComboBox()
+        Me.Label_R1 = New System.Windows.Forms.Label()
+        Me.ComboBox_En1 = New System.Windows.Forms.ComboBox()
+        Me.Label_En1 = New System.Windows.Forms.Label()
+        Me.ComboBox_D1 = New System.Windows.Forms.ComboBox()
+        Me.Label_D1 = New System.Windows.Forms.Label()
+        Me.ComboBox_ElbowModel = New System.Windows.Forms.ComboBox()
+        Me.Label_ElbowModel = New System.Windows.Forms.Label()
+        Me.TextBox_Standard = New System.Windows.Forms.TextBox()
+        Me.ComboBox_Standard = New System.Windows.Forms.ComboBox()
+        Me.Label_Standard = New System.Windows.Forms.Label()
+        Me.GroupBox_Standard = New System.Windows.Forms.GroupBox()
+        Me.GroupBox_Tolerances = New System.Windows.Forms.GroupBox()
+        Me.ComboBox_WeldingType = New System.Windows.Forms.ComboBox()
+        Me.Label_WeldingType = New System.Windows.Forms.Label()
+        Me.TextBox_En1_Tol = New System.Windows.Forms.TextBox()
+        Me.Label_En1_Tol = New System.Windows.Forms.Label()
+        Me.TextBox_D1_Tol = New System.Windows.Forms.TextBox()
+        Me.Label_D1_Tol = New System.Windows.Forms.Label()
+        Me.Button_OK = New System.Windows.Forms.Button()
+        Me.Button_NO = New System.Windows.Forms.Button()
+        Me.Button_InTo = New System.Windows.Forms.Button()
+        Me.Button_PDF = New System.Windows.Forms.Button()
+        Me.GroupBox_Dimension.SuspendLayout()
+        Me.GroupBox_Standard.SuspendLayout()
+        Me.GroupBox_Tolerances.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'ComboBox_ElbowType
+        '
+        Me.ComboBox_ElbowType.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ComboBox_ElbowType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox_ElbowType.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.ComboBox_ElbowType.FormattingEnabled = True
+        Me.ComboBox_ElbowType.Location = New System.Drawing.Point(241, 21)
+        Me.ComboBox_ElbowType.Name = "ComboBox_ElbowType"
+        Me.ComboBox_ElbowType.Size = New System.Drawing.Size(177, 24)
+        Me.ComboBox_ElbowType.TabIndex = 2
+        '
+        'Label_ElbowType
+        '
+        Me.Label_ElbowType.AutoSize = True
+        Me.Label_ElbowType.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.Label_ElbowType.Location = New System.Drawing.Point(6, 24)
+        Me.Label_ElbowType.Name = "Label_ElbowType"
+        Me.Label_ElbowType.Size = New System.Drawing.Size(118, 16)
+        Me.Label_ElbowType.TabIndex = 0
+        Me.Label_ElbowType.Text = "Label_ElbowType"
+        '
+        'GroupBox_Dimension
+        '
+        Me.GroupBox_Dimension.Controls.Add(Me.ComboBox_R1)
+        Me.GroupBox_Dimension.Controls.Add(Me.Label_R1)
+        Me.GroupBox_Dimension.Controls.Add(Me.ComboBox_En1)
+        Me.GroupBox_Dimension.Controls.Add(Me.Label_En1)
+        Me.GroupBox_Dimension.Controls.Add(Me.ComboBox_D1)
+        Me.GroupBox_Dimension.Controls.Add(Me.Label_D1)
+        Me.GroupBox_Dimension.Controls.Add(Me.ComboBox_ElbowModel)
+        Me.GroupBox_Dimension.Controls.Add(Me.Label_ElbowModel)
+        Me.GroupBox_Dimension.Controls.Add(Me.ComboBox_ElbowType)
+        Me.GroupBox_Dimension.Controls.Add(Me.Label_ElbowType)
+        Me.GroupBox_Dimension.Dock = System.Windows.Forms.DockStyle.Top
+        Me.GroupBox_Dimension.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.GroupBox_Dimension.Location = New System.Drawing.Point(5, 155)
+        Me.GroupBox_Dimension.Name = "GroupBox_Dimension"
+        Me.GroupBox_Dimension.Size = New System.Drawing.Size(424, 180)
+        Me.GroupBox_Dimension.TabIndex = 2
+        Me.GroupBox_Dimension.TabStop = False
+        Me.GroupBox_Dimension.Text = "GroupBox_Dimension"
+        '
+        'ComboBox_R1
+        '
+        Me.ComboBox_R1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ComboBox_R1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox_R1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.ComboBox_R1.FormattingEnabled = True
+        Me.ComboBox_R1.Location = New System.Drawing.Point(241, 141)
+        Me.ComboBox_R1.Name = "ComboBox_R1"
+        Me.ComboBox_R1.Size = New System.Drawing.Size(177, 24)
+        Me.ComboBox_R1.TabIndex = 6
+        '
+        'Label_R1
+        '
+        Me.Label_R1.AutoSize = True
+        Me.Label_R1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.Label_R1.Location = New System.Drawing.Point(6, 144)
+        Me.Label_R1.Name = "Label_R1"
+        Me.Label_R1.Size = New System.Drawing.Size(66, 16)
+        Me.Label_R1.TabIndex = 10
+        Me.Label_R1.Text = "Label_R1"
+        '
+        'ComboBox_En1
+        '
+        Me.ComboBox_En1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ComboBox_En1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox_En1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.ComboBox_En1.FormattingEnabled = True
+        Me.ComboBox_En1.Location = New System.Drawing.Point(241, 111)
+        Me.ComboBox_En1.Name = "ComboBox_En1"
+        Me.ComboBox_En1.Size = New System.Drawing.Size(177, 24)
+        Me.ComboBox_En1.TabIndex = 5
+        '
+        'Label_En1
+        '
+        Me.Label_En1.AutoSize = True
+        Me.Label_En1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.Label_En1.Location = New System.Drawing.Point(6, 114)
+        Me.Label_En1.Name = "Label_En1"
+        Me.Label_En1.Size = New System.Drawing.Size(72, 16)
+        Me.Label_En1.TabIndex = 8
+        Me.Label_En1.Text = "Label_En1"
+        '
+        'ComboBox_D1
+        '
+        Me.ComboBox_D1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ComboBox_D1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox_D1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.ComboBox_D1.FormattingEnabled = True
+        Me.ComboBox_D1.Location = New System.Drawing.Point(241, 81)
+        Me.ComboBox_D1.Name = "ComboBox_D1"
+        Me.ComboBox_D1.Size = New System.Drawing.Size(177, 24)
+        Me.ComboBox_D1.TabIndex = 4
+        '
+        'Label_D1
+        '
+        Me.Label_D1.AutoSize = True
+        Me.Label_D1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.Label_D1.Location = New System.Drawing.Point(6, 84)
+        Me.Label_D1.Name = "Label_D1"
+        Me.Label_D1.Size = New System.Drawing.Size(66, 16)
+        Me.Label_D1.TabIndex = 6
+        Me.Label_D1.Text = "Label_D1"
+        '
+        'ComboBox_ElbowModel
+        '
+        Me.ComboBox_ElbowModel.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ComboBox_ElbowModel.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox_ElbowModel.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.ComboBox_ElbowModel.FormattingEnabled = True
+        Me.ComboBox_ElbowModel.Location = New System.Drawing.Point(241, 51)
+        Me.ComboBox_ElbowModel.Name = "ComboBox_ElbowModel"
+        Me.ComboBox_ElbowModel.Size = New System.Drawing.Size(177, 24)
+        Me.ComboBox_ElbowModel.TabIndex = 3
+        '
+        'Label_ElbowModel
+        '
+        Me.Label_ElbowModel.AutoSize = True
+        Me.Label_ElbowModel.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.Label_ElbowModel.Location = New System.Drawing.Point(6, 54)
+        Me.Label_ElbowModel.Name = "Label_ElbowModel"
+        Me.Label_ElbowModel.Size = New System.Drawing.Size(124, 16)
+        Me.Label_ElbowModel.TabIndex = 4
+        Me.Label_ElbowModel.Text = "Label_ElbowModel"
+        '
+        'TextBox_Standard
+        '
+        Me.TextBox_Standard.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.TextBox_Standard.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.TextBox_Standard.Location = New System.Drawing.Point(3, 67)
+        Me.TextBox_Standard.Multiline = True
+        Me.TextBox_Standard.Name = "TextBox_Standard"
+        Me.TextBox_Standard.ReadOnly = True
+        Me.TextBox_Standard.Size = New System.Drawing.Size(418, 80)
+        Me.TextBox_Standard.TabIndex = 2
+        Me.TextBox_Standard.TabStop = False
+        '
+        'ComboBox_Standard
+        '
+        Me.ComboBox_Standard.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ComboBox_Standard.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox_Standard.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.ComboBox_Standard.FormattingEnabled = True
+        Me.ComboBox_Standard.Location = New System.Drawing.Point(241, 21)
+        Me.ComboBox_Standard.Name = "ComboBox_Standard"
+        Me.ComboBox_Standard.Size = New System.Drawing.Size(177, 24)
+        Me.ComboBox_Standard.TabIndex = 1
+        '
+        'Label_Standard
+        '
+        Me.Label_Standard.AutoSize = True
+        Me.Label_Standard.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.Label_Standard.Location = New System.Drawing.Point(6, 24)
+        Me.Label_Standard.Name = "Label_Standard"
+        Me.Label_Standard.Size = New System.Drawing.Size(104, 16)
+        Me.Label_Standard.TabIndex = 0
+        Me.Label_Standard.Text = "Label_Standard"
+        '
+        'GroupBox_Standard
+        '
+        Me.GroupBox_Standard.Controls.Add(Me.TextBox_Standard)
+        Me.GroupBox_Standard.Controls.Add(Me.ComboBox_Standard)
+        Me.GroupBox_Standard.Controls.Add(Me.Label_Standard)
+        Me.GroupBox_Standard.Dock = System.Windows.Forms.DockStyle.Top
+        Me.GroupBox_Standard.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.GroupBox_Standard.Location = New System.Drawing.Point(5, 5)
+        Me.GroupBox_Standard.Name = "GroupBox_Standard"
+        Me.GroupBox_Standard.Size = New System.Drawing.Size(424, 150)
+        Me.GroupBox_Standard.TabIndex = 1
+        Me.GroupBox_Standard.TabStop = False
+        Me.GroupBox_Standard.Text = "GroupBox_Standard"
+        '
+        'GroupBox_Tolerances
+        '
+        Me.GroupBox_Tolerances.Controls.Add(Me.ComboBox_WeldingType)
+        Me.GroupBox_Tolerances.Controls.Add(Me.Label_WeldingType)
+        Me.GroupBox_Tolerances.Controls.Add(Me.TextBox_En1_Tol)
+        Me.GroupBox_Tolerances.Controls.Add(Me.Label_En1_Tol)
+        Me.GroupBox_Tolerances.Controls.Add(Me.TextBox_D1_Tol)
+        Me.GroupBox_Tolerances.Controls.Add(Me.Label_D1_Tol)
+        Me.GroupBox_Tolerances.Dock = System.Windows.Forms.DockStyle.Top
+        Me.GroupBox_Tolerances.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.GroupBox_Tolerances.Location = New System.Drawing.Point(5, 335)
+        Me.GroupBox_Tolerances.Name = "GroupBox_Tolerances"
+        Me.GroupBox_Tolerances.Size = New System.Drawing.Size(424, 120)
+        Me.GroupBox_Tolerances.TabIndex = 3
+        Me.GroupBox_Tolerances.TabStop = False
+        Me.GroupBox_Tolerances.Text = "GroupBox_Tolerances"
+        '
+        'ComboBox_WeldingType
+        '
+        Me.ComboBox_WeldingType.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ComboBox_WeldingType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox_WeldingType.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.ComboBox_WeldingType.FormattingEnabled = True
+        Me.ComboBox_WeldingType.Location = New System.Drawing.Point(241, 21)
+        Me.ComboBox_WeldingType.Name = "ComboBox_WeldingType"
+        Me.ComboBox_WeldingType.Size = New System.Drawing.Size(177, 24)
+        Me.ComboBox_WeldingType.TabIndex = 7
+        '
+        'Label_WeldingType
+        '
+        Me.Label_WeldingType.AutoSize = True
+        Me.Label_WeldingType.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.Label_WeldingType.Location = New System.Drawing.Point(6, 24)
+        Me.Label_WeldingType.Name = "Label_WeldingType"
+        Me.Label_WeldingType.Size = New System.Drawing.Size(131, 16)
+        Me.Label_WeldingType.TabIndex = 4
+        Me.Label_WeldingType.Text = "Label_WeldingType"
+        '
+        'TextBox_En1_Tol
+        '
+        Me.TextBox_En1_Tol.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TextBox_En1_Tol.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.TextBox_En1_Tol.Location = New System.Drawing.Point(241, 79)
+        Me.TextBox_En1_Tol.Name = "TextBox_En1_Tol"
+        Me.TextBox_En1_Tol.ReadOnly = True
+        Me.TextBox_En1_Tol.Size = New System.Drawing.Size(177, 22)
+        Me.TextBox_En1_Tol.TabIndex = 3
+        Me.TextBox_En1_Tol.TabStop = False
+        '
+        'Label_En1_Tol
+        '
+        Me.Label_En1_Tol.AutoSize = True
+        Me.Label_En1_Tol.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.Label_En1_Tol.Location = New System.Drawing.Point(6, 82)
+        Me.Label_En1_Tol.Name = "Label_En1_Tol"
+        Me.Label_En1_Tol.Size = New System.Drawing.Size(99, 16)
+        Me.Label_En1_Tol.TabIndex = 2
+        Me.Label_En1_Tol.Text = "Label_En1_Tol"
+        '
+        'TextBox_D1_Tol
+        '
+        Me.TextBox_D1_Tol.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TextBox_D1_Tol.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.TextBox_D1_Tol.Location = New System.Drawing.Point(241, 51)
+        Me.TextBox_D1_Tol.Name = "TextBox_D1_Tol"
+        Me.TextBox_D1_Tol.ReadOnly = True
+        Me.TextBox_D1_Tol.Size = New System.Drawing.Size(177, 22)
+        Me.TextBox_D1_Tol.TabIndex = 1
+        Me.TextBox_D1_Tol.TabStop = False
+        '
+        'Label_D1_Tol
+        '
+        Me.Label_D1_Tol.AutoSize = True
+        Me.Label_D1_Tol.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.Label_D1_Tol.Location = New System.Drawing.Point(6, 54)
+        Me.Label_D1_Tol.Name = "Label_D1_Tol"
+        Me.Label_D1_Tol.Size = New System.Drawing.Size(93, 16)
+        Me.Label_D1_Tol.TabIndex = 0
+        Me.Label_D1_Tol.Text = "Label_D1_Tol"
+        '
+        'Button_OK
+        '
+        Me.Button_OK.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Button_OK.Location = New System.Drawing.Point(260, 479)
+        Me.Button_OK.Name = "Button_OK"
+        Me.Button_OK.Size = New System.Drawing.Size(80, 74)
+        Me.Button_OK.TabIndex = 100
+        Me.Button_OK.Text = "Button_OK"
+        '
+        'Button_NO
+        '
+        Me.Button_NO.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Button_NO.Location = New System.Drawing.Point(346, 479)
+        Me.Button_NO.Name = "Button_NO"
+        Me.Button_NO.Size = New System.Drawing.Size(80, 74)
+        Me.Button_NO.TabIndex = 200
+        Me.Button_NO.Text = "Button_NO"
+        '
+        'Button_InTo
+        '
+        Me.Button_InTo.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Button_InTo.Location = New System.Drawing.Point(8, 479)
+        Me.Button_InTo.Name = "Button_InTo"
+        Me.Button_InTo.Size = New System.Drawing.Size(80, 74)
+        Me.Button_InTo.TabIndex = 300
+        Me.Button_InTo.Text = "Button_InTo"
+        '
+        'Button_PDF
+        '
+        Me.Button_PDF.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Button_PDF.Location = New System.Drawing.Point(95, 478)
+        Me.Button_PDF.Margin = New System.Windows.Forms.Padding(4)
+        Me.Button_PDF.Name = "Button_PDF"
+        Me.Button_PDF.Size = New System.Drawing.Size(80, 74)
+        Me.Button_PDF.TabIndex = 400
+        Me.Button_PDF.Text = "Button_PDF"
+        '
+        'Norma_Luk
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
+        Me.ClientSize = New System.Drawing.Size(434, 561)
+        Me.Controls.Add(Me.Button_PDF)
+        Me.Controls.Add(Me.Button_OK)
+        Me.Controls.Add(Me.Button_NO)
+        Me.Controls.Add(Me.Button_InTo)
+        Me.Controls.Add(Me.GroupBox_Tolerances)
+        Me.Controls.Add(Me.GroupBox_Dimension)
+        Me.Controls.Add(Me.GroupBox_Standard)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "Norma_Luk"
+        Me.Padding = New System.Windows.Forms.Padding(5)
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Norma_Luk"
+        Me.GroupBox_Dimension.ResumeLayout(False)
+        Me.GroupBox_Dimension.PerformLayout()
+        Me.GroupBox_Standard.ResumeLayout(False)
+        Me.GroupBox_Standard.PerformLayout()
+        Me.GroupBox_Tolerances.ResumeLayout(False)
+        Me.GroupBox_Tolerances.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents ComboBox_ElbowType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_ElbowType As System.Windows.Forms.Label
+    Friend WithEvents GroupBox_Dimension As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox_Standard As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBox_Standard As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Standard As System.Windows.Forms.Label
+    Friend WithEvents GroupBox_Standard As System.Windows.Forms.GroupBox
+    Friend WithEvents ComboBox_ElbowModel As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_ElbowModel As System.Windows.Forms.Label
+    Friend WithEvents GroupBox_Tolerances As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox_En1_Tol As System.Windows.Forms.TextBox
+    Friend WithEvents Label_En1_Tol As System.Windows.Forms.Label
+    Friend WithEvents TextBox_D1_Tol As System.Windows.Forms.TextBox
+    Friend WithEvents Label_D1_Tol As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_D1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_D1 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_En1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_En1 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_R1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_R1 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_WeldingType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_WeldingType As System.Windows.Forms.Label
+    Friend WithEvents Button_OK As System.Windows.Forms.Button
+    Friend WithEvents Button_NO As System.Windows.Forms.Button
+    Friend WithEvents Button_InTo As System.Windows.Forms.Button
+    Friend WithEvents Button_PDF As System.Windows.Forms.Button
+End Class
