@@ -10,7 +10,7 @@ Public Class Lista_Norm
     ' Zmienne Główne Formularza
     '-----------------------------------------------------------------------------
     Public Form_Sender As String
-    Public FormMinSize As Size
+    Public FormMinSize As Size = New Size(800, 690)
 
     '-----------------------------------------------------------------------------
     ' Zmienne Formularza

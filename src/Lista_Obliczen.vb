@@ -11,7 +11,7 @@ Public Class Lista_Obliczen
     ''' The caller must set this before the form is shown. Load uses it as both the starting size
     ''' and the minimum size.
     ''' </summary>
-    Public FormMinSize As Size
+    Public FormMinSize As Size = New Size(650, 650)
     Dim CalStatus_PIPE As Boolean
     Dim CalStatus_ELBOW As Boolean
     Dim CalStatus_REDUCER As Boolean

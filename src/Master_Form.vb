@@ -5,7 +5,7 @@ Public Class Master_Form
     ''' </summary>
     Private Lista_FormNumber As Integer
     Public Active_Form As Lista_00
-    Public FormMinSize As Drawing.Size
+    Public FormMinSize As Drawing.Size = New Drawing.Size(800, 600)
     Public LanguageChange_Status As Boolean
 
     Private Sub Master_Form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -149,7 +149,25 @@ Module Module_STD
         Public Const Column_07_Width As Integer = 35 '[mm]
     End Structure
 
+    ''' <summary>
+    ''' TextJustify codes of PrintText_STD; LeftAlignment is the 4 that the print modules pass as a literal.
+    ''' </summary>
+    Public Enum Cell_Alignment
+        LeftAlignment = 4
+    End Enum
+    Public Enum eTemplateIndex
+        STD = 0
+    End Enum
+    ''' <summary>
+    ''' Row order of Lista_00.TestPressureType (ComboBox_TestPressureType).
+    ''' </summary>
+    Public Enum TestPressureType
+        Hydrostaticky_Test = 0
+        Pneumaticky_Test = 1
+    End Enum
+
     Public Const App_Type As String = "DEMO"
+    Public Const Demo As Boolean = (App_Type = "DEMO")
     Public Const Demo_Date_Year As Integer = 2025
     Public Const Demo_Date_Month As Integer = 12
     Public Const Demo_Date_Day As Integer = 30

@@ -850,6 +850,10 @@ HandleError:
         Call ErrorMsg()
     End Sub
 
+    Private Sub ErrorMsg()
+        Trace.WriteLine("Norma_Redukcja: " & Err.Description)
+    End Sub
+
 
     'Ustalanie Długość redukcji
     Public Function Get_Reducer_Length() As Double

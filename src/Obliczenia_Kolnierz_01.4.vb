@@ -1,7 +1,6 @@
 Partial Public Class Obliczenia_Kolnierz_01
     Inherits System.Windows.Forms.Form
 
-    Public C1 As Double
 
 #Region "PREPARE TABLES"
 

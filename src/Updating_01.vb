@@ -120,7 +120,7 @@ Public Class Updating_01
         ' Temperature is left to Update_Step_02, so exactly one step acts for a given event.
         If Form_Event = "PressureUpdate" Or Form_Event = "C0Update" Or Form_Event = "C2Update" Or Form_Event = "TestPressureUpdate" Then
 
-            Lista = Master_Form.Active_Form()
+            Lista = Master_Form.Active_Form
 
             ' The task label is set again for every row because Form_Event can change to
             ' TestPressureUpdate partway through the run.
@@ -221,7 +221,7 @@ Public Class Updating_01
 
         If Form_Event = "TemperatureUpdate" Then
 
-            With Master_Form.Active_Form()
+            With Master_Form.Active_Form
 
                 Me.Label_Task.Text = Task_TeperatureName
 

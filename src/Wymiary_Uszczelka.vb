@@ -101,6 +101,7 @@ Public Class Wymiary_Uszczelka
         Me.Button_OK.Image = My.Resources.Edit_48x48
     End Sub
     '-----------------------------------------------------------------------------
+    Public Errors As New Label
     Public Sub Klawisze()
         ' The handler below appends to Errors only when this label has text.
         Dim Errors_Label As New Label

@@ -1,0 +1,81 @@
+'------------------------------------------------------------------------------
+' Test harness: one STA thread with a message loop for every form, as the program has,
+' and the start that Master_Form_Load runs behind the licence check.
+'------------------------------------------------------------------------------
+Imports System.Threading
+
+<CollectionDefinition("Program", DisableParallelization:=True)>
+Public Class Program_Collection
+End Class
+
+Public Module Program_Start
+    Private Loop_Form As Form
+    Private Loop_Ready As New ManualResetEventSlim(False)
+    Private Started As Boolean
+
+    ''' <summary>Runs work on the program's UI thread and rethrows what it throws.</summary>
+    Public Sub UI(work As Action)
+        If Loop_Form Is Nothing Then
+            Dim t As New Thread(Sub()
+                                    Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pl-PL")
+                                    Thread.CurrentThread.CurrentUICulture = Thread.CurrentThread.CurrentCulture
+                                    Loop_Form = New Form With {.ShowInTaskbar = False}
+                                    Dim h = Loop_Form.Handle
+                                    Loop_Ready.Set()
+                                    Application.Run()
+                                End Sub)
+            t.SetApartmentState(ApartmentState.STA)
+            t.IsBackground = True
+            t.Start()
+            Loop_Ready.Wait()
+        End If
+        Dim failure As Exception = Nothing
+        Loop_Form.Invoke(New MethodInvoker(Sub()
+                                               Try
+                                                   work()
+                                               Catch ex As Exception
+                                                   failure = ex
+                                               End Try
+                                           End Sub))
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ''' <summary>The program's main window (default instance), on the UI thread.</summary>
+    Public Function MF() As Master_Form
+        Return Pipe_Count_V7_DEMO.My.MyProject.Forms.Master_Form
+    End Function
+
+    ''' <summary>Pumps the message loop until done() holds or the time runs out.</summary>
+    Public Function Pump_Until(done As Func(Of Boolean), Optional seconds As Integer = 20) As Boolean
+        Dim limit = Date.Now.AddSeconds(seconds)
+        Do Until done()
+            If Date.Now > limit Then Return False
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+        Return True
+    End Function
+
+    ''' <summary>What Master_Form_Load does once the licence check has passed; on the UI thread.</summary>
+    Public Sub Behind_Licence()
+        If Started Then Exit Sub
+        Started = True
+        Master_Folder = Path.GetDirectoryName(GetType(Master_Form).Assembly.Location) & "\"
+        For Each Folder In {Data_Dir, Logo_Dir, PDF_Dir}
+            My.Computer.FileSystem.CreateDirectory(Master_Folder + Folder)
+        Next
+        With MF()
+            .Start()
+            INIFile.INI_File_Load()
+            INIFile.MasterForm_Set()
+            Language_STD.Language_File_Check()
+            Language_STD.Load_LanguageMain()
+            Language_STD.ModuleSTD_Language()
+            Language_STD.MasterForm_Language()
+            .Klawisze()
+            .Load_Norm()
+            .Load_Fluid()
+            .Load_MaterialGroup()
+        End With
+    End Sub
+End Module
