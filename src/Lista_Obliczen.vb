@@ -12,15 +12,15 @@ Public Class Lista_Obliczen
     ''' and the minimum size.
     ''' </summary>
     Public FormMinSize As Size = New Size(650, 650)
-    Dim CalStatus_PIPE As Boolean
-    Dim CalStatus_ELBOW As Boolean
-    Dim CalStatus_REDUCER As Boolean
-    Dim CalStatus_FLANGE_TYPE01_11 As Boolean
-    Dim CalStatus_DISHED_END As Boolean
-    Dim CalStatus_FLANGE_TYPE05 As Boolean
-    Dim CalStatus_TEE As Boolean
-    Dim CalStatus_FLAT_END_UDT_01 As Boolean
-    Dim CalStatus_FLAT_END_UDT_02 As Boolean
+    Dim CalStatus_PIPE As Boolean = True
+    Dim CalStatus_ELBOW As Boolean = True
+    Dim CalStatus_REDUCER As Boolean = True
+    Dim CalStatus_FLANGE_TYPE01_11 As Boolean = True
+    Dim CalStatus_DISHED_END As Boolean = True
+    Dim CalStatus_FLANGE_TYPE05 As Boolean = True
+    Dim CalStatus_TEE As Boolean = True
+    Dim CalStatus_FLAT_END_UDT_01 As Boolean = True
+    Dim CalStatus_FLAT_END_UDT_02 As Boolean = True
 
     Private Sub Lista_Obliczen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
@@ -152,8 +152,7 @@ Public Class Lista_Obliczen
         Dim Caption_String As String = ""
 
         Dim LabelControl As New Label
-        ' Any error jumps to the end and is not reported. With no flag set the grid has no rows,
-        ' so Rows(0) fails here and nothing is selected.
+        ' Any error jumps to the end and is not reported.
         On Error GoTo Exit_Sub
         With DataGridView_List
             .Rows.Clear()

@@ -128,6 +128,12 @@ Public Class Norma_DnoElipsoidalne
 
     End Sub
 
+    Private Sub Button_PDF_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_PDF.Click
+        ' Same path rule as PDF_Button. Process.Start opens the file with the application
+        ' associated with it.
+        Process.Start(Master_Folder + Module_STD.PDF_Dir + ComboBox_Standard.Text + ".PDF")
+    End Sub
+
 #End Region
 
 #Region "Material Properities ComboBox"
@@ -421,7 +427,7 @@ Public Class Norma_DnoElipsoidalne
         Next
 
 
-        R1 = EllipticalHead(En1, En1, h1, ComboBox_Standard.Text, "R1")
+        R1 = EllipticalHead(D1, En1, h1, ComboBox_Standard.Text, "R1")
         R2 = EllipticalHead(D1, En1, h1, ComboBox_Standard.Text, "R2")
         h2 = EllipticalHead(D1, En1, h1, ComboBox_Standard.Text, "h2")
 

@@ -1484,7 +1484,7 @@ Koniec:
 
         With Lista_Norm
             .Form_Sender = MeToForm_Sender
-            .Form_Type = "ZFactorList"
+            .Form_Type = "ZFactorHelp"
             .Start()
             .ShowDialog()
         End With
