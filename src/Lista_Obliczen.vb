@@ -104,9 +104,8 @@ Public Class Lista_Obliczen
 
             Caption_String = "No"
             .Columns.Add(Caption_String, Caption_String)
-            ' GetColumnCount with None counts every column. Minus one gives the index of the
-            ' column just added, which is 0 for "No".
-            a = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ' Count minus one gives the index of the column just added, which is 0 for "No".
+            a = .Columns.Count - 1
             .Columns(a).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(a).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(a).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, FontStyle.Bold)

@@ -960,7 +960,7 @@ Off1:
     ''' Any of these inputs reruns the full calculation. Setting SelectedIndex in Load_Z and
     ''' Load_MType raises these events too.
     ''' </summary>
-    Private Sub TextBox_D1_TextChanged(sender As Object, e As EventArgs) Handles TextBox_D1.TextChanged, TextBox_C1.TextChanged, TextBox_En2.TextChanged, TextBox_D2.TextChanged, TextBox_Alpha.TextChanged, TextBox_RPPokojowa.TextChanged, TextBox_RPObliczeniowa.TextChanged, TextBox_Rm.TextChanged, TextBox_AElongation.TextChanged, ComboBox_MaterialType.SelectedIndexChanged, ComboBox_Z.SelectedIndexChanged
+    Private Sub TextBox_D1_TextChanged(sender As Object, e As EventArgs) Handles TextBox_D1.TextChanged, TextBox_C1.TextChanged, TextBox_En2.TextChanged, TextBox_D2.TextChanged, TextBox_Alpha.TextChanged, TextBox_L1.TextChanged, TextBox_RPPokojowa.TextChanged, TextBox_RPObliczeniowa.TextChanged, TextBox_Rm.TextChanged, TextBox_AElongation.TextChanged, ComboBox_MaterialType.SelectedIndexChanged, ComboBox_Z.SelectedIndexChanged
         FormCalculationUpdate()
     End Sub
 
