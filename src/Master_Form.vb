@@ -863,7 +863,8 @@ ErrorHandler:
         End If
 
         'Update
-        If Not ActualTestPressureValue_Old = ActualTestPressureValue_New Then
+        ' With no row left there is nothing to update (Updating_01 needs a selected row).
+        If Not ActualTestPressureValue_Old = ActualTestPressureValue_New And Me.Active_Form.DataGridView_PipeItems.RowCount > 0 Then
             Updating_01.Form_Event = "TestPressureUpdate"
             Call Language_STD.Updating_01_Language()
             Updating_01.ShowDialog()
