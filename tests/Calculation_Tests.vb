@@ -39,9 +39,9 @@ Public Class Calculation_Tests
     End Sub
 
     <Fact>
-    Public Sub Picker_Lists_All_Nine_Calculation_Types()
+    Public Sub Picker_Lists_All_Nine_Calculation_Types_And_Opens_The_Chosen_One()
         UI(Sub()
-               Behind_Licence()
+               New_List("1")
                With F().Lista_Obliczen
                    .Start() : .Tablica() : Language_STD.ListaObliczen_Language() : .Lista_Show()
                    Dim Types As New List(Of String)
@@ -51,7 +51,24 @@ Public Class Calculation_Tests
                    Types.Sort()
                    Assert.Equal({"DISHED_END", "ELBOW", "FLANGE_CONNECTION_TYPE01_11", "FLANGE_CONNECTION_TYPE05",
                                  "FLATEND_UDT_01", "FLATEND_UDT_02", "PIPE", "REDUCER", "TEE"}, Types.ToArray())
-                   .Close()
+                   ' OK on the pipe row opens the pipe dialog as a new item; a timer closes it.
+                   Dim Opened As String = ""
+                   Dim Closer As New Timer With {.Interval = 50}
+                   AddHandler Closer.Tick, Sub()
+                                               For Each Dialog As Form In Application.OpenForms
+                                                   If TypeOf Dialog Is Obliczenia_Rura_01 AndAlso Dialog.Visible Then
+                                                       Closer.Stop() : Opened = CType(Dialog, Obliczenia_Rura_01).Form_Event : Dialog.Close() : Exit For
+                                                   End If
+                                               Next
+                                           End Sub
+                   .Show()
+                   .DataGridView_List.ClearSelection()
+                   For Each Row As DataGridViewRow In .DataGridView_List.Rows
+                       If Row.Cells("Item_Type").Value = "PIPE" Then Row.Selected = True
+                   Next
+                   Closer.Start()
+                   .Button_OK.PerformClick()
+                   Assert.Equal("Add", Opened)
                End With
            End Sub)
     End Sub
