@@ -38,6 +38,17 @@ Public Class Calculation_Tests
         Dialog.Show() : OK.PerformClick()
     End Sub
 
+    ''' <summary>Runs Act on the next shown dialog of type T (for the ones opened with ShowDialog).</summary>
+    Private Sub When_Open(Of T As Form)(Act As Action(Of T))
+        Dim Watch As New Timer With {.Interval = 50}
+        AddHandler Watch.Tick, Sub()
+                                   For Each Dialog As Form In Application.OpenForms
+                                       If TypeOf Dialog Is T AndAlso Dialog.Visible Then Watch.Stop() : Act(CType(Dialog, T)) : Exit For
+                                   Next
+                               End Sub
+        Watch.Start()
+    End Sub
+
     <Fact>
     Public Sub Picker_Lists_All_Nine_Calculation_Types_And_Opens_The_Chosen_One()
         UI(Sub()
@@ -51,22 +62,16 @@ Public Class Calculation_Tests
                    Types.Sort()
                    Assert.Equal({"DISHED_END", "ELBOW", "FLANGE_CONNECTION_TYPE01_11", "FLANGE_CONNECTION_TYPE05",
                                  "FLATEND_UDT_01", "FLATEND_UDT_02", "PIPE", "REDUCER", "TEE"}, Types.ToArray())
-                   ' OK on the pipe row opens the pipe dialog as a new item; a timer closes it.
+                   ' OK on the pipe row opens the pipe dialog as a new item (closed again at once).
                    Dim Opened As String = ""
-                   Dim Closer As New Timer With {.Interval = 50}
-                   AddHandler Closer.Tick, Sub()
-                                               For Each Dialog As Form In Application.OpenForms
-                                                   If TypeOf Dialog Is Obliczenia_Rura_01 AndAlso Dialog.Visible Then
-                                                       Closer.Stop() : Opened = CType(Dialog, Obliczenia_Rura_01).Form_Event : Dialog.Close() : Exit For
-                                                   End If
-                                               Next
-                                           End Sub
+                   When_Open(Of Obliczenia_Rura_01)(Sub(R)
+                                                        Opened = R.Form_Event : R.Close()
+                                                    End Sub)
                    .Show()
                    .DataGridView_List.ClearSelection()
                    For Each Row As DataGridViewRow In .DataGridView_List.Rows
                        If Row.Cells("Item_Type").Value = "PIPE" Then Row.Selected = True
                    Next
-                   Closer.Start()
                    .Button_OK.PerformClick()
                    Assert.Equal("Add", Opened)
                End With
@@ -218,6 +223,13 @@ Public Class Calculation_Tests
                ' DIN 28011 500x5, h1 25: R1 = D1 = 500, R2 = 0,1*D1 = 50, h2 = 0,1935*500 - 0,455*5 = 94,48, C1 0,3.
                Assert.Equal("500,00", D.TextBox_R1.Text)
                Assert.Equal("94,48", D.TextBox_H2.Text)
+               ' The Z help lists the three weld factors.
+               Dim Factors = 0
+               When_Open(Of Lista_Norm)(Sub(Z)
+                                            Factors = Z.DataGridView_List.RowCount : Z.Close()
+                                        End Sub)
+               D.Show() : D.Button_ZFactorHelp.PerformClick()
+               Assert.Equal(3, Factors)
                ' Di = 490, Y = 5/500 = 0,01, Z = 2, N = 1,006 - 1/(6,2 + 0,9^4) = 0,86014,
                ' beta(0,1) = N*0,9352 = 0,80441, beta(0,2) = 0,50573, X = 50/490: beta = 0,79831.
                ' es = 1*500/(313,333 - 0,5) = 1,598; ekny = 0,79831*1*(375+98)/156,667 = 2,410;
