@@ -216,6 +216,8 @@ Public Class Updating_01
     ''' <summary>
     ''' Temperature pass. For most types the material data is refreshed between Edit and the OK
     ''' check, so the OK state is read after that refresh. Flanges use Material_Update in its place.
+    ''' Pipe, elbow, reducer, tee and dished end rows are written even when OK is off, so a failed
+    ''' row keeps the new material values for the test pressure pass that follows.
     ''' </summary>
     Public Sub Update_Step_02(ByVal Row As Integer)
 
@@ -233,7 +235,7 @@ Public Class Updating_01
                         .Edit(Row)
                         .Add_Material()
                         Norma_Material.Add()
-                        If .Button_OK.Enabled = False Then Me.ErrorItem = True Else .Add(Row)
+                        .Add(Row) : If .Button_OK.Enabled = False Then Me.ErrorItem = True
                     End With
                 End If
 
@@ -242,7 +244,7 @@ Public Class Updating_01
                         .Edit(Row)
                         .Add_Material()
                         Norma_Material.Add()
-                        If .Button_OK.Enabled = False Then Me.ErrorItem = True Else .Add(Row)
+                        .Add(Row) : If .Button_OK.Enabled = False Then Me.ErrorItem = True
                     End With
                 End If
 
@@ -251,7 +253,7 @@ Public Class Updating_01
                         .Edit(Row)
                         .Add_Material()
                         Norma_Material.Add()
-                        If .Button_OK.Enabled = False Then Me.ErrorItem = True Else .Add(Row)
+                        .Add(Row) : If .Button_OK.Enabled = False Then Me.ErrorItem = True
                     End With
                 End If
 
@@ -260,7 +262,7 @@ Public Class Updating_01
                         .Edit(Row)
                         .Add_Material()
                         Norma_Material.Add()
-                        If .Button_OK.Enabled = False Then Me.ErrorItem = True Else .Add(Row)
+                        .Add(Row) : If .Button_OK.Enabled = False Then Me.ErrorItem = True
                     End With
                 End If
 
@@ -295,7 +297,7 @@ Public Class Updating_01
                         .Edit(Row)
                         .Add_Material()
                         Norma_Material.Add()
-                        If .Button_OK.Enabled = False Then Me.ErrorItem = True Else .Add(Row)
+                        .Add(Row) : If .Button_OK.Enabled = False Then Me.ErrorItem = True
                     End With
                 End If
 

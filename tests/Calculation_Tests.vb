@@ -269,26 +269,21 @@ Public Class Calculation_Tests
     End Sub
 
     <Fact>
-    Public Sub Updating_Rewrites_Rows_After_TS_And_Marks_Row_Over_100_Percent()
+    Public Sub Updating_After_TS_Rewrites_The_Row_And_Marks_It_Over_100_Percent()
         UI(Sub()
-               Dim L = New_List("100")
+               Dim L = New_List("170")
                Dim R = Add_Pipe(L)
+               ' e = 17*33,7/(266,333 + 17) = 2,0220, eord 2,4220 -> 93,2 %; test 243,1 bar: 93,4 %.
                Press(R, R.Button_OK)
-               Dim Run = Sub(Task As String)
-                             Dim U = F().Updating_01
-                             U.Form_Event = Task : Language_STD.Updating_01_Language() : U.Show()
-                             Assert.True(Pump_Until(Function() U.IsDisposed))
-                         End Sub
+               Assert.Equal("93%", L.DataGridView_PipeItems.Item("Item_Utilization", 0).Value)
                ' TS 100: Rp(TS) = 198 from the 100 °C row, fTS = 132:
-               ' e = 10*33,7/(2*132*0,85 + 10) = 1,4377, eord 1,8377 -> 70,7 %.
+               ' e = 17*33,7/(2*132*0,85 + 17) = 2,3732, eord 2,7732 > en 2,6, so the row fails.
                L.TextBox_Temperature.Text = "100"
-               Run("TemperatureUpdate")
+               Dim U = F().Updating_01
+               U.Form_Event = "TemperatureUpdate" : Language_STD.Updating_01_Language() : U.Show()
+               Assert.True(Pump_Until(Function() U.IsDisposed))
                With L.DataGridView_PipeItems
                    Assert.Equal(198, CDbl(.Item("RPObliczeniowa", 0).Value))
-                   Assert.Equal("71%", .Item("Item_Utilization", 0).Value)
-                   ' PS 300: e = 30*33,7/(224,4 + 30) = 3,97 > en 2,6, so the check fails.
-                   L.TextBox_Pressure.Text = "300"
-                   Run("PressureUpdate")
                    Assert.Equal(Utilization_Failed, .Item("Item_Utilization", 0).Value)
                    Assert.Equal(Error_Text, .Item("Item_Status", 0).Value)
                    Assert.Equal(NO_Color_Back, .Rows(0).DefaultCellStyle.BackColor)
