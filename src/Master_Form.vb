@@ -903,8 +903,8 @@ ErrorHandler:
 
         'Print Preview
         With Me.PrintPreviewDialog
-            'Buttons
-            DirectCast(.Controls(1), ToolStrip).Items(0).Visible = False
+            'Buttons (under Mono the toolbar is a ToolBar, Controls(0), and Controls(1) is the preview)
+            If TypeOf .Controls(0) Is ToolBar Then DirectCast(.Controls(0), ToolBar).Buttons(0).Visible = False Else DirectCast(.Controls(1), ToolStrip).Items(0).Visible = False
 
             'Icon
             .PrintPreviewControl.FindForm.Icon = My.Resources.Page_Preview_Icon

@@ -55,6 +55,8 @@ Partial Public Class Print_Form
         ' also shows in the print queue.
         PrintDocument.DocumentName = Report_Name
 
+        ' Mono's preview leaves its own (preview) controller on the document, which would print nowhere.
+        PrintDocument.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController)
         PrintDocument.Print()
         ' Closes the form through the same path as the cancel button once the job has been sent.
         Call Button_NO.PerformClick()
@@ -159,8 +161,8 @@ Partial Public Class Print_Form
         'Last changed: 1/31/09
 
         With PrintPreviewDialog
-            ' Remove the Print Bottom from the Preview window
-            CType(.Controls(1), ToolStrip).Items(0).Visible = False
+            ' Remove the Print Bottom from the Preview window (under Mono the toolbar is a ToolBar, Controls(0))
+            If TypeOf .Controls(0) Is ToolBar Then CType(.Controls(0), ToolBar).Buttons(0).Visible = False Else CType(.Controls(1), ToolStrip).Items(0).Visible = False
 
             'Show a Self Define Page Icon
             .PrintPreviewControl.FindForm.Icon = My.Resources.Page_Preview_Icon

@@ -134,8 +134,8 @@ Partial Public Class Print_Form
             ' below reads the item just added.
             Printer_ComboBox.Items.Add(System.Drawing.Printing.PrinterSettings.InstalledPrinters(Printer_Item))
 
-            ' PrinterSettings created with New points at the Windows default printer, so this
-            ' selects that printer; with no match, no printer is selected.
+            ' PrinterSettings created with New points at the default printer, so this selects
+            ' that printer; with no match, the first printer is selected below.
             If Printer_ComboBox.Items(Printer_Item).ToString = PrinterSettings.PrinterName.ToString Then
 
                 Printer_ComboBox.SelectedIndex = Printer_Item
@@ -143,6 +143,8 @@ Partial Public Class Print_Form
             End If
 
         Next
+        ' An empty PrinterName throws under Mono, so the combo always ends with a printer selected.
+        If Printer_ComboBox.SelectedIndex < 0 And Printer_ComboBox.Items.Count > 0 Then Printer_ComboBox.SelectedIndex = 0
 
         Printer_ComboBox = Nothing
 

@@ -208,6 +208,8 @@ Partial Public Class Print_Form
         ' when stored as Long.
         Page_Szerokosc = PrintDocument.DefaultPageSettings.PrintableArea.Width
         Page_Wysokosc = PrintDocument.DefaultPageSettings.PrintableArea.Height
+        ' Mono leaves PrintableArea at 0 x 0, which would give Page_Scale 0; the paper's size stands in.
+        If Page_Szerokosc = 0 Or Page_Wysokosc = 0 Then Page_Szerokosc = PrintDocument.DefaultPageSettings.PaperSize.Width : Page_Wysokosc = PrintDocument.DefaultPageSettings.PaperSize.Height
 
         ' Convert.ToInt16 rounds the decimal and throws OverflowException above 32767.
         PrintDocument.PrinterSettings.Copies = Convert.ToInt16(NumericUpDown_Numeric.Value)
