@@ -285,6 +285,19 @@ Module Module_STD
     Private Cell_Rec As New Rectangle
     Private Cell_Format As New StringFormat
     ''' <summary>
+    ''' Draws Text in Cell_Rec. A Mono printer's Graphics lays text out in PageUnit (1/100 inch) but
+    ''' draws those units as points, while lines and pictures follow PageUnit; there the text alone is
+    ''' scaled by 72/100 and left unclipped. The preview (a bitmap) and Windows draw the cell as it is.
+    ''' </summary>
+    Private Sub Cell_DrawString(ByVal Text As String, ByVal TextSTD As Font, ByVal TextColour As Brush, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        If Type.GetType("Mono.Runtime") Is Nothing Or Print_Form.PrintDocument.PrintController.IsPreview Then e.Graphics.DrawString(Text, TextSTD, TextColour, Cell_Rec, Cell_Format) : Exit Sub
+        Dim Saved_Transform = e.Graphics.Transform
+        Dim Mono_Format As New StringFormat(Cell_Format) : Mono_Format.FormatFlags = Mono_Format.FormatFlags Or StringFormatFlags.NoClip
+        e.Graphics.ScaleTransform(0.72 * e.Graphics.PageScale, 0.72 * e.Graphics.PageScale)
+        e.Graphics.DrawString(Text, TextSTD, TextColour, Cell_Rec, Mono_Format)
+        e.Graphics.Transform = Saved_Transform
+    End Sub
+    ''' <summary>
     ''' Draws one cell of the seven-column pressure test table. Columns 1 to 7 are 15, 25, 25, 25,
     ''' 25, 35 and 35 mm wide, 185 mm in all, matching PressureTestAppendix_Table_SetUp. StartCol to
     ''' EndCol gives a merged span, and StartCol = EndCol = 0 draws one cell across the full 185 mm.
@@ -346,7 +359,7 @@ Module Module_STD
         ' since Object.Equals compares references here; a white SolidBrush created elsewhere is
         ' still painted.
         If Border Then e.Graphics.DrawRectangle(Print_Form.Pisak, Cell_Rec)
-        e.Graphics.DrawString(Text, TextSTD, TextColour, Cell_Rec, Cell_Format)
+        Cell_DrawString(Text, TextSTD, TextColour, e)
         '===============================================================================================================
         Print_Form.Cur_X = Convert_MMToPoint(Print_Form.Margines_Left)
         ' Cur_Y moves down only when the cell ends at the last column (7) or spans the full width
@@ -391,7 +404,7 @@ Module Module_STD
         If TextJustify = 8 Then Cell_Format.Alignment = StringAlignment.Center : Cell_Format.LineAlignment = StringAlignment.Far
         If TextJustify = 9 Then Cell_Format.Alignment = StringAlignment.Far : Cell_Format.LineAlignment = StringAlignment.Far
         If Border Then e.Graphics.DrawRectangle(Print_Form.Pisak, Cell_Rec)
-        e.Graphics.DrawString(Text, TextSTD, TextColour, Cell_Rec, Cell_Format)
+        Cell_DrawString(Text, TextSTD, TextColour, e)
         '===============================================================================================================
         Print_Form.Cur_X = Convert_MMToPoint(Print_Form.Margines_Left)
         If EndCol = 0 Or EndCol = 2 Then Print_Form.Cur_Y = Print_Form.Cur_Y + Cell_Rec.Height
@@ -444,7 +457,7 @@ Module Module_STD
         If TextJustify = 8 Then Cell_Format.Alignment = StringAlignment.Center : Cell_Format.LineAlignment = StringAlignment.Far
         If TextJustify = 9 Then Cell_Format.Alignment = StringAlignment.Far : Cell_Format.LineAlignment = StringAlignment.Far
         If Border Then e.Graphics.DrawRectangle(Print_Form.Pisak, Cell_Rec)
-        e.Graphics.DrawString(Text, TextSTD, TextColour, Cell_Rec, Cell_Format)
+        Cell_DrawString(Text, TextSTD, TextColour, e)
         '===============================================================================================================
         Print_Form.Cur_X = Convert_MMToPoint(Print_Form.Margines_Left)
         If EndCol = 0 Or EndCol = 6 Then Print_Form.Cur_Y = Print_Form.Cur_Y + Cell_Rec.Height
@@ -490,7 +503,7 @@ Module Module_STD
         If TextJustify = 8 Then Cell_Format.Alignment = StringAlignment.Center : Cell_Format.LineAlignment = StringAlignment.Far
         If TextJustify = 9 Then Cell_Format.Alignment = StringAlignment.Far : Cell_Format.LineAlignment = StringAlignment.Far
         If Border Then e.Graphics.DrawRectangle(Print_Form.Pisak, Cell_Rec)
-        e.Graphics.DrawString(Text, TextSTD, TextColour, Cell_Rec, Cell_Format)
+        Cell_DrawString(Text, TextSTD, TextColour, e)
         '===============================================================================================================
         Print_Form.Cur_X = Convert_MMToPoint(Print_Form.Margines_Left)
         If EndCol = 0 Or EndCol = 3 Then Print_Form.Cur_Y = Print_Form.Cur_Y + Cell_Rec.Height
@@ -538,7 +551,7 @@ Module Module_STD
         If TextJustify = 8 Then Cell_Format.Alignment = StringAlignment.Center : Cell_Format.LineAlignment = StringAlignment.Far
         If TextJustify = 9 Then Cell_Format.Alignment = StringAlignment.Far : Cell_Format.LineAlignment = StringAlignment.Far
         If Border Then e.Graphics.DrawRectangle(Print_Form.Pisak, Cell_Rec)
-        e.Graphics.DrawString(Text, TextSTD, TextColour, Cell_Rec, Cell_Format)
+        Cell_DrawString(Text, TextSTD, TextColour, e)
         '===============================================================================================================
         Print_Form.Cur_X = Convert_MMToPoint(Print_Form.Margines_Left)
         If EndCol = 0 Or EndCol = 22 Or EndCol = 33 Then Print_Form.Cur_Y = Print_Form.Cur_Y + Cell_Rec.Height
@@ -580,7 +593,7 @@ Module Module_STD
         If TextJustify = 8 Then Cell_Format.Alignment = StringAlignment.Center : Cell_Format.LineAlignment = StringAlignment.Far
         If TextJustify = 9 Then Cell_Format.Alignment = StringAlignment.Far : Cell_Format.LineAlignment = StringAlignment.Far
         If Border Then e.Graphics.DrawRectangle(Print_Form.Pisak, Cell_Rec)
-        e.Graphics.DrawString(Text, TextSTD, TextColour, Cell_Rec, Cell_Format)
+        Cell_DrawString(Text, TextSTD, TextColour, e)
         '===============================================================================================================
         Print_Form.Cur_X = Convert_MMToPoint(Print_Form.Margines_Left)
         If EndCol = 0 Or EndCol = 22 Or EndCol = 33 Then Print_Form.Cur_Y = Print_Form.Cur_Y + Cell_Rec.Height
@@ -632,7 +645,7 @@ Module Module_STD
         If TextJustify = 8 Then Cell_Format.Alignment = StringAlignment.Center : Cell_Format.LineAlignment = StringAlignment.Far
         If TextJustify = 9 Then Cell_Format.Alignment = StringAlignment.Far : Cell_Format.LineAlignment = StringAlignment.Far
         If Border Then e.Graphics.DrawRectangle(Print_Form.Pisak, Cell_Rec)
-        e.Graphics.DrawString(Text, TextSTD, TextColour, Cell_Rec, Cell_Format)
+        Cell_DrawString(Text, TextSTD, TextColour, e)
         '===============================================================================================================
         Print_Form.Cur_X = Convert_MMToPoint(Print_Form.Margines_Left)
         If EndCol = 0 Or EndCol = 4 Then Print_Form.Cur_Y = Print_Form.Cur_Y + Cell_Rec.Height
@@ -1112,7 +1125,7 @@ Msg_Err: MsgBox("Error during inport to XLS File", vbCritical)
         If TextJustify = 8 Then Cell_Format.Alignment = StringAlignment.Center : Cell_Format.LineAlignment = StringAlignment.Far
         If TextJustify = 9 Then Cell_Format.Alignment = StringAlignment.Far : Cell_Format.LineAlignment = StringAlignment.Far
         If Border Then e.Graphics.DrawRectangle(Print_Form.Pisak, Cell_Rec)
-        e.Graphics.DrawString(Text, TextSTD, TextColour, Cell_Rec, Cell_Format)
+        Cell_DrawString(Text, TextSTD, TextColour, e)
         '===============================================================================================================
         Print_Form.Cur_X = Convert_MMToPoint(Print_Form.Margines_Left)
         If EndCol = 0 Or EndCol = 5 Then Print_Form.Cur_Y = Print_Form.Cur_Y + Cell_Rec.Height
