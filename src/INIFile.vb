@@ -57,12 +57,13 @@ Module INIFile
                 If INI_File_Array(0).ID <> INI_ID_File Then Exit Sub
                 INI_File_Array(n).Value = File_Stream_R.ReadString
                 If File_Stream.Length > File_Stream.Position Then
-                    ' The array only grows while bytes remain, so it ends one slot past the last
-                    ' pair read: four pairs leave UBound 4.
                     ReDim Preserve INI_File_Array(UBound(INI_File_Array) + 1)
                     n += 1
                 End If
             Loop
+            ' INI_File_Clear starts with two slots, so the array ends one past the last pair read;
+            ' it is cut to the pairs read, as INI_File_Save writes every slot.
+            ReDim Preserve INI_File_Array(n)
 
             File_Stream_R.Close()
             File_Stream.Close()

@@ -539,16 +539,18 @@ L0:
             End If
             tempFilename = Master_Folder + Logo_Dir + Path.GetFileName(tempFilename)
             PictureBox_Logo.ImageLocation = Path.GetFullPath(tempFilename)
-            ' Image.FromFile keeps the file open while the image is in use.
-            PictureBox_Logo.Image = Image.FromFile(tempFilename)
+            ' Image.FromFile keeps the file open while the image is in use. It is given the full
+            ' path, as it does not take the backslashes of tempFilename under Mono.
+            PictureBox_Logo.Image = Image.FromFile(PictureBox_Logo.ImageLocation)
             Change_Status = True
             Klawisze()
         End If
     End Sub
 
     Private Sub ImageRemoveButton_Click(sender As Object, e As EventArgs) Handles Button_LogoDelete.Click
-        ' Removal is recorded by emptying ImageLocation.
+        ' Removal is recorded by emptying ImageLocation; the image set beside it is cleared too.
         PictureBox_Logo.ImageLocation = ""
+        PictureBox_Logo.Image = Nothing
         Change_Status = True
         Klawisze()
     End Sub

@@ -559,9 +559,12 @@ ErrorHandler:
 
 ErrorHandler:
         'Error Message
-        ErrorMsg = "Calculation file reading error"
-        If Not Language_STD.LanguageMain_Get_Word("MasterForm_OpenFile", "MsgBox") = "" Then
-            ErrorMsg = Language_STD.LanguageMain_Get_Word("MasterForm_OpenFile", "MsgBox")
+        ' The ID and version checks come here with their own message set and no error raised.
+        If Err.Number <> 0 Then
+            ErrorMsg = "Calculation file reading error"
+            If Not Language_STD.LanguageMain_Get_Word("MasterForm_OpenFile", "MsgBox") = "" Then
+                ErrorMsg = Language_STD.LanguageMain_Get_Word("MasterForm_OpenFile", "MsgBox")
+            End If
         End If
 
         'Msg

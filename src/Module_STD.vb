@@ -1133,10 +1133,11 @@ Msg_Err: MsgBox("Error during inport to XLS File", vbCritical)
         Mail.Append("mailto:" & E_Mail_Adress)
         Mail.Append(Subject)
         BrowserProces = New System.Diagnostics.Process()
-        BrowserProces.StartInfo.FileName = Mail.ToString
-        ' Shell execution hands the mailto URI to the registered mail program. With it,
-        ' RedirectStandardOutput must stay False, or Start throws.
-        BrowserProces.StartInfo.UseShellExecute = True
+        ' Mono's shell execution does not take a mailto URI, so it is handed, quoted, to
+        ' xdg-open, which passes it to the registered mail program.
+        BrowserProces.StartInfo.FileName = "xdg-open"
+        BrowserProces.StartInfo.Arguments = Chr(34) & Mail.ToString & Chr(34)
+        BrowserProces.StartInfo.UseShellExecute = False
         BrowserProces.StartInfo.RedirectStandardOutput = False
         BrowserProces.Start()
         ' Dispose releases only the Process object, and the mail program keeps running.

@@ -1095,6 +1095,9 @@ EndError:
         If Current_Item > 0 Then
             With Master_Form.Active_Form
                 If Current_Item = 1 Then
+                    ' Flange_Hide starts from the selected row; Mono selects none in a grid not yet
+                    ' shown, so the first row is selected as the OK handlers select theirs.
+                    If .DataGridView_PipeItems.RowCount > 0 And .DataGridView_PipeItems.SelectedRows.Count = 0 Then .DataGridView_PipeItems.Rows(0).Selected = True
                     .Flange_Hide()
                 End If
 

@@ -1,0 +1,115 @@
+'------------------------------------------------------------------------------
+' Main window jobs: a calculation list saved and opened again, the INI file at exit and
+' start, and the checks Master_Form.ReadFile makes before it opens a file.
+'------------------------------------------------------------------------------
+<Collection("Program")>
+Public Class MainWindow_Tests
+    Private Shared ReadOnly Work As String = Path.Combine(Path.GetTempPath(), "MainWindow_Tests") & "/"
+
+    ''' <summary>A new list (File>New) with project data, conditions, a pipe, a flange joint and a remark.</summary>
+    Private Shared Function New_List() As Lista_00
+        MF().ToolStripMenuItem_New.PerformClick()
+        Dim L As Lista_00 = MF().Active_Form
+        With L
+            .TextBox_InvestorName.Text = "Investor"
+            .RichTextBox_InvestorAdress.Text = "Street 1"
+            .TextBox_ProjectName.Text = "Project"
+            .TextBox_ProjectNo.Text = "P-1"
+            .TextBox_Checked.Text = "Checker"
+            .TextBox_PipeName.Text = "Line 1"
+            .TextBox_FluidName.Text = "Steam"
+            .RadioButton_Group02.Checked = True
+            .TextBox_Temperature.Text = "120"
+            .TextBox_C0.Text = "0,5"
+            .ComboBox_TestPressureType.SelectedIndex = 0
+            ' Rows as the OK handlers write them: a pipe and a flange joint of three rows with
+            ' one Item_Name, of which only the row with Dim_20 = 1 stays visible.
+            For Each Row In {({"PIPE", "Pipe 1", "60,3", "2,9", "1,43"}),
+                             ({"FLANGE_CONNECTION_TYPE01_11", "Flange 1", "60,3", "1", "1,5"}),
+                             ({"FLANGE_CONNECTION_TYPE01_11", "Flange 1", "60,3", "0", "1,5"}),
+                             ({"FLANGE_CONNECTION_TYPE01_11", "Flange 1", "60,3", "0", "1,5"})}
+                .DataGridView_PipeItems.Rows.Add()
+                Dim r = .DataGridView_PipeItems.Rows.Count - 1
+                For c = 1 To .DataGridView_PipeItems.Columns.Count - 1
+                    .DataGridView_PipeItems.Item(c, r).Value = "1"
+                Next
+                .DataGridView_PipeItems.Item("Item_Type", r).Value = Row(0)
+                .DataGridView_PipeItems.Item("Item_Name", r).Value = Row(1)
+                .DataGridView_PipeItems.Item("Dim_01", r).Value = Row(2)
+                .DataGridView_PipeItems.Item("Dim_20", r).Value = Row(3)
+                .DataGridView_PipeItems.Item("Test_Pressure", r).Value = Row(4)
+                .DataGridView_PipeItems.Item("Item_Status", r).Value = "OK"
+            Next
+            .DataGridView_PipeItems.Rows(0).Selected = True
+            .DataGridView_Remarks.Rows.Add()
+            .DataGridView_Remarks.Item(1, 0).Value = "Remark 1"
+            .Flange_Hide()
+            .Numbering_Lista()
+            .Numbering_Uwagi()
+            .DNCalculation()
+            .RadioButton_Group01.Checked = True
+            ' Gas of group 1, PS 40 and DN 50 (from OD 60,3): PS·DN = 2000 is in 1000..3500
+            ' with 10 < PS <= 40, so category II, whose third module is E1.
+            .TextBox_Pressure.Text = "40"
+            .ComboBox_ModuleType.SelectedIndex = 2
+        End With
+        Return L
+    End Function
+
+    ''' <summary>Master_Form.ReadFile and the ReadFile_01 timer run to its end.</summary>
+    Private Shared Function Read(FileName As String) As Lista_00
+        MF().ReadFile(FileName)
+        Dim L As Lista_00 = MF().Active_Form
+        ' Master_Form stays hidden here (its Load runs the licence check), and Mono does not show an
+        ' MDI child of a hidden parent, so Shown never comes: call what Lista_00_Shown calls.
+        Assert.False(L.Visible)
+        L.Lista_Read()
+        Return L
+    End Function
+
+    <Fact>
+    Public Sub Saved_List_Reads_Back_The_Same()
+        UI(Sub()
+               Behind_Licence()
+               Directory.CreateDirectory(Work)
+               Dim Saved = New_List()
+               ' The logo as the double-click leaves it: a .jpg in Logo\ under its full path.
+               Dim Logo = Path.GetFullPath(Master_Folder & Logo_Dir & "logo.jpg")
+               Using Bmp As New Drawing.Bitmap(4, 2)
+                   Bmp.Save(Logo, Drawing.Imaging.ImageFormat.Jpeg)
+               End Using
+               Saved.PictureBox_Logo.ImageLocation = Logo
+               Saved.FileName = Work & "list.pcl"
+               Saved.Lista_Save()
+               Dim Opened = Read(Saved.FileName)
+               Assert.NotSame(Saved, Opened)
+               With Opened
+                   Assert.Equal(Saved.FileName, .Text)
+                   For Each Pair In {(Saved.TextBox_InvestorName, .TextBox_InvestorName), (Saved.TextBox_ProjectName, .TextBox_ProjectName),
+                                     (Saved.TextBox_ProjectNo, .TextBox_ProjectNo), (Saved.TextBox_Checked, .TextBox_Checked),
+                                     (Saved.TextBox_PipeName, .TextBox_PipeName), (Saved.TextBox_FluidName, .TextBox_FluidName),
+                                     (Saved.TextBox_Pressure, .TextBox_Pressure), (Saved.TextBox_Temperature, .TextBox_Temperature),
+                                     (Saved.TextBox_C0, .TextBox_C0), (Saved.TextBox_TestPressure, .TextBox_TestPressure),
+                                     (Saved.TextBox_MainDimeter, .TextBox_MainDimeter), (Saved.TextBox_PEDCat, .TextBox_PEDCat)}
+                       Assert.Equal(Pair.Item1.Text, Pair.Item2.Text)
+                   Next
+                   Assert.Equal("Street 1", .RichTextBox_InvestorAdress.Text)
+                   Assert.True(.RadioButton_Gas.Checked And .RadioButton_Group01.Checked)
+                   Assert.Equal("II", .TextBox_PEDCat.Text)
+                   Assert.Equal("E1", .ComboBox_ModuleType.Text)
+                   Assert.Equal(Saved.ComboBox_ModuleType.SelectedIndex, .ComboBox_ModuleType.SelectedIndex)
+                   Assert.Equal(Saved.DataGridView_PipeItems.RowCount, .DataGridView_PipeItems.RowCount)
+                   For r = 0 To .DataGridView_PipeItems.RowCount - 1
+                       Assert.Equal(Saved.DataGridView_PipeItems.Rows(r).Visible, .DataGridView_PipeItems.Rows(r).Visible)
+                       For c = 0 To .DataGridView_PipeItems.ColumnCount - 1
+                           Assert.Equal(CStr(Saved.DataGridView_PipeItems.Item(c, r).Value), CStr(.DataGridView_PipeItems.Item(c, r).Value))
+                       Next
+                   Next
+                   Assert.Equal("Remark 1", .DataGridView_Remarks.Item(1, 0).Value)
+                   Assert.Equal(Logo, Path.GetFullPath(.PictureBox_Logo.ImageLocation))
+               End With
+               MF().ToolStripMenuItem_CloseAll.PerformClick()
+               Assert.Empty(MF().MdiChildren)
+           End Sub)
+    End Sub
+End Class
