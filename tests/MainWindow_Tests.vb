@@ -112,4 +112,76 @@ Public Class MainWindow_Tests
                Assert.Empty(MF().MdiChildren)
            End Sub)
     End Sub
+
+    <Fact>
+    Public Sub Ini_Written_At_Exit_Is_Read_At_Next_Start_And_Exit_Again()
+        UI(Sub()
+               Behind_Licence()
+               ' What Master_Form_FormClosed saves: language, window state and the last folder
+               ' (Open and Save As put it into slot 3).
+               MF().WindowState = FormWindowState.Maximized
+               INIFile.INI_File_Array(3).Value = Work
+               INIFile.INI_File_Save()
+               ' The next start reads it back (INI_File_Load, MasterForm_Set) ...
+               MF().WindowState = FormWindowState.Normal
+               INIFile.INI_File_Array(3).Value = ""
+               INIFile.INI_File_Load()
+               INIFile.MasterForm_Set()
+               Assert.Equal({"PipeCount_INI", "Language", "Window", "Folder"}, INIFile.INI_File_Array.Select(Function(p) p.ID))
+               Assert.Equal({"", "EN", "Max", Work}, INIFile.INI_File_Array.Select(Function(p) p.Value))
+               Assert.Equal(FormWindowState.Maximized, MF().WindowState)
+               Assert.Equal("EN", MF().ToolStripButton_Language.ToolTipText)
+               ' ... and its exit saves again without a slot left empty.
+               MF().WindowState = FormWindowState.Normal
+               INIFile.INI_File_Save()
+               INIFile.INI_File_Load()
+               Assert.Equal("Min", INIFile.INI_File_Array(2).Value)
+           End Sub)
+    End Sub
+
+    ''' <summary>Master_Form.ReadFile on a file it refuses: the text of its MsgBox, which a timer reads and closes.</summary>
+    Private Shared Function Refused(FileName As String) As String
+        Dim Message As String = ""
+        Dim Closer As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler Closer.Tick, Sub()
+                                    For Each Box As Form In Application.OpenForms
+                                        If Box.GetType().Name = "MessageBoxForm" Then
+                                            ' Mono's message box keeps its text in this field.
+                                            Message = Box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Box)
+                                            Box.Close()
+                                            Exit For
+                                        End If
+                                    Next
+                                End Sub
+        Closer.Start()
+        MF().ReadFile(FileName)
+        Closer.Dispose()
+        Return Message
+    End Function
+
+    <Fact>
+    Public Sub Open_Refuses_Other_Files_And_Newer_Versions_And_Brings_An_Open_File_Forward()
+        UI(Sub()
+               Behind_Licence()
+               Directory.CreateDirectory(Work)
+               For Each Id In {"Other", "PipeCountV8"}
+                   Using W As New BinaryWriter(File.Create(Work & Id & ".pcl"))
+                       W.Write(Id)
+                   End Using
+               Next
+               Dim Open = New_List()
+               Open.FileName = Work & "open.pcl"
+               Open.Text = Open.FileName
+               Open.Lista_Save()
+               Dim Lists = MF().MdiChildren.Length
+               Assert.Equal("Calculation file reading error", Refused(Work & "Other.pcl"))
+               ' V8 is newer than File_Ver 7.
+               Assert.Equal("Calculation file version is not valid", Refused(Work & "PipeCountV8.pcl"))
+               ' A list whose caption is the file is brought forward: no message, no second window.
+               Assert.Equal("", Refused(Open.FileName))
+               Assert.Equal(Lists, MF().MdiChildren.Length)
+               Assert.Same(Open, MF().Active_Form)
+               Open.Close()
+           End Sub)
+    End Sub
 End Class
