@@ -117,11 +117,14 @@ Public Class Master_Form
 
         'Next Tab
         If e.Control And Not e.Alt And Not e.Shift And e.KeyCode = Keys.Right Then
+            ' The list shown may not be the last one opened, so it is taken as the menu handlers take it.
+            Active_Form = ActiveMdiChild
             Active_Form.Button_Next.PerformClick()
         End If
 
         'Previous Tab
         If e.Control And Not e.Alt And Not e.Shift And e.KeyCode = Keys.Left Then
+            Active_Form = ActiveMdiChild
             Active_Form.Button_Back.PerformClick()
         End If
 
