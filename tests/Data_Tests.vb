@@ -1,20 +1,175 @@
+'------------------------------------------------------------------------------
+' The data files in Data\ and the PL language file, read through the program's own loaders.
+'------------------------------------------------------------------------------
 <Collection("Program")>
 Public Class Data_Tests
+
+    Private Shared Function Forms() As Pipe_Count_V7_DEMO.My.MyProject.MyForms
+        Return Pipe_Count_V7_DEMO.My.MyProject.Forms
+    End Function
 
     <Fact>
     Public Sub Data_Files_Load_Through_The_Programs_Loaders()
         UI(Sub()
                Behind_Licence()
-               ' 9 records (dummy 0 + 8 standards) leave UBound 9 with an empty last slot.
+               ' Index: dummy record 0 + 8 standards = 9 records, UBound 9 (empty last slot).
                Assert.True(Normy_Event)
                Assert.Equal(9, UBound(Normy))
                Assert.Equal("EN 10216-2", Normy(1).NormName)
-               Assert.True(Fluid_Event)
-               Assert.Equal("Fluid", Fluid(1))
-               Assert.Equal("Water", Fluid(2))
+               ' Ctrl+B needs UBound(Normy) > 1; Ctrl+M UBound(MaterialGroup) > 1: 4 groups.
                Assert.True(MaterialGroup_Event)
-               Assert.Equal(2, UBound(MaterialGroup))
+               Assert.Equal(4, UBound(MaterialGroup))
                Assert.Equal("1.1", MaterialGroup(0).MaterialGroup)
+               ' Fluids: "FluidData","Fluid", then 3 records of 5 strings; 17 strings give UBound 18.
+               Assert.True(Fluid_Event)
+               Assert.Equal(18, UBound(Fluid))
+               Assert.Equal({"Fluid", "Water", "997"}, {Fluid(1), Fluid(2), Fluid(3)})
            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Pipe_Lookup_Reads_A_Size_And_A_Material_Value_From_Its_File()
+        UI(Sub()
+               Behind_Licence()
+               With Forms().Norma_Rura
+                   .Form_Sender = Forms().Obliczenia_Rura_01.MeToForm_Sender
+                   .Start()
+                   .Load_Pipe_NormName()
+                   Assert.Equal("EN 10216-2", .ComboBox_Standard.Text)
+                   ' Sizes 33,7 / 60,3 / 88,9; 60,3 comes in 2,9 and 3,6.
+                   Assert.Equal(3, .ComboBox_D1.Items.Count)
+                   .ComboBox_D1.SelectedIndex = 1
+                   Assert.Equal(60.3, CDbl(.ComboBox_D1.Text))
+                   Assert.Equal({2.9, 3.6}, .ComboBox_En1.Items.Cast(Of Double)().ToArray())
+                   .Close()
+               End With
+               With Forms().Norma_Material
+                   ' P235GH, en 18 lies in the band 16<T<=40: Rp0,2 at 20 °C 225 MPa, Rm 360..500.
+                   .Standard_Set = "EN 10216-2" : .en = 18
+                   .Form_Sender = Forms().Obliczenia_Rura_01.MeToForm_Sender
+                   .Start()
+                   Assert.Equal("EN 10216-2", .ComboBox_Standard.Text)
+                   Assert.Equal(225.0, .RPPokojowa)
+                   Assert.Equal("360", .TextBox_RmMin.Text)
+                   Assert.Equal("500", .TextBox_RmMax.Text)
+                   .Close()
+               End With
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PL_Menu_Item_Appears_And_Switches_Menus_Standards_And_Fluids_To_Polish()
+        UI(Sub()
+               Behind_Licence()
+               Try
+                   Assert.True(MF().ToolStripMenuItem_PL.Enabled)
+                   MF().ToolStripMenuItem_PL.PerformClick()
+                   Assert.Equal("Plik", MF().toolStripMenuItem_FileMenu.Text)
+                   Assert.Equal("Zapisz jako", MF().ToolStripMenuItem_SaveAs.Text)
+                   Assert.Equal("Kształtki rurowe do przyspawania doczołowego: łuki", Normy(2).NormDescription)
+                   Assert.Equal("Woda", Fluid(2))
+               Finally
+                   MF().ToolStripMenuItem_EN.PerformClick()
+               End Try
+               Assert.Equal("File", MF().toolStripMenuItem_FileMenu.Text)
+               Assert.Equal("Water", Fluid(2))
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Load_Norm_Without_The_File_Or_With_A_Wrong_ID_Turns_Standards_Off()
+        UI(Sub()
+               Behind_Licence()
+               Dim Wrong = Master_Folder & "Data\Standards_XX.nom"
+               Try
+                   MF().ToolStripButton_Language.ToolTipText = "XX"
+                   MF().Load_Norm()
+                   Assert.False(Normy_Event)
+                   Write_Strings(Wrong, "Lista_Lang", "Norm")
+                   Normy_Event = True
+                   MF().Load_Norm()
+                   Assert.False(Normy_Event)
+               Finally
+                   File.Delete(Wrong)
+                   MF().ToolStripButton_Language.ToolTipText = "EN"
+                   MF().Load_Norm()
+               End Try
+               Assert.True(Normy_Event)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Load_Fluid_Without_The_File_Turns_Fluids_Off()
+        UI(Sub()
+               Behind_Licence()
+               Try
+                   MF().ToolStripButton_Language.ToolTipText = "XX"
+                   MF().Load_Fluid()
+                   Assert.False(Fluid_Event)
+               Finally
+                   MF().ToolStripButton_Language.ToolTipText = "EN"
+                   MF().Load_Fluid()
+               End Try
+               Assert.True(Fluid_Event)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Load_MaterialGroup_Without_The_File_Or_With_A_Wrong_ID_Turns_Groups_Off()
+        UI(Sub()
+               Behind_Licence()
+               Dim Wrong = Master_Folder & "Data\Groups_XX.nom"
+               Try
+                   MaterialGroup_File = "Groups_XX"
+                   MF().Load_MaterialGroup()
+                   Assert.False(MaterialGroup_Event)
+                   Write_Strings(Wrong, "Lista_Norm", "Item", "Properties")
+                   MaterialGroup_Event = True
+                   MF().Load_MaterialGroup()
+                   Assert.False(MaterialGroup_Event)
+               Finally
+                   File.Delete(Wrong)
+                   MaterialGroup_File = "CEN_ISO_TR-20172"
+                   MF().Load_MaterialGroup()
+               End Try
+               Assert.True(MaterialGroup_Event)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Language_File_Missing_Or_With_A_Wrong_Header_Hides_PL_And_Keeps_English()
+        UI(Sub()
+               Behind_Licence()
+               Dim Lng = Master_Folder & "PipeCountV7DEMO_PL.lng"
+               Dim Keep = Lng & ".keep"
+               File.Move(Lng, Keep)
+               Try
+                   Language_STD.Language_File_Check()
+                   Assert.False(MF().ToolStripMenuItem_PL.Enabled)
+                   Write_Strings(Lng, "Lista_Norm", "MasterForm_Language", "FileMenu.Text", "Plik")
+                   MF().ToolStripMenuItem_PL.Enabled = True
+                   Language_STD.Language_File_Check()
+                   Assert.False(MF().ToolStripMenuItem_PL.Enabled)
+                   MF().ToolStripButton_Language.ToolTipText = "PL"
+                   Language_STD.LangMain_Event = True
+                   Language_STD.Load_LanguageMain()
+                   Assert.False(Language_STD.LangMain_Event)
+               Finally
+                   File.Delete(Lng)
+                   File.Move(Keep, Lng)
+                   MF().ToolStripButton_Language.ToolTipText = "EN"
+                   Language_STD.Language_File_Check()
+               End Try
+               Assert.True(MF().ToolStripMenuItem_PL.Enabled)
+           End Sub)
+    End Sub
+
+    ''' <summary>Writes strings as the program's files hold them (BinaryWriter.Write(String)).</summary>
+    Private Shared Sub Write_Strings(Name As String, ParamArray Items() As String)
+        Using w As New BinaryWriter(File.Create(Name))
+            For Each s In Items
+                w.Write(s)
+            Next
+        End Using
     End Sub
 End Class
