@@ -149,7 +149,7 @@ Public Class Lista_Norm
             ColumnName = "No"
             .Columns.Add(ColumnName, ColumnName)
             ' Counts all columns, so this is the index of the column just added.
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -158,7 +158,7 @@ Public Class Lista_Norm
             '---------------------------------          
             ColumnName = "NormName"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -167,7 +167,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "NormFile"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -176,7 +176,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "NormDescription"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -186,7 +186,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "NormElementType"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -195,7 +195,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "NormMaterial"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -204,7 +204,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "NormDim"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -213,7 +213,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "PDFFile"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -244,7 +244,7 @@ Public Class Lista_Norm
             '---------------------------------          
             ColumnName = "No"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -253,7 +253,7 @@ Public Class Lista_Norm
             '---------------------------------          
             ColumnName = "MaterialName"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -262,7 +262,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "MaterialNo"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -271,7 +271,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "MaterialGroup"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -280,7 +280,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "MaterialStandard"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -309,7 +309,7 @@ Public Class Lista_Norm
             '---------------------------------          
             ColumnName = "Z"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -318,7 +318,7 @@ Public Class Lista_Norm
             '---------------------------------          
             ColumnName = "ZFactorDescription"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -345,7 +345,7 @@ Public Class Lista_Norm
             '---------------------------------          
             ColumnName = "No"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -354,7 +354,7 @@ Public Class Lista_Norm
             '---------------------------------          
             ColumnName = "ItemType"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -364,7 +364,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "NoHeating"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -373,7 +373,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "WithInsulation"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -382,7 +382,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "ConvectionHeating"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -391,7 +391,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "RadiationHeating"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)

@@ -104,9 +104,9 @@ Public Class Lista_Obliczen
 
             Caption_String = "No"
             .Columns.Add(Caption_String, Caption_String)
-            ' GetColumnCount with None counts every column. Minus one gives the index of the
+            ' Columns.Count counts every column. Minus one gives the index of the
             ' column just added, which is 0 for "No".
-            a = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            a = .Columns.Count - 1
             .Columns(a).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(a).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(a).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, FontStyle.Bold)
