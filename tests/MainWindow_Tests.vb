@@ -118,7 +118,11 @@ Public Class MainWindow_Tests
         UI(Sub()
                Behind_Licence()
                ' What Master_Form_FormClosed saves: language, window state and the last folder
-               ' (Open and Save As put it into slot 3).
+               ' (Open and Save As put it into slot 3). PL is chosen with a list open, which
+               ' keeps its module (E1 of category II) while relabelled.
+               Dim Open = New_List()
+               MF().ToolStripMenuItem_PL.PerformClick()
+               Assert.Equal("E1", Open.ComboBox_ModuleType.Text)
                MF().WindowState = FormWindowState.Maximized
                INIFile.INI_File_Array(3).Value = Work
                INIFile.INI_File_Save()
@@ -128,14 +132,17 @@ Public Class MainWindow_Tests
                INIFile.INI_File_Load()
                INIFile.MasterForm_Set()
                Assert.Equal({"PipeCount_INI", "Language", "Window", "Folder"}, INIFile.INI_File_Array.Select(Function(p) p.ID))
-               Assert.Equal({"", "EN", "Max", Work}, INIFile.INI_File_Array.Select(Function(p) p.Value))
+               Assert.Equal({"", "PL", "Max", Work}, INIFile.INI_File_Array.Select(Function(p) p.Value))
                Assert.Equal(FormWindowState.Maximized, MF().WindowState)
-               Assert.Equal("EN", MF().ToolStripButton_Language.ToolTipText)
+               Assert.Equal("Plik", MF().toolStripMenuItem_FileMenu.Text)
                ' ... and its exit saves again without a slot left empty.
+               MF().ToolStripMenuItem_EN.PerformClick()
                MF().WindowState = FormWindowState.Normal
                INIFile.INI_File_Save()
                INIFile.INI_File_Load()
-               Assert.Equal("Min", INIFile.INI_File_Array(2).Value)
+               Assert.Equal({"EN", "Min"}, {INIFile.INI_File_Array(1).Value, INIFile.INI_File_Array(2).Value})
+               Assert.Equal("E1", Open.ComboBox_ModuleType.Text)
+               Open.Close()
            End Sub)
     End Sub
 
