@@ -191,4 +191,24 @@ Public Class MainWindow_Tests
                Open.Close()
            End Sub)
     End Sub
+
+    <Fact>
+    Public Sub Email_Hands_The_Mailto_Address_To_Xdg_Open()
+        UI(Sub()
+               ' A stand-in xdg-open first on PATH writes down what it is given.
+               Dim Bin = Work & "bin/", Got = Work & "xdg-open.txt", Old_Path = Environment.GetEnvironmentVariable("PATH")
+               Directory.CreateDirectory(Bin)
+               File.Delete(Got)
+               File.WriteAllText(Bin & "xdg-open", "#!/bin/sh" & vbLf & "printf '%s\n' ""$@"" > '" & Got & "'" & vbLf)
+               Process.Start("chmod", "+x " & Bin & "xdg-open").WaitForExit()
+               Environment.SetEnvironmentVariable("PATH", Bin & ":" & Old_Path)
+               Try
+                   Email_Create()
+                   Assert.True(Pump_Until(Function() File.Exists(Got) AndAlso File.ReadAllText(Got) <> "", 10))
+               Finally
+                   Environment.SetEnvironmentVariable("PATH", Old_Path)
+               End Try
+               Assert.Equal("mailto:contact@example-software.example?subject=<< PipeCountV7DEMO >>" & vbLf, File.ReadAllText(Got))
+           End Sub)
+    End Sub
 End Class
