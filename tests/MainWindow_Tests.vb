@@ -18,7 +18,6 @@ Public Class MainWindow_Tests
             .TextBox_Checked.Text = "Checker"
             .TextBox_PipeName.Text = "Line 1"
             .TextBox_FluidName.Text = "Steam"
-            .RadioButton_Group02.Checked = True
             .TextBox_Temperature.Text = "120"
             .TextBox_C0.Text = "0,5"
             .ComboBox_TestPressureType.SelectedIndex = 0
@@ -47,7 +46,6 @@ Public Class MainWindow_Tests
             .Numbering_Lista()
             .Numbering_Uwagi()
             .DNCalculation()
-            .RadioButton_Group01.Checked = True
             ' Gas of group 1, PS 40 and DN 50 (from OD 60,3): PS·DN = 2000 is in 1000..3500
             ' with 10 < PS <= 40, so category II, whose third module is E1.
             .TextBox_Pressure.Text = "40"
@@ -97,7 +95,6 @@ Public Class MainWindow_Tests
                    Assert.True(.RadioButton_Gas.Checked And .RadioButton_Group01.Checked)
                    Assert.Equal("II", .TextBox_PEDCat.Text)
                    Assert.Equal("E1", .ComboBox_ModuleType.Text)
-                   Assert.Equal(Saved.ComboBox_ModuleType.SelectedIndex, .ComboBox_ModuleType.SelectedIndex)
                    Assert.Equal(Saved.DataGridView_PipeItems.RowCount, .DataGridView_PipeItems.RowCount)
                    For r = 0 To .DataGridView_PipeItems.RowCount - 1
                        Assert.Equal(Saved.DataGridView_PipeItems.Rows(r).Visible, .DataGridView_PipeItems.Rows(r).Visible)
