@@ -104,7 +104,8 @@ Public Class Lista_Obliczen
 
             Caption_String = "No"
             .Columns.Add(Caption_String, Caption_String)
-            ' Count minus one gives the index of the column just added, which is 0 for "No".
+            ' Columns.Count counts every column. Minus one gives the index of the
+            ' column just added, which is 0 for "No".
             a = .Columns.Count - 1
             .Columns(a).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(a).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
