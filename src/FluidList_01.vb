@@ -124,7 +124,7 @@ Public Class FluidList_01
             xname = "LP"
             .Columns.Add(xname, xname)
             ' Index of the column just added.
-            Counter = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            Counter = .Columns.Count - 1
             .Columns(Counter).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(Counter).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(Counter).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, FontStyle.Bold)
@@ -132,14 +132,14 @@ Public Class FluidList_01
             .Columns(Counter).SortMode = DataGridViewColumnSortMode.NotSortable
             xname = "FluidName"
             .Columns.Add(xname, xname)
-            Counter = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            Counter = .Columns.Count - 1
             .Columns(Counter).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(Counter).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(Counter).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, FontStyle.Bold)
             .Columns(Counter).SortMode = DataGridViewColumnSortMode.NotSortable
             xname = "FluidDensity"
             .Columns.Add(xname, xname)
-            Counter = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            Counter = .Columns.Count - 1
             .Columns(Counter).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(Counter).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(Counter).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, FontStyle.Bold)
@@ -148,21 +148,21 @@ Public Class FluidList_01
             ' column order must match the field order of each record.
             xname = "FluidViscosity"
             .Columns.Add(xname, xname)
-            Counter = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            Counter = .Columns.Count - 1
             .Columns(Counter).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(Counter).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(Counter).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, FontStyle.Bold)
             .Columns(Counter).SortMode = DataGridViewColumnSortMode.NotSortable
             xname = "FluidType"
             .Columns.Add(xname, xname)
-            Counter = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            Counter = .Columns.Count - 1
             .Columns(Counter).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(Counter).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(Counter).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, FontStyle.Bold)
             .Columns(Counter).SortMode = DataGridViewColumnSortMode.NotSortable
             xname = "FluidGroup"
             .Columns.Add(xname, xname)
-            Counter = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            Counter = .Columns.Count - 1
             .Columns(Counter).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(Counter).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(Counter).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, FontStyle.Bold)

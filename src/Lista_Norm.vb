@@ -61,6 +61,10 @@ Public Class Lista_Norm
 
         '----------------------------------------------------------------------------------------------------------
         With DataGridView_List
+            ' Mono clears a grid's selection when its handle is created, so the handle is made
+            ' before the rows are added and selected.
+            .Handle.ToString()
+            .BindingContext = New BindingContext
             ' Clearing first lets Start run again on the same instance without doubling the
             ' columns. The column indexes computed in the Tablica_ routines rely on the grid
             ' starting empty.
@@ -149,7 +153,7 @@ Public Class Lista_Norm
             ColumnName = "No"
             .Columns.Add(ColumnName, ColumnName)
             ' Counts all columns, so this is the index of the column just added.
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -158,7 +162,7 @@ Public Class Lista_Norm
             '---------------------------------          
             ColumnName = "NormName"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -167,7 +171,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "NormFile"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -176,7 +180,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "NormDescription"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -186,7 +190,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "NormElementType"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -195,7 +199,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "NormMaterial"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -204,7 +208,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "NormDim"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -213,7 +217,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "PDFFile"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -244,7 +248,7 @@ Public Class Lista_Norm
             '---------------------------------          
             ColumnName = "No"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -253,7 +257,7 @@ Public Class Lista_Norm
             '---------------------------------          
             ColumnName = "MaterialName"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -262,7 +266,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "MaterialNo"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -271,7 +275,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "MaterialGroup"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -280,7 +284,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "MaterialStandard"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -309,7 +313,7 @@ Public Class Lista_Norm
             '---------------------------------          
             ColumnName = "Z"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -318,7 +322,7 @@ Public Class Lista_Norm
             '---------------------------------          
             ColumnName = "ZFactorDescription"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -345,7 +349,7 @@ Public Class Lista_Norm
             '---------------------------------          
             ColumnName = "No"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -354,7 +358,7 @@ Public Class Lista_Norm
             '---------------------------------          
             ColumnName = "ItemType"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -364,7 +368,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "NoHeating"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -373,7 +377,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "WithInsulation"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -382,7 +386,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "ConvectionHeating"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -391,7 +395,7 @@ Public Class Lista_Norm
             '---------------------------------
             ColumnName = "RadiationHeating"
             .Columns.Add(ColumnName, ColumnName)
-            ColumnIndex = .Columns.GetColumnCount(DataGridViewElementStates.None) - 1
+            ColumnIndex = .Columns.Count - 1
             .Columns(ColumnIndex).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(ColumnIndex).DefaultCellStyle.Font = New Font(.DefaultCellStyle.Font, Drawing.FontStyle.Bold)
@@ -760,7 +764,7 @@ Public Class Lista_Norm
         Button_PDF.Enabled = False
 
 
-        If DataGridView_List.Rows.Count > 0 Then
+        If DataGridView_List.SelectedRows.Count > 0 Then
 
             If Form_Type = "NormList" Then
                 rowIndex = DataGridView_List.Rows.GetFirstRow(DataGridViewElementStates.Selected)
