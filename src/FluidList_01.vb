@@ -247,7 +247,9 @@ Public Class FluidList_01
         With DataGridView_Lista
             If .RowCount > 0 Then
                 ' Selects the first visible row and scrolls to it, because Button_OK_Click reads
-                ' the first selected row.
+                ' the first selected row. Mono keeps a hidden row selected, so the old choice is
+                ' cleared first.
+                .ClearSelection()
                 .Rows(DataGridView_Lista.Rows.GetFirstRow(DataGridViewElementStates.Visible)).Selected = True
                 .FirstDisplayedScrollingRowIndex = .Rows.GetFirstRow(DataGridViewElementStates.Selected)
                 Call ListaNumbering()

@@ -126,7 +126,9 @@ Public Class Remark
         Master_Form.Active_Form.DataGridView_Remarks.Item("Remark", NewRow).Value = TextBox_Remark.Text
 
         ' Selecting the row before sorting lets the scroll step below find it again at its new
-        ' position, since the selection moves with the row.
+        ' position, since the selection moves with the row. Mono keeps the previously selected row
+        ' selected as well, so that selection is cleared first.
+        Master_Form.Active_Form.DataGridView_Remarks.ClearSelection()
         Master_Form.Active_Form.DataGridView_Remarks.Rows(NewRow).Selected = True
         Master_Form.Active_Form.DataGridView_Remarks.Sort(Master_Form.Active_Form.DataGridView_Remarks.Columns.Item("Remark"), System.ComponentModel.ListSortDirection.Ascending)
         Master_Form.Active_Form.DataGridView_Remarks.FirstDisplayedScrollingRowIndex = Master_Form.Active_Form.DataGridView_Remarks.Rows.GetFirstRow(DataGridViewElementStates.Selected)
