@@ -806,9 +806,9 @@ Public Class Lista_Norm
         ' that file.
         NazwaPlikuN = DataGridView_List.Item("NormName", rowIndex).Value + ".PDF"
 
-        ' Process.Start with a document path opens it in whatever program the system associates
-        ' with PDF files.
-        Process.Start(PDF_Folder + NazwaPlikuN)
+        ' Mono's shell execution opens no document, so the full path (with slashes) is handed,
+        ' quoted, to xdg-open, which opens it with the program associated with PDF files.
+        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(PDF_Folder + NazwaPlikuN) & Chr(34))
 
     End Sub
 

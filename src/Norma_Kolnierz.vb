@@ -1032,9 +1032,9 @@ ErrorCheck:
 
         Dim PDF_File As String = ComboBox_Standard.Text + ".PDF"
 
-        ' Opens the file with the program associated with PDF files; the path is built the same
-        ' way as in PDF_Button.
-        Process.Start(Norm_PDF_File + PDF_File)
+        ' Mono's shell execution opens no document, so the full path (with slashes) is handed,
+        ' quoted, to xdg-open, which opens it with the program associated with PDF files.
+        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(Norm_PDF_File + PDF_File) & Chr(34))
 
     End Sub
 

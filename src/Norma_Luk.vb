@@ -774,8 +774,9 @@ Skip:
 
         PDF_Item_File = ComboBox_Standard.Text + ".PDF"
 
-        ' Opens the file with the program registered for PDF files in the shell.
-        System.Diagnostics.Process.Start(PDF_Dir_Norm + PDF_Item_File)
+        ' Mono's shell execution opens no document, so the full path (with slashes) is handed,
+        ' quoted, to xdg-open, which opens it with the program associated with PDF files.
+        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(PDF_Dir_Norm + PDF_Item_File) & Chr(34))
     End Sub
 
     Private Sub OKButton_Click(sender As Object, e As EventArgs) Handles Button_OK.Click

@@ -313,9 +313,9 @@ Partial Public Class Norma_Material
 
         y = ComboBox_Standard.Text + ".PDF" 'FileName
 
-        ' Opens the file with its associated viewer. Process.Start throws if the file or a viewer
-        ' is missing.
-        Process.Start(x + y)
+        ' Mono's shell execution opens no document, so the full path (with slashes) is handed,
+        ' quoted, to xdg-open, which opens it with the program associated with PDF files.
+        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(x + y) & Chr(34))
 
     End Sub
 

@@ -927,8 +927,9 @@ HandleError:
         Dim MyPath As String = Master_Folder + PDF_Dir
         Dim MyFile As String = ComboBox_Standard.Text + ".PDF"
 
-        ' Opens the file with whatever program the system associates with it.
-        System.Diagnostics.Process.Start(MyPath + MyFile)
+        ' Mono's shell execution opens no document, so the full path (with slashes) is handed,
+        ' quoted, to xdg-open, which opens it with the program associated with PDF files.
+        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(MyPath + MyFile) & Chr(34))
     End Sub
 
     'Wczytywanie rozmiaru redukcji

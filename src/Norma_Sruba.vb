@@ -408,8 +408,9 @@ With_Err:
     Private Sub Button_PDF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_PDF.Click
         Dim filePath As String = Master_Folder + PDF_Dir
         Dim filename As String = ComboBox_Standard.Text + ".PDF"
-        ' Opens the file with whatever program the shell associates with it.
-        System.Diagnostics.Process.Start(filePath & filename)
+        ' Mono's shell execution opens no document, so the full path (with slashes) is handed,
+        ' quoted, to xdg-open, which opens it with the program associated with PDF files.
+        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(filePath & filename) & Chr(34))
     End Sub
 
     '-------------------------------------------------------------------------- PRZYCISK OK

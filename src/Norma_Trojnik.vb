@@ -803,11 +803,11 @@ ErrorHandler:
     '======================================================================================================
     Private Sub Button_PDF_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_PDF.Click
         Dim Path_PDF As String = Master_Folder + PDF_Dir
-        ' Same path rule as PDF_Button. Process.Start opens the file with the application
-        ' associated with it.
+        ' Same path rule as PDF_Button.
         Dim PDF_File As String = ComboBox_Standard.Text + ".PDF"
-        '
-        Process.Start(Path_PDF + PDF_File)
+        ' Mono's shell execution opens no document, so the full path (with slashes) is handed,
+        ' quoted, to xdg-open, which opens it with the program associated with PDF files.
+        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(Path_PDF + PDF_File) & Chr(34))
 
     End Sub
     '======================================================================================================
