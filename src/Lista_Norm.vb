@@ -638,6 +638,8 @@ Public Class Lista_Norm
                 If Form_Sender = Obliczenia_DnoElipsoidalne_01.MeToForm_Sender Then StrRowIndex = Obliczenia_DnoElipsoidalne_01.ComboBox_Z.SelectedIndex
 
                 .FirstDisplayedScrollingRowIndex = StrRowIndex
+                ' Under Mono the first row added is selected already and stays so beside this one.
+                .ClearSelection()
                 .Rows(StrRowIndex).Selected = True
             End If
 

@@ -74,10 +74,11 @@ Public Class Lookup_Tests
                Elbow.Form_Event = "Add" : Elbow.Start()
                Reducer.Form_Event = "Add" : Reducer.Start()
                For Each Caller In {(Pipe.MeToForm_Sender, Pipe.ComboBox_Z), (Elbow.MeToForm_Sender, Elbow.ComboBox_Z), (Reducer.MeToForm_Sender, Reducer.ComboBox_Z)}
+                   Caller.Item2.SelectedIndex = 1
                    With F().Lista_Norm
                        .Form_Sender = Caller.Item1 : .Form_Type = "ZFactorHelp" : .Start() : .Show()
-                       ' The caller's current factor (index 0, "1") is preselected; the user picks "0,7".
-                       Assert.Equal(0, .DataGridView_List.Rows.GetFirstRow(DataGridViewElementStates.Selected))
+                       ' The caller's current factor ("0,85") is preselected; the user picks "0,7".
+                       Assert.Equal(1, .DataGridView_List.Rows.GetFirstRow(DataGridViewElementStates.Selected))
                        .DataGridView_List.CurrentCell = .DataGridView_List.Item("Z", 2)
                        .Button_OK.PerformClick()
                    End With
