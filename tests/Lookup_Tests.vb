@@ -381,6 +381,8 @@ Public Class Lookup_Tests
                        .Form_Type = "NormList" : .Start() : .Show()
                        Assert.True(.Button_PDF.Enabled)
                        .Button_PDF.PerformClick()
+                       ' A double-click on the row does the same.
+                       GetType(Lista_Norm).GetMethod("DataGridView_List_DoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F().Lista_Norm, {Nothing, EventArgs.Empty})
                        .Close()
                    End With
                    With F().Norma_Rura
@@ -389,13 +391,13 @@ Public Class Lookup_Tests
                        .Button_PDF.PerformClick()
                        .Close()
                    End With
-                   Assert.True(Pump_Until(Function() File.Exists(Got) AndAlso File.ReadAllLines(Got).Length = 2, 10))
+                   Assert.True(Pump_Until(Function() File.Exists(Got) AndAlso File.ReadAllLines(Got).Length = 3, 10))
                Finally
                    Environment.SetEnvironmentVariable("PATH", Old_Path)
                    File.Delete(Pdf)
                End Try
                Dim Full = Path.GetFullPath(Master_Folder & "PDF/EN 10216-2.PDF")
-               Assert.Equal({Full, Full}, File.ReadAllLines(Got))
+               Assert.Equal({Full, Full, Full}, File.ReadAllLines(Got))
            End Sub)
     End Sub
 End Class
