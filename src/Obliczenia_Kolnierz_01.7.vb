@@ -37,12 +37,9 @@ Partial Public Class Obliczenia_Kolnierz_01
             SigmaR_TS /= 10 ^ 6
 
             ' K must differ from 1, or the (K ^ 2 - 1) divisor is zero.
-            SigmaTeta = BetaY * MFlangeA / (Flange_C1 / 1000) ^ 2 - SigmaR * (K ^ 2 + 1) / (K ^ 2 - 1)
-            SigmaTeta /= 10 ^ 6
-            SigmaTeta_Test = BetaY * MFlange_Test / (Flange_C1 / 1000) ^ 2 - SigmaR_Test * (K ^ 2 + 1) / (K ^ 2 - 1)
-            SigmaTeta_Test /= 10 ^ 6
-            SigmaTeta_TS = BetaY * MFlange_TS / (Flange_C1 / 1000) ^ 2 - SigmaR_TS * (K ^ 2 + 1) / (K ^ 2 - 1)
-            SigmaTeta_TS /= 10 ^ 6
+            SigmaTeta = BetaY * MFlangeA / (Flange_C1 / 1000) ^ 2 / 10 ^ 6 - SigmaR * (K ^ 2 + 1) / (K ^ 2 - 1)
+            SigmaTeta_Test = BetaY * MFlange_Test / (Flange_C1 / 1000) ^ 2 / 10 ^ 6 - SigmaR_Test * (K ^ 2 + 1) / (K ^ 2 - 1)
+            SigmaTeta_TS = BetaY * MFlange_TS / (Flange_C1 / 1000) ^ 2 / 10 ^ 6 - SigmaR_TS * (K ^ 2 + 1) / (K ^ 2 - 1)
         End If
 
         If Flange_C2 > 0 Then
@@ -53,12 +50,9 @@ Partial Public Class Obliczenia_Kolnierz_01
             SigmaR_TS = (1.333 * (Flange_C2 / 1000) * BetaF + lo / 1000) * MFlange_TS / (Lambda * (Flange_C2 / 1000) ^ 2 * lo / 1000)
             SigmaR_TS /= 10 ^ 6
 
-            SigmaTeta = BetaY * MFlangeA / (Flange_C2 / 1000) ^ 2 - SigmaR * (K ^ 2 + 1) / (K ^ 2 - 1)
-            SigmaTeta /= 10 ^ 6
-            SigmaTeta_Test = BetaY * MFlange_Test / (Flange_C2 / 1000) ^ 2 - SigmaR_Test * (K ^ 2 + 1) / (K ^ 2 - 1)
-            SigmaTeta_Test /= 10 ^ 6
-            SigmaTeta_TS = BetaY * MFlange_TS / (Flange_C2 / 1000) ^ 2 - SigmaR_TS * (K ^ 2 + 1) / (K ^ 2 - 1)
-            SigmaTeta_TS /= 10 ^ 6
+            SigmaTeta = BetaY * MFlangeA / (Flange_C2 / 1000) ^ 2 / 10 ^ 6 - SigmaR * (K ^ 2 + 1) / (K ^ 2 - 1)
+            SigmaTeta_Test = BetaY * MFlange_Test / (Flange_C2 / 1000) ^ 2 / 10 ^ 6 - SigmaR_Test * (K ^ 2 + 1) / (K ^ 2 - 1)
+            SigmaTeta_TS = BetaY * MFlange_TS / (Flange_C2 / 1000) ^ 2 / 10 ^ 6 - SigmaR_TS * (K ^ 2 + 1) / (K ^ 2 - 1)
         End If
 
         ' kk is 1 up to an Aw of 1000, 1.333 from 2000, and linear in between, so it stays
