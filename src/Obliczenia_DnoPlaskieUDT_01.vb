@@ -254,8 +254,8 @@ Public Class Obliczenia_DnoPlaskieUDT_01
         If TextBox_D1.Text <= 0 Then Exit Sub
         If TextBox_En1.Text <= 0 Then Exit Sub
         If TextBox_En2.Text <= 0 Then Exit Sub
-        If TextBox_Dmax.Text <= 0 Then Exit Sub
-        ' Allowances may be zero; every other quantity must be strictly positive.
+        If TextBox_Dmax.Text < 0 Then Exit Sub
+        ' Dmax (no opening) and the allowances may be zero; the rest must be strictly positive.
         If TextBox_C0.Text < 0 Then Exit Sub
         If TextBox_C1.Text < 0 Then Exit Sub
         If TextBox_C2.Text < 0 Then Exit Sub
