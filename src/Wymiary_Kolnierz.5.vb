@@ -185,6 +185,9 @@ Partial Public Class Wymiary_Kolnierz
             ' the material already entered.
             .Standard_Set = TextBox_MaterialStandard.Text
             .Name_Set = TextBox_MaterialName.Text
+            ' The thickness C1, C4 or H3 of the flange type picks the band, as the material button
+            ' sets it; Material_Update of the joints reaches the picker only through here.
+            .en = Choose(Norma_Kolnierz.Get_Flange_Type_Index(ComboBox_FlangeType.Text) + 1, TextBox_C1.Text, TextBox_C4.Text, TextBox_H3.Text)
 
             Norma_Material_Language()
             ' The picker gets this dialog's own id, so its result comes back here rather than to

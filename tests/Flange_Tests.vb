@@ -32,7 +32,6 @@ Public Class Flange_Tests
         F().Norma_Kolnierz.ComboBox_DN.SelectedIndex = 1
         F().Norma_Kolnierz.ComboBox_FaceType.SelectedIndex = 1
         F().Norma_Kolnierz.Show() : F().Norma_Kolnierz.Button_OK.PerformClick()
-        F().Norma_Material.en = WK.TextBox_C1.Text & WK.TextBox_C4.Text
         WK.Add_Material() : Material_OK()
         WK.Button_OK.PerformClick()
     End Sub
@@ -172,7 +171,7 @@ Public Class Flange_Tests
                Dim U = F().Obliczenia_DnoPlaskieUDT_01
                U.Form_Event = "Add" : Obliczenia_DnoPlaskieUDT_01_Language() : U.Start() : U.Show()
                U.TextBox_Item.Text = "Cover" : U.TextBox_D1.Text = "200" : U.TextBox_En1.Text = "10" : U.TextBox_En2.Text = "20"
-               F().Norma_Material.en = 20 : U.Add_Material() : Material_OK()
+               U.Add_Material() : Material_OK()
                ' P235GH at 20 mm: Rp20 225, RpTS 223. Di = 200 - 2*10 = 180; design 0,35*180*sqrt(0,1/(223/1,5)) = 1,63,
                ' test 0,35*180*sqrt(0,143/(225/1,5)) = 1,95 mm; utilisation 1,95*100/20 = 9,7 %. Dmax stays 0 (no opening).
                Assert.Equal("1,63", U.TextBox_EordDesign.Text)
@@ -198,7 +197,7 @@ Public Class Flange_Tests
                With F().Norma_Uszczelka
                    .Form_Sender = U.MeToForm_Sender : .Start() : .Load_Gasket_NormName() : .Show() : .Button_OK.PerformClick()
                End With
-               F().Norma_Material.en = 20 : U.Add_Material() : Material_OK()
+               U.Add_Material() : Material_OK()
                ' DN25 gasket Uz 71, Uw 34: Du = 71 - (71 - 34)/2 = 52,5; f = 223/1,5, and both cases use f/1,5:
                ' design 0,45*52,5*sqrt(0,1/(f/1,5)) = 0,75, test with 0,143 MPa 0,90 mm; utilisation 0,90*100/20 = 4,5 %.
                Assert.Equal("71 34", U.TextBox_Uz.Text & " " & U.TextBox_Uw.Text)
@@ -215,7 +214,7 @@ Public Class Flange_Tests
     End Sub
 
     <Fact>
-    Public Sub Joint_Checks_A_Missing_Part_Stops_The_Calculation_And_A_Failed_Condition_Marks_The_Row()
+    Public Sub Joint_Checks_Missing_Part_Material_Thickness_On_Recalculation_And_Failed_Condition()
         UI(Sub()
                Dim L = New_List()
                Built_Joint_01().Button_OK.PerformClick()
@@ -229,6 +228,13 @@ Public Class Flange_Tests
                Assert.Equal("Correct or complete data", K.TextBox_DesignCondition.Text)
                Assert.False(K.Button_OK.Enabled)
                K.Button_NO.PerformClick()
+               ' A temperature pass re-reads the materials: the 18 mm flange keeps its 16<T<=40 band (Rp20 225,
+               ' not the 235 of T<=16), and its RpTS is the 198 of 100 C.
+               L.TextBox_Temperature.Text = "100"
+               F().Updating_01.Form_Event = "TemperatureUpdate" : Updating_01_Language() : F().Updating_01.Show()
+               Assert.True(Pump_Until(Function() Not F().Updating_01.Visible))
+               Dim Flange = L.DataGridView_PipeItems.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("Z").Value) = "0")
+               Assert.Equal("225 198", Flange.Cells("RPPokojowa").Value & " " & Flange.Cells("RPObliczeniowa").Value)
                ' At 100 bar the hub stress and the bolt area fail; the recalculation pass marks the saved row.
                L.TextBox_Pressure.Text = "100"
                F().Updating_01.Form_Event = "PressureUpdate" : Updating_01_Language() : F().Updating_01.Show()
