@@ -117,11 +117,14 @@ Public Class Master_Form
 
         'Next Tab
         If e.Control And Not e.Alt And Not e.Shift And e.KeyCode = Keys.Right Then
+            ' The list shown may not be the last one opened, so it is taken as the menu handlers take it.
+            Active_Form = ActiveMdiChild
             Active_Form.Button_Next.PerformClick()
         End If
 
         'Previous Tab
         If e.Control And Not e.Alt And Not e.Shift And e.KeyCode = Keys.Left Then
+            Active_Form = ActiveMdiChild
             Active_Form.Button_Back.PerformClick()
         End If
 
@@ -559,9 +562,12 @@ ErrorHandler:
 
 ErrorHandler:
         'Error Message
-        ErrorMsg = "Calculation file reading error"
-        If Not Language_STD.LanguageMain_Get_Word("MasterForm_OpenFile", "MsgBox") = "" Then
-            ErrorMsg = Language_STD.LanguageMain_Get_Word("MasterForm_OpenFile", "MsgBox")
+        ' The ID and version checks come here with their own message set and no error raised.
+        If Err.Number <> 0 Then
+            ErrorMsg = "Calculation file reading error"
+            If Not Language_STD.LanguageMain_Get_Word("MasterForm_OpenFile", "MsgBox") = "" Then
+                ErrorMsg = Language_STD.LanguageMain_Get_Word("MasterForm_OpenFile", "MsgBox")
+            End If
         End If
 
         'Msg
@@ -903,8 +909,8 @@ ErrorHandler:
 
         'Print Preview
         With Me.PrintPreviewDialog
-            'Buttons
-            DirectCast(.Controls(1), ToolStrip).Items(0).Visible = False
+            'Buttons (under Mono the toolbar is a ToolBar, Controls(0), and Controls(1) is the preview)
+            If TypeOf .Controls(0) Is ToolBar Then DirectCast(.Controls(0), ToolBar).Buttons(0).Visible = False Else DirectCast(.Controls(1), ToolStrip).Items(0).Visible = False
 
             'Icon
             .PrintPreviewControl.FindForm.Icon = My.Resources.Page_Preview_Icon
