@@ -135,7 +135,7 @@ Public Class Flange_Tests
                    .Form_Sender = K.MeToForm_Sender : .Edit(2) : .Show() : .TextBox_gu.Text = "3" : .Button_OK.PerformClick()
                End With
                K.Button_OK.PerformClick()
-               Assert.Equal("4 0 3 2", Column(L.DataGridView_PipeItems, "Dim_04"))
+               Assert.Equal("4 0 3 2", Column(L.DataGridView_PipeItems, "Dim_04"))   ' bolt count, -, gu, pitch
            End Sub)
     End Sub
 
@@ -198,7 +198,7 @@ Public Class Flange_Tests
                    .Form_Sender = U.MeToForm_Sender : .Start() : .Load_Gasket_NormName() : .Show() : .Button_OK.PerformClick()
                End With
                U.Add_Material() : Material_OK()
-               ' DN25 gasket Uz 71, Uw 34: Du = 71 - (71 - 34)/2 = 52,5; f = 223/1,5, and both cases use f/1,5:
+               ' DN25 gasket Uz 71, Uw 34: Du = 71 - (71 - 34)/2 = 52,5; f = 223/1,5 in both cases, divided by 1,5:
                ' design 0,45*52,5*sqrt(0,1/(f/1,5)) = 0,75, test with 0,143 MPa 0,90 mm; utilisation 0,90*100/20 = 4,5 %.
                Assert.Equal("71 34", U.TextBox_Uz.Text & " " & U.TextBox_Uw.Text)
                Assert.Equal("0,75", U.TextBox_EordDesign.Text)
