@@ -17,7 +17,7 @@ Public Class Lookup_Tests
         Return MF().Active_Form
     End Function
 
-    ''' <summary>The visible NormName (or other) cells of a Lista_Norm grid.</summary>
+    ''' <summary>The cells of one column in the visible rows of a grid.</summary>
     Private Shared Function Visible(Grid As DataGridView, Column As String) As String()
         Return (From r As DataGridViewRow In Grid.Rows Where r.Visible Select CStr(r.Cells(Column).Value)).ToArray()
     End Function
