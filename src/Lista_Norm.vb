@@ -61,6 +61,10 @@ Public Class Lista_Norm
 
         '----------------------------------------------------------------------------------------------------------
         With DataGridView_List
+            ' Mono clears a grid's selection when its handle is created, so the handle is made
+            ' before the rows are added and selected.
+            .Handle.ToString()
+            .BindingContext = New BindingContext
             ' Clearing first lets Start run again on the same instance without doubling the
             ' columns. The column indexes computed in the Tablica_ routines rely on the grid
             ' starting empty.
@@ -634,6 +638,8 @@ Public Class Lista_Norm
                 If Form_Sender = Obliczenia_DnoElipsoidalne_01.MeToForm_Sender Then StrRowIndex = Obliczenia_DnoElipsoidalne_01.ComboBox_Z.SelectedIndex
 
                 .FirstDisplayedScrollingRowIndex = StrRowIndex
+                ' Under Mono the first row added is selected already and stays so beside this one.
+                .ClearSelection()
                 .Rows(StrRowIndex).Selected = True
             End If
 
@@ -760,7 +766,7 @@ Public Class Lista_Norm
         Button_PDF.Enabled = False
 
 
-        If DataGridView_List.Rows.Count > 0 Then
+        If DataGridView_List.SelectedRows.Count > 0 Then
 
             If Form_Type = "NormList" Then
                 rowIndex = DataGridView_List.Rows.GetFirstRow(DataGridViewElementStates.Selected)
@@ -802,9 +808,9 @@ Public Class Lista_Norm
         ' that file.
         NazwaPlikuN = DataGridView_List.Item("NormName", rowIndex).Value + ".PDF"
 
-        ' Process.Start with a document path opens it in whatever program the system associates
-        ' with PDF files.
-        Process.Start(PDF_Folder + NazwaPlikuN)
+        ' Mono's shell execution opens no document, so the full path (with slashes) is handed,
+        ' quoted, to xdg-open, which opens it with the program associated with PDF files.
+        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(PDF_Folder + NazwaPlikuN) & Chr(34))
 
     End Sub
 
