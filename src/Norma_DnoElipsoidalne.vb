@@ -129,9 +129,10 @@ Public Class Norma_DnoElipsoidalne
     End Sub
 
     Private Sub Button_PDF_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_PDF.Click
-        ' Same path rule as PDF_Button. Process.Start opens the file with the application
-        ' associated with it.
-        Process.Start(Master_Folder + Module_STD.PDF_Dir + ComboBox_Standard.Text + ".PDF")
+        ' Same path rule as PDF_Button. Mono's shell execution opens no document, so the full path
+        ' (with slashes) is handed, quoted, to xdg-open, which opens it with the program
+        ' associated with PDF files.
+        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(Master_Folder + Module_STD.PDF_Dir + ComboBox_Standard.Text + ".PDF") & Chr(34))
     End Sub
 
 #End Region

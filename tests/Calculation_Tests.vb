@@ -247,6 +247,30 @@ Public Class Calculation_Tests
     End Sub
 
     <Fact>
+    Public Sub Dished_End_PDF_Button_Hands_The_Standards_PDF_To_Xdg_Open()
+        UI(Sub()
+               Behind_Licence()
+               ' A stand-in xdg-open first on PATH writes down what it is given.
+               Dim Bin = Path.Combine(Path.GetTempPath(), "Calculation_Tests") & "/", Got = Bin & "xdg-open.txt"
+               Dim Old_Path = Environment.GetEnvironmentVariable("PATH"), Pdf = Master_Folder & PDF_Dir & "DIN 28011.PDF"
+               Directory.CreateDirectory(Bin) : File.Delete(Got) : File.WriteAllText(Pdf, "%PDF-1.4")
+               File.WriteAllText(Bin & "xdg-open", "#!/bin/sh" & vbLf & "printf '%s\n' ""$@"" > '" & Got & "'" & vbLf)
+               Process.Start("chmod", "+x " & Bin & "xdg-open").WaitForExit()
+               Environment.SetEnvironmentVariable("PATH", Bin & ":" & Old_Path)
+               Try
+                   With F().Norma_DnoElipsoidalne
+                       .Start() : .Load_NormName() : .Show()
+                       .Button_PDF.PerformClick() : .Close()
+                   End With
+                   Assert.True(Pump_Until(Function() File.Exists(Got) AndAlso File.ReadAllText(Got) <> "", 10))
+               Finally
+                   Environment.SetEnvironmentVariable("PATH", Old_Path) : File.Delete(Pdf)
+               End Try
+               Assert.Equal(Path.GetFullPath(Master_Folder & "PDF/DIN 28011.PDF"), File.ReadAllText(Got).Trim())
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Empty_Or_Non_Numeric_Field_Keeps_OK_Disabled()
         UI(Sub()
                Dim R = Add_Pipe(New_List("100"))
