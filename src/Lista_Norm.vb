@@ -808,9 +808,7 @@ Public Class Lista_Norm
         ' that file.
         NazwaPlikuN = DataGridView_List.Item("NormName", rowIndex).Value + ".PDF"
 
-        ' Mono's shell execution opens no document, so the full path (with slashes) is handed,
-        ' quoted, to xdg-open, which opens it with the program associated with PDF files.
-        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(PDF_Folder + NazwaPlikuN) & Chr(34))
+        Call Open_Document(PDF_Folder + NazwaPlikuN)
 
     End Sub
 

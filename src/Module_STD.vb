@@ -1135,6 +1135,13 @@ Msg_Err: MsgBox("Error during inport to XLS File", vbCritical)
     ''' Opens the default mail handler with a mailto link to E_Mail_Adress and the assembly name as
     ''' the subject.
     ''' </summary>
+    ''' <summary>
+    ''' Opens a document (a standard's PDF) with the program associated with it. Mono's shell
+    ''' execution opens no document, so its full path (with slashes) is handed, quoted, to xdg-open.
+    ''' </summary>
+    Public Sub Open_Document(ByVal Document As String)
+        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(Document) & Chr(34))
+    End Sub
     Public Sub Email_Create()
         Dim BrowserProces As System.Diagnostics.Process
         Dim Mail As New System.Text.StringBuilder

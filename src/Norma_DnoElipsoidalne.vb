@@ -129,10 +129,8 @@ Public Class Norma_DnoElipsoidalne
     End Sub
 
     Private Sub Button_PDF_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_PDF.Click
-        ' Same path rule as PDF_Button. Mono's shell execution opens no document, so the full path
-        ' (with slashes) is handed, quoted, to xdg-open, which opens it with the program
-        ' associated with PDF files.
-        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(Master_Folder + Module_STD.PDF_Dir + ComboBox_Standard.Text + ".PDF") & Chr(34))
+        ' Same path rule as PDF_Button.
+        Call Open_Document(Master_Folder + Module_STD.PDF_Dir + ComboBox_Standard.Text + ".PDF")
     End Sub
 
 #End Region

@@ -1032,9 +1032,7 @@ ErrorCheck:
 
         Dim PDF_File As String = ComboBox_Standard.Text + ".PDF"
 
-        ' Mono's shell execution opens no document, so the full path (with slashes) is handed,
-        ' quoted, to xdg-open, which opens it with the program associated with PDF files.
-        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(Norm_PDF_File + PDF_File) & Chr(34))
+        Call Open_Document(Norm_PDF_File + PDF_File)
 
     End Sub
 

@@ -774,9 +774,7 @@ Skip:
 
         PDF_Item_File = ComboBox_Standard.Text + ".PDF"
 
-        ' Mono's shell execution opens no document, so the full path (with slashes) is handed,
-        ' quoted, to xdg-open, which opens it with the program associated with PDF files.
-        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(PDF_Dir_Norm + PDF_Item_File) & Chr(34))
+        Call Open_Document(PDF_Dir_Norm + PDF_Item_File)
     End Sub
 
     Private Sub OKButton_Click(sender As Object, e As EventArgs) Handles Button_OK.Click

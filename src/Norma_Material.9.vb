@@ -313,9 +313,7 @@ Partial Public Class Norma_Material
 
         y = ComboBox_Standard.Text + ".PDF" 'FileName
 
-        ' Mono's shell execution opens no document, so the full path (with slashes) is handed,
-        ' quoted, to xdg-open, which opens it with the program associated with PDF files.
-        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(x + y) & Chr(34))
+        Call Open_Document(x + y)
 
     End Sub
 

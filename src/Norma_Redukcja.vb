@@ -927,9 +927,7 @@ HandleError:
         Dim MyPath As String = Master_Folder + PDF_Dir
         Dim MyFile As String = ComboBox_Standard.Text + ".PDF"
 
-        ' Mono's shell execution opens no document, so the full path (with slashes) is handed,
-        ' quoted, to xdg-open, which opens it with the program associated with PDF files.
-        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(MyPath + MyFile) & Chr(34))
+        Call Open_Document(MyPath + MyFile)
     End Sub
 
     'Wczytywanie rozmiaru redukcji

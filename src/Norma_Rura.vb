@@ -660,9 +660,7 @@ Unit_error_02:
         ExcelFilesDir = Master_Folder + PDF_Dir                                                     '=== Excel files directory.
 
         FileName = ComboBox_Standard.Text + ".PDF"
-        ' Mono's shell execution opens no document, so the full path (with slashes) is handed,
-        ' quoted, to xdg-open, which opens it with the program associated with PDF files.
-        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(ExcelFilesDir + FileName) & Chr(34))
+        Call Open_Document(ExcelFilesDir + FileName)
 
 
     End Sub

@@ -408,9 +408,7 @@ With_Err:
     Private Sub Button_PDF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_PDF.Click
         Dim filePath As String = Master_Folder + PDF_Dir
         Dim filename As String = ComboBox_Standard.Text + ".PDF"
-        ' Mono's shell execution opens no document, so the full path (with slashes) is handed,
-        ' quoted, to xdg-open, which opens it with the program associated with PDF files.
-        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(filePath & filename) & Chr(34))
+        Call Open_Document(filePath & filename)
     End Sub
 
     '-------------------------------------------------------------------------- PRZYCISK OK

@@ -805,9 +805,7 @@ ErrorHandler:
         Dim Path_PDF As String = Master_Folder + PDF_Dir
         ' Same path rule as PDF_Button.
         Dim PDF_File As String = ComboBox_Standard.Text + ".PDF"
-        ' Mono's shell execution opens no document, so the full path (with slashes) is handed,
-        ' quoted, to xdg-open, which opens it with the program associated with PDF files.
-        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(Path_PDF + PDF_File) & Chr(34))
+        Call Open_Document(Path_PDF + PDF_File)
 
     End Sub
     '======================================================================================================

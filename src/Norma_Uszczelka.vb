@@ -547,9 +547,7 @@ L0:
         Dim PDF_Path As String = Master_Folder + PDF_Dir
         Dim PDF_File As String = ComboBox_Standard.Text + ".PDF"
 
-        ' Mono's shell execution opens no document, so the full path (with slashes) is handed,
-        ' quoted, to xdg-open, which opens it with the program associated with PDF files.
-        Process.Start("xdg-open", Chr(34) & IO.Path.GetFullPath(PDF_Path + PDF_File) & Chr(34))
+        Call Open_Document(PDF_Path + PDF_File)
     End Sub
 
     '= OK AND NO BUTTON ROUTINE =================================================================================

@@ -216,7 +216,7 @@ Public Class Updating_01
     ''' <summary>
     ''' Temperature pass. For most types the material data is refreshed between Edit and the OK
     ''' check, so the OK state is read after that refresh. Flanges use Material_Update in its place.
-    ''' Pipe, elbow, reducer, tee and dished end rows are written even when OK is off, so a failed
+    ''' Rows other than flanges are written even when OK is off, so a failed
     ''' row keeps the new material values for the test pressure pass that follows.
     ''' </summary>
     Public Sub Update_Step_02(ByVal Row As Integer)
@@ -306,7 +306,7 @@ Public Class Updating_01
                         .Edit(Row)
                         .Add_Material()
                         Norma_Material.Add()
-                        If .Button_OK.Enabled = False Then Me.ErrorItem = True Else .Add(Row)
+                        .Add(Row) : If .Button_OK.Enabled = False Then Me.ErrorItem = True
                     End With
                 End If
 
@@ -315,7 +315,7 @@ Public Class Updating_01
                         .Edit(Row)
                         .Add_Material()
                         Norma_Material.Add()
-                        If .Button_OK.Enabled = False Then Me.ErrorItem = True Else .Add(Row)
+                        .Add(Row) : If .Button_OK.Enabled = False Then Me.ErrorItem = True
                     End With
                 End If
 
