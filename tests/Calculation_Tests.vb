@@ -9,15 +9,9 @@
 <Collection("Program")>
 Public Class Calculation_Tests
 
-    Private Function F() As Pipe_Count_V7_DEMO.My.MyProject.MyForms
-        Return Pipe_Count_V7_DEMO.My.MyProject.Forms
-    End Function
-
     ''' <summary>File > New, then the design pressure [bar] and TS 20 °C.</summary>
     Private Function New_List(PS As String) As Lista_00
-        Behind_Licence()
-        MF().ToolStripMenuItem_New.PerformClick()
-        Dim L = MF().Active_Form
+        Dim L = Program_Start.New_List()
         L.TextBox_Pressure.Text = PS
         L.TextBox_Temperature.Text = "20"
         Return L
@@ -250,23 +244,19 @@ Public Class Calculation_Tests
     Public Sub Dished_End_PDF_Button_Hands_The_Standards_PDF_To_Xdg_Open()
         UI(Sub()
                Behind_Licence()
-               ' A stand-in xdg-open first on PATH writes down what it is given.
-               Dim Bin = Path.Combine(Path.GetTempPath(), "Calculation_Tests") & "/", Got = Bin & "xdg-open.txt"
-               Dim Old_Path = Environment.GetEnvironmentVariable("PATH"), Pdf = Master_Folder & PDF_Dir & "DIN 28011.PDF"
-               Directory.CreateDirectory(Bin) : File.Delete(Got) : File.WriteAllText(Pdf, "%PDF-1.4")
-               File.WriteAllText(Bin & "xdg-open", "#!/bin/sh" & vbLf & "printf '%s\n' ""$@"" > '" & Got & "'" & vbLf)
-               Process.Start("chmod", "+x " & Bin & "xdg-open").WaitForExit()
-               Environment.SetEnvironmentVariable("PATH", Bin & ":" & Old_Path)
+               Dim Pdf = Master_Folder & PDF_Dir & "DIN 28011.PDF"
+               File.WriteAllText(Pdf, "%PDF-1.4")
                Try
-                   With F().Norma_DnoElipsoidalne
-                       .Start() : .Load_NormName() : .Show()
-                       .Button_PDF.PerformClick() : .Close()
-                   End With
-                   Assert.True(Pump_Until(Function() File.Exists(Got) AndAlso File.ReadAllText(Got) <> "", 10))
+                   Dim Calls = Xdg_Open_Calls(Sub()
+                                                  With F().Norma_DnoElipsoidalne
+                                                      .Start() : .Load_NormName() : .Show()
+                                                      .Button_PDF.PerformClick() : .Close()
+                                                  End With
+                                              End Sub, 1)
+                   Assert.Equal({Path.GetFullPath(Master_Folder & "PDF/DIN 28011.PDF")}, Calls)
                Finally
-                   Environment.SetEnvironmentVariable("PATH", Old_Path) : File.Delete(Pdf)
+                   File.Delete(Pdf)
                End Try
-               Assert.Equal(Path.GetFullPath(Master_Folder & "PDF/DIN 28011.PDF"), File.ReadAllText(Got).Trim())
            End Sub)
     End Sub
 

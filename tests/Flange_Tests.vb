@@ -6,16 +6,11 @@
 <Collection("Program")>
 Public Class Flange_Tests
 
-    Private Shared Function F() As Pipe_Count_V7_DEMO.My.MyProject.MyForms
-        Return Pipe_Count_V7_DEMO.My.MyProject.Forms
-    End Function
-
     ''' <summary>A new list (File>New) on its items tab.</summary>
     Private Shared Function New_List() As Lista_00
-        Behind_Licence()
-        MF().ToolStripMenuItem_New.PerformClick()
-        MF().Active_Form.TabControl.SelectedTab = MF().Active_Form.TabPage_PipeItems
-        Return MF().Active_Form
+        Dim L = Program_Start.New_List()
+        L.TabControl.SelectedTab = L.TabPage_PipeItems
+        Return L
     End Function
 
     ''' <summary>The material picker's OK on the standard and material it opens with.</summary>

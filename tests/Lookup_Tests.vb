@@ -6,17 +6,6 @@
 <Collection("Program")>
 Public Class Lookup_Tests
 
-    Private Shared Function F() As Pipe_Count_V7_DEMO.My.MyProject.MyForms
-        Return Pipe_Count_V7_DEMO.My.MyProject.Forms
-    End Function
-
-    ''' <summary>A new list (File>New) behind the licence check.</summary>
-    Private Shared Function New_List() As Lista_00
-        Behind_Licence()
-        MF().ToolStripMenuItem_New.PerformClick()
-        Return MF().Active_Form
-    End Function
-
     ''' <summary>The cells of one column in the visible rows of a grid.</summary>
     Private Shared Function Visible(Grid As DataGridView, Column As String) As String()
         Return (From r As DataGridViewRow In Grid.Rows Where r.Visible Select CStr(r.Cells(Column).Value)).ToArray()
@@ -360,44 +349,36 @@ Public Class Lookup_Tests
     Public Sub PDF_Buttons_Hand_The_Standards_PDF_To_Xdg_Open()
         UI(Sub()
                Behind_Licence()
-               ' A stand-in xdg-open first on PATH writes down what it is given.
-               Dim Work = Path.Combine(Path.GetTempPath(), "Lookup_Tests") & "/"
-               Dim Bin = Work & "bin/", Got = Work & "xdg-open.txt", Old_Path = Environment.GetEnvironmentVariable("PATH")
                Dim Pdf = Master_Folder & PDF_Dir & "EN 10216-2.PDF"
-               Directory.CreateDirectory(Bin)
-               File.Delete(Got)
-               File.WriteAllText(Bin & "xdg-open", "#!/bin/sh" & vbLf & "printf '%s\n' ""$@"" >> '" & Got & "'" & vbLf)
-               Process.Start("chmod", "+x " & Bin & "xdg-open").WaitForExit()
-               Environment.SetEnvironmentVariable("PATH", Bin & ":" & Old_Path)
+               With F().Lista_Norm
+                   .Form_Type = "NormList" : .Start() : .Show()
+                   Assert.False(.Button_PDF.Enabled)
+                   .Close()
+               End With
+               ' The user's own copy of the standard.
+               File.WriteAllText(Pdf, "%PDF-1.4")
                Try
-                   With F().Lista_Norm
-                       .Form_Type = "NormList" : .Start() : .Show()
-                       Assert.False(.Button_PDF.Enabled)
-                       .Close()
-                   End With
-                   ' The user's own copy of the standard.
-                   File.WriteAllText(Pdf, "%PDF-1.4")
-                   With F().Lista_Norm
-                       .Form_Type = "NormList" : .Start() : .Show()
-                       Assert.True(.Button_PDF.Enabled)
-                       .Button_PDF.PerformClick()
-                       ' A double-click on the row does the same.
-                       GetType(Lista_Norm).GetMethod("DataGridView_List_DoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F().Lista_Norm, {Nothing, EventArgs.Empty})
-                       .Close()
-                   End With
-                   With F().Norma_Rura
-                       .Start() : .Load_Pipe_NormName() : .Show()
-                       Assert.True(.Button_PDF.Enabled)
-                       .Button_PDF.PerformClick()
-                       .Close()
-                   End With
-                   Assert.True(Pump_Until(Function() File.Exists(Got) AndAlso File.ReadAllLines(Got).Length = 3, 10))
+                   Dim Calls = Xdg_Open_Calls(Sub()
+                                                  With F().Lista_Norm
+                                                      .Form_Type = "NormList" : .Start() : .Show()
+                                                      Assert.True(.Button_PDF.Enabled)
+                                                      .Button_PDF.PerformClick()
+                                                      ' A double-click on the row does the same.
+                                                      GetType(Lista_Norm).GetMethod("DataGridView_List_DoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F().Lista_Norm, {Nothing, EventArgs.Empty})
+                                                      .Close()
+                                                  End With
+                                                  With F().Norma_Rura
+                                                      .Start() : .Load_Pipe_NormName() : .Show()
+                                                      Assert.True(.Button_PDF.Enabled)
+                                                      .Button_PDF.PerformClick()
+                                                      .Close()
+                                                  End With
+                                              End Sub, 3)
+                   Dim Full = Path.GetFullPath(Master_Folder & "PDF/EN 10216-2.PDF")
+                   Assert.Equal({Full, Full, Full}, Calls)
                Finally
-                   Environment.SetEnvironmentVariable("PATH", Old_Path)
                    File.Delete(Pdf)
                End Try
-               Dim Full = Path.GetFullPath(Master_Folder & "PDF/EN 10216-2.PDF")
-               Assert.Equal({Full, Full, Full}, File.ReadAllLines(Got))
            End Sub)
     End Sub
 End Class

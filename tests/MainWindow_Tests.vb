@@ -8,8 +8,7 @@ Public Class MainWindow_Tests
 
     ''' <summary>A new list (File>New) with project data, conditions, a pipe, a flange joint and a remark.</summary>
     Private Shared Function New_List() As Lista_00
-        MF().ToolStripMenuItem_New.PerformClick()
-        Dim L As Lista_00 = MF().Active_Form
+        Dim L As Lista_00 = Program_Start.New_List()
         With L
             .TextBox_InvestorName.Text = "Investor"
             .RichTextBox_InvestorAdress.Text = "Street 1"
@@ -192,20 +191,7 @@ Public Class MainWindow_Tests
     <Fact>
     Public Sub Email_Hands_The_Mailto_Address_To_Xdg_Open()
         UI(Sub()
-               ' A stand-in xdg-open first on PATH writes down what it is given.
-               Dim Bin = Work & "bin/", Got = Work & "xdg-open.txt", Old_Path = Environment.GetEnvironmentVariable("PATH")
-               Directory.CreateDirectory(Bin)
-               File.Delete(Got)
-               File.WriteAllText(Bin & "xdg-open", "#!/bin/sh" & vbLf & "printf '%s\n' ""$@"" > '" & Got & "'" & vbLf)
-               Process.Start("chmod", "+x " & Bin & "xdg-open").WaitForExit()
-               Environment.SetEnvironmentVariable("PATH", Bin & ":" & Old_Path)
-               Try
-                   Email_Create()
-                   Assert.True(Pump_Until(Function() File.Exists(Got) AndAlso File.ReadAllText(Got) <> "", 10))
-               Finally
-                   Environment.SetEnvironmentVariable("PATH", Old_Path)
-               End Try
-               Assert.Equal("mailto:contact@example-software.example?subject=<< PipeCountV7DEMO >>" & vbLf, File.ReadAllText(Got))
+               Assert.Equal({"mailto:contact@example-software.example?subject=<< PipeCountV7DEMO >>"}, Xdg_Open_Calls(AddressOf Email_Create, 1))
            End Sub)
     End Sub
 End Class

@@ -2,17 +2,13 @@
 ' Printing: the report of a list drawn through Print_Form's own PrintPage, and a print to the
 ' PDF printer (CUPS with cups-pdf, where it is up).
 '------------------------------------------------------------------------------
-Imports System.Drawing.Printing
-
 <Collection("Program")>
 Public Class Print_Tests
 
     ''' <summary>A new list of category III holding one item of each type and one remark, its rows
     ''' written as the Obliczenia_* Add subs write them (every column "0", then the item's own).</summary>
     Private Sub New_List_With_Items()
-        Behind_Licence()
-        MF().ToolStripMenuItem_New.PerformClick()
-        With MF().Active_Form
+        With Program_Start.New_List()
             For Each T In {"PIPE", "ELBOW", "REDUCER", "TEE", "FLANGE_CONNECTION_TYPE01_11", "FLANGE_CONNECTION_TYPE05", "DISHED_END", "FLATEND_UDT_01", "FLATEND_UDT_02"}
                 .DataGridView_PipeItems.Rows.Add()
                 Dim r = .DataGridView_PipeItems.RowCount - 1

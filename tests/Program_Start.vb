@@ -2,7 +2,6 @@
 ' Test harness: one STA thread with a message loop for every form, as the program has,
 ' and the start that Master_Form_Load runs behind the licence check.
 '------------------------------------------------------------------------------
-Imports System.Threading
 
 <CollectionDefinition("Program", DisableParallelization:=True)>
 Public Class Program_Collection
@@ -10,21 +9,21 @@ End Class
 
 Public Module Program_Start
     Private Loop_Form As Form
-    Private Loop_Ready As New ManualResetEventSlim(False)
+    Private Loop_Ready As New Threading.ManualResetEventSlim(False)
     Private Started As Boolean
 
     ''' <summary>Runs work on the program's UI thread and rethrows what it throws.</summary>
     Public Sub UI(work As Action)
         If Loop_Form Is Nothing Then
-            Dim t As New Thread(Sub()
-                                    Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pl-PL")
-                                    Thread.CurrentThread.CurrentUICulture = Thread.CurrentThread.CurrentCulture
+            Dim t As New Threading.Thread(Sub()
+                                    Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pl-PL")
+                                    Threading.Thread.CurrentThread.CurrentUICulture = Threading.Thread.CurrentThread.CurrentCulture
                                     Loop_Form = New Form With {.ShowInTaskbar = False}
                                     Dim h = Loop_Form.Handle
                                     Loop_Ready.Set()
                                     Application.Run()
                                 End Sub)
-            t.SetApartmentState(ApartmentState.STA)
+            t.SetApartmentState(Threading.ApartmentState.STA)
             t.IsBackground = True
             t.Start()
             Loop_Ready.Wait()
@@ -40,6 +39,18 @@ Public Module Program_Start
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
+    ''' <summary>The program's default form instances, on the UI thread.</summary>
+    Friend Function F() As Pipe_Count_V7_DEMO.My.MyProject.MyForms
+        Return Pipe_Count_V7_DEMO.My.MyProject.Forms
+    End Function
+
+    ''' <summary>A new list, as File>New makes it behind the licence check.</summary>
+    Public Function New_List() As Lista_00
+        Behind_Licence()
+        MF().ToolStripMenuItem_New.PerformClick()
+        Return MF().Active_Form
+    End Function
+
     ''' <summary>The program's main window (default instance), on the UI thread.</summary>
     Public Function MF() As Master_Form
         Return Pipe_Count_V7_DEMO.My.MyProject.Forms.Master_Form
@@ -51,9 +62,26 @@ Public Module Program_Start
         Do Until done()
             If Date.Now > limit Then Return False
             Application.DoEvents()
-            Thread.Sleep(10)
+            Threading.Thread.Sleep(10)
         Loop
         Return True
+    End Function
+
+    ''' <summary>Runs work with a stand-in xdg-open first on PATH; returns what it was given, a line each.</summary>
+    Public Function Xdg_Open_Calls(work As Action, calls As Integer) As String()
+        Dim Bin = Path.Combine(Path.GetTempPath(), "xdg-open-stand-in") & "/", Got = Bin & "calls.txt"
+        Dim Old_Path = Environment.GetEnvironmentVariable("PATH")
+        Directory.CreateDirectory(Bin) : File.Delete(Got)
+        File.WriteAllText(Bin & "xdg-open", "#!/bin/sh" & vbLf & "printf '%s\n' ""$@"" >> '" & Got & "'" & vbLf)
+        Process.Start("chmod", "+x " & Bin & "xdg-open").WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", Bin & ":" & Old_Path)
+        Try
+            work()
+            Pump_Until(Function() File.Exists(Got) AndAlso File.ReadAllLines(Got).Length >= calls, 10)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", Old_Path)
+        End Try
+        Return If(File.Exists(Got), File.ReadAllLines(Got), New String() {})
     End Function
 
     ''' <summary>What Master_Form_Load does once the licence check has passed; on the UI thread.</summary>
