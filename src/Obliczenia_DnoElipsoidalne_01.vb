@@ -1343,6 +1343,7 @@ Koniec:
         'Visual Retrun
         If Me.Visible = True Then
             ' Button_OK_Click reads this selection back to find the row again after sorting.
+            Master_Form.Active_Form.DataGridView_PipeItems.ClearSelection()
             Master_Form.Active_Form.DataGridView_PipeItems.Rows(Row).Selected = True
         End If
 

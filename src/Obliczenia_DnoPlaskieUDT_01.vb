@@ -980,6 +980,7 @@ Exception01:
         ' The row is selected only while the dialog is visible.
         If Me.Visible Then
 
+            Master_Form.Active_Form.DataGridView_PipeItems.ClearSelection()
             Master_Form.Active_Form.DataGridView_PipeItems.Rows.Item(j).Selected = True
 
         End If

@@ -845,7 +845,7 @@ ErrorHandler:
 
         End With
         ' Button_OK_Click reads this selection right after Add returns.
-        If Me.Visible = True Then Master_Form.Active_Form.DataGridView_PipeItems.Rows(Selected_Row).Selected = True
+        If Me.Visible = True Then Master_Form.Active_Form.DataGridView_PipeItems.ClearSelection() : Master_Form.Active_Form.DataGridView_PipeItems.Rows(Selected_Row).Selected = True
     End Sub
 
     Private Sub Button_OK_Click(sender As Object, e As EventArgs) Handles Button_OK.Click

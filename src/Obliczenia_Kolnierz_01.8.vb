@@ -406,6 +406,7 @@ Partial Public Class Obliczenia_Kolnierz_01
 
         ' Selecting the row and calling Flange_Hide happen only while this form is shown.
         If Me.Visible = True Then
+            Master_Form.Active_Form.DataGridView_PipeItems.ClearSelection()
             Master_Form.Active_Form.DataGridView_PipeItems.Rows(FirstRow).Selected = True
             Master_Form.Active_Form.Flange_Hide()
         End If

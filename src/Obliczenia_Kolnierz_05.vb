@@ -2101,6 +2101,7 @@ Line_Error:
         If Me.Visible Then
             ' The main list selection is set and Flange_Hide is called only while this dialog is
             ' visible.
+            Master_Form.Active_Form.DataGridView_PipeItems.ClearSelection()
             Master_Form.Active_Form.DataGridView_PipeItems.Rows(Wiersz).Selected = True
             Call Master_Form.Active_Form.Flange_Hide()
         End If

@@ -866,7 +866,7 @@ L0:
             ' design and test is written.
             If Math.Max(Procent_obl, Procent_test) > 0 Then .Item("Item_Utilization", NewRow).Value = Format(Math.Max(Procent_obl, Procent_test), "###0").Trim & "%"
         End With
-        If Me.Visible = True Then Master_Form.Active_Form.DataGridView_PipeItems.Rows(NewRow).Selected = True
+        If Me.Visible = True Then Master_Form.Active_Form.DataGridView_PipeItems.ClearSelection() : Master_Form.Active_Form.DataGridView_PipeItems.Rows(NewRow).Selected = True
     End Sub
 
     Private Sub Button_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_OK.Click

@@ -1099,7 +1099,7 @@ Off1:
 
         ' Add can run while the dialog is hidden, and the grid selection changes only when the
         ' dialog is shown.
-        If Me.Visible = True Then Master_Form.Active_Form.DataGridView_PipeItems.Rows.Item(i).Selected = True
+        If Me.Visible = True Then Master_Form.Active_Form.DataGridView_PipeItems.ClearSelection() : Master_Form.Active_Form.DataGridView_PipeItems.Rows.Item(i).Selected = True
 
     End Sub
 

@@ -638,7 +638,7 @@ koniec:
         End With
         ' Button_OK_Click reads the selected row right after this to find the item again once the
         ' list is sorted.
-        If Me.Visible Then Master_Form.Active_Form.DataGridView_PipeItems.Rows(row_idx).Selected = True
+        If Me.Visible Then Master_Form.Active_Form.DataGridView_PipeItems.ClearSelection() : Master_Form.Active_Form.DataGridView_PipeItems.Rows(row_idx).Selected = True
     End Sub
 #End Region
 

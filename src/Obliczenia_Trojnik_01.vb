@@ -873,6 +873,7 @@ Label_C1_Event:
         ' The row is selected only while the dialog is visible, and Button_OK_Click reads the
         ' selected row right after this call.
         If Me.Visible Then
+            Master_Form.Active_Form.DataGridView_PipeItems.ClearSelection()
             Master_Form.Active_Form.DataGridView_PipeItems.Rows(Add_Row).Selected = True                    'Pod nagłówkami
         End If
         '================================================================================================================================

@@ -241,6 +241,30 @@ Public Class Calculation_Tests
     End Sub
 
     <Fact>
+    Public Sub Adding_A_Second_Item_Leaves_Only_Its_Row_Selected_For_Edit_And_Delete()
+        UI(Sub()
+               Dim L = New_List("10")
+               For Each Name In {"Dished end B", "Dished end A"}
+                   Dim D = F().Obliczenia_DnoElipsoidalne_01
+                   D.Form_Event = "Add" : D.Start()
+                   Pick_Material(D.MeToForm_Sender, 5)
+                   With F().Norma_DnoElipsoidalne
+                       .Form_Sender = D.MeToForm_Sender : .Start() : .Load_NormName()
+                       Press(F().Norma_DnoElipsoidalne, .Button_OK)
+                   End With
+                   D.TextBox_Item.Text = Name
+                   Press(D, D.Button_OK)
+               Next
+               ' Sorted by name, the item just written is row 0; Edit and Delete take the first selected row.
+               With L.DataGridView_PipeItems
+                   Assert.Equal(1, .SelectedRows.Count)
+                   Assert.Equal(0, .Rows.GetFirstRow(DataGridViewElementStates.Selected))
+                   Assert.StartsWith("Dished end A", .Item("Item_Name", 0).Value)
+               End With
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Dished_End_PDF_Button_Hands_The_Standards_PDF_To_Xdg_Open()
         UI(Sub()
                Behind_Licence()
