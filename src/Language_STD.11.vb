@@ -73,7 +73,7 @@ Partial Module Language_STD
             If LanguageMain_Get_Word("Obliczenia_DnoPlaskieUDT_02_Language", "Me.DmaxLabel.Text") <> "" Then
                 temp_text = LanguageMain_Get_Word("Obliczenia_DnoPlaskieUDT_02_Language", "Me.DmaxLabel.Text")
             End If
-            .Label_Dmax.Text = temp_text & " En1 [mm]"
+            .Label_Dmax.Text = temp_text & " Dmax [mm]"
             '================================================================================
             '       Factor 
             '================================================================================
