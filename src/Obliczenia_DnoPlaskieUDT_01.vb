@@ -571,7 +571,7 @@ Exception01:
         ' MOP is in the same units as the text box.
         pn = TextBox_DesignPressure.Text / 10
 
-        Dim eordm As Double = En2 + C0 + C1 + C2
+        Dim eordm As Double = En2 - C0 - C1 - C2
 
         TextBox_DesignCondition.BackColor = DefaultBackColor
         TextBox_DesignCondition.ForeColor = DefaultForeColor
@@ -581,11 +581,11 @@ Exception01:
         em_obl = A_Factor * Di * Math.Sqrt(pn / (pmin_max / X_Factor))
         emin_obl = em_obl / Math.Sqrt(Z_Factor)
 
-        TextBox_EminDesign.Text = Trim(Format(em_obl, Print_Form.Accuracy_02))
+        TextBox_EminDesign.Text = Trim(Format(emin_obl, Print_Form.Accuracy_02))
 
         ' Ordered thickness is the calculated thickness plus all three allowances, e.g. 15.34 + 1
         ' = 16.34.
-        eord = em_obl + C0 + C1 + C2
+        eord = emin_obl + C0 + C1 + C2
         eord_obl = eord
         TextBox_EordDesign.Text = Trim(Format(eord, Print_Form.Accuracy_02))
 
@@ -604,8 +604,8 @@ Exception01:
 
             Label_ProcDesign.Text = Format(Procent, Print_Form.Accuracy_00) & "%"
 
-            ' Inverse of the thickness formula on En2 plus allowances, e.g. 120 · (21 / 168)² =
-            ' 1.875, then × 10 = 18.75.
+            ' Inverse of the thickness formula on En2 less allowances, e.g. 120 · (19 / 168)² =
+            ' 1.535, then × 10 = 15.35.
             FLATENDUDT_MOP = pmin_max / X_Factor * ((eordm / (A_Factor * Di)) ^ 2)
             FLATENDUDT_MOP = FLATENDUDT_MOP * 10
 
@@ -681,9 +681,9 @@ Exception01:
         em_obl = A_Factor * Di * Math.Sqrt(pn / (pmin_max / X_Factor))
         emin_test = em_obl / Math.Sqrt(Z_Factor)
 
-        TextBox_EminTest.Text = Trim(Format(em_obl, Print_Form.Accuracy_02))
+        TextBox_EminTest.Text = Trim(Format(emin_test, Print_Form.Accuracy_02))
 
-        eord = em_obl + C0 + C1 + C2
+        eord = emin_test + C0 + C1 + C2
         eord_test = eord
         TextBox_EordTest.Text = Trim(Format(eord, Print_Form.Accuracy_02))
 

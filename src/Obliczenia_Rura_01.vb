@@ -306,7 +306,7 @@ koniec:
         On Error GoTo BLAD
         D1 = TextBox_D1.Text : Tol1 = TextBox_En1.Text
         C0 = TextBox_C0.Text : C1 = TextBox_C1.Text : C2 = TextBox_C2.Text : Z = ComboBox_Z.Text
-        GrDodZu = Tol1 + C0 + C1 + C2
+        GrDodZu = Tol1 - C0 - C1 - C2
         'WYZEROWANIE GRUBOSCI WYMAGANEJ
         TextBox_DesignCondition.BackColor = Control.DefaultBackColor
         TextBox_DesignCondition.ForeColor = Control.DefaultForeColor
@@ -329,7 +329,7 @@ koniec:
             Procent_01 = GrPoRo * 100 / Tol1 : Procent_obl = Procent_01
             Label_ProcDesign.Text = Format(Procent_01, Print_Form.Accuracy_00) + "%"
             ' This is the thin-wall formula solved for pressure, p = 2*f*z*e/(D1 - e), with e
-            ' taken as en plus C0, C1 and C2. The result is multiplied by 10 to return to the
+            ' taken as en less C0, C1 and C2. The result is multiplied by 10 to return to the
             ' pressure field's unit. It is set only when the design check passes;
             ' FormCalculationUpdate resets it to 0.
             PIPE_MOP = (GrDodZu * 2 * F_TS * Z) / (D1 - GrDodZu) : PIPE_MOP = PIPE_MOP * 10
@@ -395,7 +395,7 @@ BLAD:
         On Error GoTo BLAD
         D1 = TextBox_D1.Text : Tol1 = TextBox_En1.Text
         C0 = TextBox_C0.Text : C1 = TextBox_C1.Text : C2 = TextBox_C2.Text : Z = ComboBox_Z.Text
-        GrDodZu = Tol1 + C0 + C1 + C2
+        GrDodZu = Tol1 - C0 - C1 - C2
         'WYZEROWANIE GRUBOSCI WYMAGANEJ
         TextBox_DesignCondition.BackColor = Control.DefaultBackColor
         TextBox_DesignCondition.ForeColor = Control.DefaultForeColor

@@ -145,7 +145,7 @@ Public Class Remark
 
 #Region " NOButton "
     Private Sub NOButton_Click(sender As Object, e As EventArgs) Handles Button_NO.Click
-        Master_Form.Klawisze()
+        Master_Form.Active_Form.Klawisze()
         Close()
     End Sub
 #End Region

@@ -101,6 +101,8 @@ Public Class Calculation_Tests
                Assert.Equal("0,85", R.ComboBox_Z.Text)
                Assert.Equal("1,62", R.TextBox_EordDesign.Text)
                Assert.Equal("62%", R.Label_ProcDesign.Text)
+               ' MOP on en less the allowances: 2*156,667*0,85*(2,6 - 0,4)/(33,7 - 2,2) = 18,601 -> 186,01 bar.
+               Assert.Equal(186.01, R.PIPE_MOP, 2)
                Press(R, R.Button_OK)
                With L.DataGridView_PipeItems
                    Assert.Equal(1, .RowCount)
@@ -120,6 +122,28 @@ Public Class Calculation_Tests
                    Assert.Equal("Pipe 2", .Item("Item_Description", 0).Value)
                    Assert.Equal("62%", .Item("Item_Utilization", 0).Value)
                End With
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Remark_OK_Or_Cancel_Leaves_Save_Print_And_Edit_As_The_List_Allows()
+        UI(Sub()
+               Dim L = New_List("100")
+               Dim R = Add_Pipe(L)
+               Press(R, R.Button_OK)
+               L.TabControl.SelectedTab = L.TabPage_Remarks
+               Dim Menus = Function() {MF().ToolStripMenuItem_Save.Enabled, MF().ToolStripMenuItem_SaveAs.Enabled, MF().ToolStripMenuItem_Print.Enabled,
+                                       MF().ToolStripMenuItem_PrintPreview.Enabled, MF().ToolStripMenuItem_EditMenu.Enabled}
+               ' A new remark, as Master_Form's Add opens it on the Remarks tab; its OK closes through Cancel.
+               With F().Remark
+                   .Start() : Language_STD.Remark_Language() : .Form_Event = "Add"
+                   .Show() : .TextBox_Remark.Text = "Remark 1" : .Button_OK.PerformClick()
+               End With
+               Assert.Equal(1, L.DataGridView_Remarks.RowCount)
+               Assert.Equal({True, True, True, True, True}, Menus())
+               ' Edit opens it again; Cancel leaves the same menus.
+               F().Remark.Edit(0) : F().Remark.Show() : F().Remark.Button_NO.PerformClick()
+               Assert.Equal({True, True, True, True, True}, Menus())
            End Sub)
     End Sub
 

@@ -66,7 +66,7 @@ Public Class Data_Tests
                    MF().ToolStripMenuItem_PL.PerformClick()
                    Assert.Equal("Plik", MF().toolStripMenuItem_FileMenu.Text)
                    Assert.Equal("Zapisz jako", MF().ToolStripMenuItem_SaveAs.Text)
-                   Assert.Equal("Kształtki rurowe do przyspawania doczołowego: łuki", Normy(2).NormDescription)
+                   Assert.Equal("Kształtki rurowe do przyspawania doczołowego: łuki, zwężki i trójniki", Normy(2).NormDescription)
                    Assert.Equal("Woda", Fluid(2))
                Finally
                    MF().ToolStripMenuItem_EN.PerformClick()

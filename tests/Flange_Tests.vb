@@ -175,9 +175,18 @@ Public Class Flange_Tests
                Assert.Equal("Cover (ø180x20)", Column(L.DataGridView_PipeItems, "Item_Name"))
                Assert.Equal("10%", Column(L.DataGridView_PipeItems, "Item_Utilization"))
                Edit_Row(L, F().Obliczenia_DnoPlaskieUDT_01, "Cover")
-               F().Obliczenia_DnoPlaskieUDT_01.TextBox_En2.Text = "16"
-               F().Obliczenia_DnoPlaskieUDT_01.Button_OK.PerformClick()
+               With F().Obliczenia_DnoPlaskieUDT_01
+                   .TextBox_En2.Text = "16" : .TextBox_C1.Text = "1" : .TextBox_Dmax.Text = "30"
+                   ' An opening of 30: Z = (180 - 30)/180 = 0,8333; emin = 1,634/sqrt(Z) = 1,79, eord = 1,79 + C1 1 = 2,79;
+                   ' test 1,945/sqrt(Z) = 2,13, eord 3,13 -> 3,13*100/16 = 19,6 %. MOP on en2 less the allowances:
+                   ' 223/1,5*(15/(0,35*180))^2 = 8,428 -> 84,28 bar.
+                   Assert.Equal("1,79 2,79", .TextBox_EminDesign.Text & " " & .TextBox_EordDesign.Text)
+                   Assert.Equal("2,13 3,13", .TextBox_EminTest.Text & " " & .TextBox_EordTest.Text)
+                   Assert.Equal(84.28, .FLATENDUDT_MOP, 2)
+                   .Button_OK.PerformClick()
+               End With
                Assert.Equal("Cover (ø180x16)", Column(L.DataGridView_PipeItems, "Item_Name"))
+               Assert.Equal("20%", Column(L.DataGridView_PipeItems, "Item_Utilization"))
            End Sub)
     End Sub
 
