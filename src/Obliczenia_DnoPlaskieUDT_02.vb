@@ -490,7 +490,7 @@ ErrorHandler:
         ' end, so both use the same scale.
         pob = TextBox_DesignPressure.Text / 10
 
-        po_ob = En1 + C0 + C1 + C2
+        po_ob = En1 - C0 - C1 - C2
 
         With TextBox_DesignCondition
             .BackColor = Control.DefaultBackColor
@@ -526,8 +526,8 @@ ErrorHandler:
             Procent_obl = Procent_Proca
             Label_ProcDesign.Text = Format(Procent_Proca, Print_Form.Accuracy_00) & "%"
             ' This inverts the thickness formula, p = (F/X) x (e / (A x Du))^2, with po_ob = En1
-            ' plus all allowances and without Z_Factor. For En1 = 16, allowances 1, Du = 190 and
-            ' F/X = 80: (17/85.5)^2 x 80 = 3.16, then 31.6 after the scaling below. It is set only
+            ' less all allowances and without Z_Factor. For En1 = 16, allowances 1, Du = 190 and
+            ' F/X = 80: (15/85.5)^2 x 80 = 2.46, then 24.6 after the scaling below. It is set only
             ' when the check passes.
             FLATENDUDT_MOP = ((F_Project / X_Factor) * ((po_ob) / (A_Factor * Du)) ^ 2)
             FLATENDUDT_MOP *= 10 'mm Wodnego >>> kPa

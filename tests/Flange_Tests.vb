@@ -212,6 +212,9 @@ Public Class Flange_Tests
                Assert.Equal("4%", Column(L.DataGridView_PipeItems, "Item_Utilization"))
                Edit_Row(L, F().Obliczenia_DnoPlaskieUDT_02, "Blind")
                Assert.Equal("0,75", F().Obliczenia_DnoPlaskieUDT_02.TextBox_EordDesign.Text)
+               ' MOP on en1 less the allowances: C1 1 gives (f/1,5)*(19/(0,45*52,5))^2 = 64,104 -> 641,04 bar.
+               F().Obliczenia_DnoPlaskieUDT_02.TextBox_C1.Text = "1"
+               Assert.Equal(641.04, F().Obliczenia_DnoPlaskieUDT_02.FLATENDUDT_MOP, 2)
                F().Obliczenia_DnoPlaskieUDT_02.Button_OK.PerformClick()
                Assert.Equal(1, L.DataGridView_PipeItems.RowCount)
            End Sub)
