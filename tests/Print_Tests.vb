@@ -81,35 +81,70 @@ Public Class Print_Tests
         End Try
     End Function
 
-    <Fact>
-    Public Sub Print_To_The_PDF_Printer_Writes_Every_Page_With_Its_Text()
-        ' Only where CUPS is up with a printer (lpstat -v lists it); elsewhere there is nothing to print to.
-        If Run("lpstat", "-v") = "" Then Exit Sub
+    ''' <summary>OK on Print_Form, as the print dialog's button prints; the PDF that cups-pdf writes, once whole.</summary>
+    Private Function Print_To_PDF() As String
         ' cups-pdf writes root's files to ~/PDF and anonymous ones to its spool (/etc/cups/cups-pdf.conf).
         Dim Folders = {Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "/PDF", "/var/spool/cups-pdf/ANONYMOUS"}
-        Dim Started = Date.Now.AddSeconds(-2)
+        Dim Started = Date.Now
         UI(Sub()
-               New_List_With_Items()
                With Pipe_Count_V7_DEMO.My.MyProject.Forms.Print_Form
                    .Show()
                    .Button_OK.PerformClick()
                End With
            End Sub)
         ' The file is whole once pdfinfo reads its page count.
-        Dim Pdf As String = Nothing, Pages As String = Nothing
         Dim Limit = Date.Now.AddSeconds(60)
-        Do While Pages Is Nothing And Date.Now < Limit
+        Do While Date.Now < Limit
             Threading.Thread.Sleep(500)
             For Each Pdf In Folders.Where(Function(f) Directory.Exists(f)).SelectMany(Function(f) Directory.GetFiles(f, "*.pdf")).Where(Function(f) File.GetLastWriteTime(f) > Started)
-                Pages = Run("pdfinfo", """" & Pdf & """").Split({vbLf}, StringSplitOptions.None).FirstOrDefault(Function(l) l.StartsWith("Pages:"))
-                If Pages IsNot Nothing Then Exit For
+                If Run("pdfinfo", """" & Pdf & """").Contains("Pages:") Then Return Pdf
             Next
         Loop
-        Assert.NotNull(Pages)
+        Return Nothing
+    End Function
+
+    <Fact>
+    Public Sub Print_To_The_PDF_Printer_Writes_Every_Page_With_Its_Text()
+        ' Only where CUPS is up with a printer (lpstat -v lists it); elsewhere there is nothing to print to.
+        If Run("lpstat", "-v") = "" Then Exit Sub
+        UI(Sub() New_List_With_Items())
+        Dim Pdf = Print_To_PDF()
+        Assert.NotNull(Pdf)
+        Dim Pages = Run("pdfinfo", """" & Pdf & """").Split({vbLf}, StringSplitOptions.None).First(Function(l) l.StartsWith("Pages:"))
         Assert.Equal(Report_Pages, CInt(Pages.Substring(6).Trim()))
         ' The cover's title and footer are text on the page (a Mono printer draws text apart from lines).
         Dim Cover = Run("pdftotext", "-l 1 """ & Pdf & """ -")
         Assert.Contains("13480-3", Cover)
         Assert.Contains("1 / 53", Cover)
+    End Sub
+
+    <Fact>
+    Public Sub PL_Turns_A_New_List_A_Dialog_And_The_Printout_Polish_And_EN_Turns_Them_Back()
+        Dim Printer = Run("lpstat", "-v") <> ""
+        UI(Sub()
+               Behind_Licence()
+               MF().ToolStripMenuItem_PL.PerformClick()
+               New_List_With_Items()
+               Assert.Equal("Inwestor", MF().Active_Form.GroupBox_Investor.Text)
+               Language_STD.ListaObliczen_Language()
+               Assert.Equal("Lista obliczeń", F().Lista_Obliczen.Text)
+               Assert.Equal("PL", F().Print_Form.ComboBox_PrintLanguage.Text)
+           End Sub)
+        Try
+            ' Where CUPS is up: the cover and its footer as printed with print language PL (texts without
+            ' Polish letters, which the PDF draws as glyphs that pdftotext does not read back).
+            If Printer Then
+                Dim Cover = Run("pdftotext", "-l 1 """ & Print_To_PDF() & """ -")
+                Assert.Contains("Nazwa projektu:", Cover)
+                Assert.Contains("Strona / Stron:", Cover)
+            End If
+        Finally
+            UI(Sub() MF().ToolStripMenuItem_EN.PerformClick())
+        End Try
+        UI(Sub()
+               Assert.Equal("Investor", MF().Active_Form.GroupBox_Investor.Text)
+               Language_STD.ListaObliczen_Language()
+               Assert.Equal("List of calculations", F().Lista_Obliczen.Text)
+           End Sub)
     End Sub
 End Class
