@@ -16,7 +16,7 @@ Public Class FluidList_01
     Private Sub FluidList_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' The form disposes itself on close, so each showing needs a new instance with Start
         ' called on it.
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Me.Dispose))
     End Sub
     Private Sub FluidList_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         ComboBox_FluidType.Select() 'Move focus 

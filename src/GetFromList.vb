@@ -24,7 +24,7 @@ Public Class GetFromList
     Private Sub GetFromList_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' The instance is disposed as soon as it closes. Form_Sender, FormStatus and ItemCheck do
         ' not survive to the next opening and must be set again before Start.
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Me.Dispose))
     End Sub
 
     Private Sub GetFromList_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
@@ -929,9 +929,9 @@ Public Class GetFromList
                     .TextBox_AElongation.Text = DataGridView_List("AElongation", index_Choose).Value
                 End With
             End If
-            ' Closes Norma_Material through its own NO handler before this dialog closes itself
-            ' below.
-            Norma_Material.Button_NO.PerformClick()
+            ' Ends Norma_Material's dialog with Cancel. Its NO button cannot be pressed while this
+            ' dialog is above it; it closes once this dialog has closed below.
+            Norma_Material.DialogResult = DialogResult.Cancel
         End If
         '******************************************************
         'Przepisanie wybranego elementu do formy wysyłającej informację
@@ -1026,8 +1026,8 @@ Public Class GetFromList
                     .Klawisze()
                 End With
             End If
-            ' Closes Norma_Rura through its own NO handler before this dialog closes itself.
-            Norma_Rura.Button_NO.PerformClick()
+            ' Ends Norma_Rura's dialog with Cancel; it closes once this dialog has closed.
+            Norma_Rura.DialogResult = DialogResult.Cancel
         End If
         '******************************************************
         'Przepisanie wybranego elementu do formy wysyłającej informację
@@ -1046,8 +1046,8 @@ Public Class GetFromList
                 .TextBox_C1.Text = DataGridView_List("C1", index_Choose).Value
                 .ComboBox_Z.SelectedIndex = DataGridView_List("Z", index_Choose).Value
             End With
-            ' Closes Norma_Luk through its own NO handler before this dialog closes itself.
-            Norma_Luk.Button_NO.PerformClick()
+            ' Ends Norma_Luk's dialog with Cancel; it closes once this dialog has closed.
+            Norma_Luk.DialogResult = DialogResult.Cancel
         End If
         '******************************************************
         'Przepisanie wybranego elementu do formy wysyłającej informację

@@ -24,7 +24,7 @@ Public Class Lista_Norm
     Private Sub Lista_Norm_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' The form disposes itself on close, so this instance cannot be shown again. Each use
         ' needs a fresh instance set up through Start.
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Me.Dispose))
     End Sub
 
     Private Sub Lista_Norm_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown

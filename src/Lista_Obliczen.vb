@@ -36,7 +36,7 @@ Public Class Lista_Obliczen
     Private Sub Lista_Obliczen_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         ' The instance is disposed on close, so it cannot be shown again. Each use needs a new
         ' Lista_Obliczen.
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Me.Dispose))
     End Sub
 
     Sub Form_Font_Set()

@@ -14,7 +14,7 @@ Partial Public Class Norma_Material
 
     Private Sub Norma_Material_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
 
-        Me.Dispose()
+        BeginInvoke(New MethodInvoker(AddressOf Me.Dispose))
 
     End Sub
 

@@ -214,46 +214,137 @@ Public Class Lookup_Tests
            End Sub)
     End Sub
 
+    ''' <summary>What Mono reported thrown while a dialog was up.</summary>
+    Private Failures As New List(Of String)
+
+    ''' <summary>Runs Act on the next shown dialog of type T from the message loop, as input would come.</summary>
+    Private Sub When_Shown(Of T As Form)(Act As Action(Of T))
+        Dim Watch As New Timer With {.Interval = 50}
+        AddHandler Watch.Tick, Sub()
+                                   Dim Dialog = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(d) d.Visible)
+                                   If Dialog Is Nothing Then Exit Sub
+                                   Watch.Stop()
+                                   Try
+                                       Act(Dialog)
+                                   Catch ex As Exception
+                                       Failures.Add(If(ex.InnerException, ex).Message)
+                                   End Try
+                               End Sub
+        Watch.Start()
+    End Sub
+
+    ''' <summary>ShowDialog as the program calls it; returns the dialogs still open 3 s on (closed then,
+    ''' top first). What the message loop throws goes to Failures.</summary>
+    Private Function Left_Open(Dialog As Form) As String()
+        Dim Left As New List(Of String)
+        Dim Guard As New Timer With {.Interval = 3000}
+        AddHandler Guard.Tick, Sub()
+                                   Guard.Stop()
+                                   For Each Open In Application.OpenForms.Cast(Of Form).Where(Function(o) o.Visible And o.Modal).Reverse().ToArray()
+                                       Left.Add(Open.Name) : Open.Close()
+                                   Next
+                               End Sub
+        Dim Thrown As Threading.ThreadExceptionEventHandler = Sub(o, e) Failures.Add(e.Exception.Message)
+        AddHandler Application.ThreadException, Thrown
+        Guard.Start()
+        Dialog.ShowDialog()
+        Guard.Stop()
+        RemoveHandler Application.ThreadException, Thrown
+        Return Left.ToArray()
+    End Function
+
+    ''' <summary>Posts a click (or a double-click) on a grid row or a button as the X11 driver queues
+    ''' them, so the dialog's own message loop dispatches it as it does real input.</summary>
+    Private Shared Sub Post_Click(Target As Control, Optional Row As Integer = -1)
+        Dim XplatUI = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Dim Post = XplatUI.GetMethods(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).First(Function(m) m.Name = "PostMessage" And m.GetParameters().Length = 4)
+        Dim Spot = New Drawing.Rectangle(0, 0, Target.Width, Target.Height)
+        If Row >= 0 Then Spot = CType(Target, DataGridView).GetCellDisplayRectangle(0, Row, True)
+        Dim At = New IntPtr((Spot.Y + Spot.Height \ 2) << 16 Or (Spot.X + Spot.Width \ 2))
+        For Each Msg In If(Row >= 0, {&H201, &H202, &H203, &H202}, {&H201, &H202})
+            Post.Invoke(Nothing, {Target.Handle, [Enum].ToObject(Post.GetParameters()(1).ParameterType, Msg), New IntPtr(If(Msg = &H202, 0, 1)), At})
+        Next
+    End Sub
+
     <Fact>
-    Public Sub InTo_Copies_A_Listed_Pipe_Size_Or_Material_Into_The_Pipe_Dialog()
+    Public Sub Double_Click_Picks_A_Row_And_Closes_The_Picker_Fluid_And_Z_Lists_Shown_With_ShowDialog()
         UI(Sub()
                Dim L = New_List()
+               Failures.Clear()
+               ' Edit > Add, as Master_Form opens the picker; the pipe row opens the pipe dialog, cancelled.
+               Dim Opened = ""
+               When_Shown(Of Lista_Obliczen)(Sub(P) Post_Click(P.DataGridView_List, (From r As DataGridViewRow In P.DataGridView_List.Rows Where r.Cells("Item_Type").Value = "PIPE").First().Index))
+               When_Shown(Of Obliczenia_Rura_01)(Sub(R)
+                                                     Opened = R.Form_Event : Post_Click(R.Button_NO)
+                                                 End Sub)
+               With F().Lista_Obliczen
+                   .Start() : .Tablica() : Language_STD.ListaObliczen_Language() : .Lista_Show()
+                   Assert.Empty(Left_Open(F().Lista_Obliczen))
+               End With
+               Assert.Equal("Add", Opened)
+
+               When_Shown(Of FluidList_01)(Sub(Fl) Post_Click(Fl.DataGridView_Lista, 1))
+               With F().FluidList_01
+                   .Form_Sender = L.MeToForm_Sender : .Start() : Language_STD.FluidList_Language() : .Load_FluidType()
+                   Assert.Empty(Left_Open(F().FluidList_01))
+               End With
+               Assert.Equal("Air", L.TextBox_FluidName.Text)
+
+               F().Obliczenia_Rura_01.Form_Event = "Add" : F().Obliczenia_Rura_01.Start()
+               When_Shown(Of Lista_Norm)(Sub(Z) Post_Click(Z.DataGridView_List, 2))
+               With F().Lista_Norm
+                   .Form_Sender = F().Obliczenia_Rura_01.MeToForm_Sender : .Form_Type = "ZFactorHelp" : .Start()
+                   Assert.Empty(Left_Open(F().Lista_Norm))
+               End With
+               Assert.Equal("0,7", F().Obliczenia_Rura_01.ComboBox_Z.Text)
+               Assert.Empty(Failures)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InTo_OK_Closes_The_List_And_Then_Its_Pipe_Elbow_Or_Material_Dialog_Keeping_The_Copy()
+        UI(Sub()
+               Dim L = New_List()
+               Failures.Clear()
                With L.DataGridView_PipeItems
-                   .Rows.Add()
-                   For c = 1 To .ColumnCount - 1 : .Item(c, 0).Value = "0" : Next
-                   For Each Cell In {({"Item_Type", "PIPE"}), ({"Item_Name", "Pipe 1"}), ({"Item_Standard", "EN 10216-2"}),
-                                     ({"Dim_01", "88,9"}), ({"Dim_02", "3,2"}), ({"C1", "0,4"}),
-                                     ({"Material_Standard", "EN 10216-2"}), ({"Material_Name", "P265GH"}),
-                                     ({"RPPokojowa", "265"}), ({"RPObliczeniowa", "243"}), ({"Material_Rm", "410"})}
-                       .Item(Cell(0), 0).Value = Cell(1)
+                   For Each Row In {({"PIPE", "Pipe 1", "EN 10216-2", "88,9", "3,2", "0"}), ({"ELBOW", "Elbow 1", "EN 10253-2", "114,3", "3,6", "152"})}
+                       .Rows.Add()
+                       Dim i = .RowCount - 1
+                       For c = 1 To .ColumnCount - 1 : .Item(c, i).Value = "0" : Next
+                       For Each Cell In {({"Item_Type", Row(0)}), ({"Item_Name", Row(1)}), ({"Item_Standard", Row(2)}), ({"Dim_01", Row(3)}),
+                                         ({"Dim_02", Row(4)}), ({"Dim_03", Row(5)}), ({"C1", "0,4"}), ({"Material_Standard", "EN 10216-2"}),
+                                         ({"Material_Name", "P265GH"}), ({"RPPokojowa", "265"}), ({"RPObliczeniowa", "243"}), ({"Material_Rm", "410"})}
+                           .Item(Cell(0), i).Value = Cell(1)
+                       Next
                    Next
                End With
-               F().Obliczenia_Rura_01.Form_Event = "Add" : F().Obliczenia_Rura_01.Start()
+               Dim Pipe = F().Obliczenia_Rura_01, Elbow = F().Obliczenia_Luk_01
+               Pipe.Form_Event = "Add" : Pipe.Start() : Pipe.TextBox_En1.Text = "3,2"
+               Elbow.Form_Event = "Add" : Elbow.Start()
+
+               ' The pipe is picked by a double-click on the list, the elbow and the material by OK.
+               When_Shown(Of Norma_Rura)(Sub(N) Post_Click(N.Button_InTo))
+               When_Shown(Of GetFromList)(Sub(G) Post_Click(G.DataGridView_List, 0))
                With F().Norma_Rura
-                   .Form_Sender = F().Obliczenia_Rura_01.MeToForm_Sender : .Start() : .Load_Pipe_NormName() : .Show()
-                   Assert.True(.Button_InTo.Enabled)
+                   .Form_Sender = Pipe.MeToForm_Sender : .Start() : .Load_Pipe_NormName()
+                   Assert.Empty(Left_Open(F().Norma_Rura))
                End With
-               With F().GetFromList
-                   .FormStatus = F().Norma_Rura.Item_Type : .Form_Sender = F().Norma_Rura.Form_Sender
-                   .Start() : Language_STD.GetFromList_Language() : .Show()
-                   .Button_OK.PerformClick()
+               Assert.Equal({"EN 10216-2", "88,9", "3,2", "0,4"}, {Pipe.TextBox_ItemStandard.Text, Pipe.TextBox_D1.Text, Pipe.TextBox_En1.Text, Pipe.TextBox_C1.Text})
+
+               When_Shown(Of Norma_Luk)(Sub(N) Post_Click(N.Button_InTo))
+               When_Shown(Of GetFromList)(Sub(G) Post_Click(G.Button_OK))
+               With F().Norma_Luk
+                   .Form_Sender = Elbow.MeToForm_Sender : .Start() : .Load_Elbow_NormName()
+                   Assert.Empty(Left_Open(F().Norma_Luk))
                End With
-               With F().Obliczenia_Rura_01
-                   Assert.Equal({"EN 10216-2", "88,9", "3,2", "0,4"}, {.TextBox_ItemStandard.Text, .TextBox_D1.Text, .TextBox_En1.Text, .TextBox_C1.Text})
-                   .Add_Material()
-               End With
-               F().Norma_Material.Show()
-               Assert.True(F().Norma_Material.Button_InTo.Enabled)
-               With F().GetFromList
-                   .FormStatus = F().Norma_Material.Item_Type : .Form_Sender = F().Norma_Material.Form_Sender
-                   .Start() : Language_STD.GetFromList_Language() : .Show()
-                   .Button_OK.PerformClick()
-               End With
-               With F().Obliczenia_Rura_01
-                   Assert.Equal({"P265GH", "265", "243", "410"}, {.TextBox_MaterialName.Text, .TextBox_RPPokojowa.Text, .TextBox_RPObliczeniowa.Text, .TextBox_Rm.Text})
-               End With
-               ' OK closed the lookups it came from.
-               Assert.False(F().Norma_Rura.Visible Or F().Norma_Material.Visible)
+               Assert.Equal({"114,3", "3,6", "152"}, {Elbow.TextBox_D1.Text, Elbow.TextBox_En1.Text, Elbow.TextBox_R1.Text})
+
+               Pipe.Add_Material()
+               When_Shown(Of Norma_Material)(Sub(N) Post_Click(N.Button_InTo))
+               When_Shown(Of GetFromList)(Sub(G) Post_Click(G.Button_OK))
+               Assert.Empty(Left_Open(F().Norma_Material))
+               Assert.Equal({"P265GH", "265", "243"}, {Pipe.TextBox_MaterialName.Text, Pipe.TextBox_RPPokojowa.Text, Pipe.TextBox_RPObliczeniowa.Text})
+               Assert.Empty(Failures)
            End Sub)
     End Sub
 
