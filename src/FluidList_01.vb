@@ -47,7 +47,7 @@ Public Class FluidList_01
     Function Get_FluidIndex(ByVal Name As String) As Integer
         Dim Counter As Integer = 0
         Dim xnumber As Integer = 0
-        For Counter = 0 To UBound(FluidType_Combo_List) - 1
+        For Counter = 0 To UBound(FluidType_Combo_List)
             If FluidType_Combo_List(Counter, 0) = Name Then
                 xnumber = FluidType_Combo_List(Counter, 1)
                 xnumber -= 1
@@ -69,7 +69,7 @@ Public Class FluidList_01
         With ComboBox_FluidType
             .Items.Clear()
             .Items.Add(FluidType_Combo_List(0, 0))
-            For Counter = 1 To UBound(FluidType_Combo_List) - 1
+            For Counter = 1 To UBound(FluidType_Combo_List)
                 For Counter2 = 0 To DataGridView_Lista.RowCount - 1
                     ' A type is offered only if at least one row has it; Exit For adds each name
                     ' once.
@@ -105,7 +105,7 @@ Public Class FluidList_01
             'DataGrid Properties
             .Columns.Clear()
             .Rows.Clear()
-            .Font = New Font(.Font.Size, 10)
+            .Font = New Font(.Font.FontFamily, 10)
             .AllowUserToAddRows = False
             .AllowUserToDeleteRows = False
             .AllowUserToResizeColumns = False
@@ -116,7 +116,7 @@ Public Class FluidList_01
             .ScrollBars = ScrollBars.Vertical
             .SelectionMode = DataGridViewSelectionMode.FullRowSelect
             .ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-            .ColumnHeadersDefaultCellStyle.Font = New Font(.ColumnHeadersDefaultCellStyle.Font.Size, 10)
+            .ColumnHeadersDefaultCellStyle.Font = New Font(.ColumnHeadersDefaultCellStyle.Font.FontFamily, 10)
             .ColumnHeadersDefaultCellStyle.Font = New Font(.ColumnHeadersDefaultCellStyle.Font, FontStyle.Bold)
             .ColumnHeadersHeight = 50
             .RowTemplate.MinimumHeight = 50
