@@ -69,14 +69,14 @@ Public Class GetFromList
         '********************************************
         DataGridView_List.Columns.Clear()
         DataGridView_List.Rows.Clear()
-        DataGridView_List.Font = New System.Drawing.Font(DataGridView_List.Font.Size, 10)
+        DataGridView_List.Font = New System.Drawing.Font(DataGridView_List.Font.FontFamily, 10)
         DataGridView_List.AllowUserToAddRows = False
         DataGridView_List.AllowUserToDeleteRows = False
         DataGridView_List.AllowUserToResizeColumns = False
         DataGridView_List.AllowUserToResizeRows = False
         DataGridView_List.MultiSelect = False
         DataGridView_List.SelectionMode = DataGridViewSelectionMode.FullRowSelect
-        DataGridView_List.ColumnHeadersDefaultCellStyle.Font = New System.Drawing.Font(DataGridView_List.ColumnHeadersDefaultCellStyle.Font.Size, 10)
+        DataGridView_List.ColumnHeadersDefaultCellStyle.Font = New System.Drawing.Font(DataGridView_List.ColumnHeadersDefaultCellStyle.Font.FontFamily, 10)
         ' This builds the bold font from the header font set on the line above, so these two lines
         ' must stay in this order.
         DataGridView_List.ColumnHeadersDefaultCellStyle.Font = New System.Drawing.Font(DataGridView_List.ColumnHeadersDefaultCellStyle.Font, FontStyle.Bold)
@@ -749,9 +749,11 @@ Public Class GetFromList
             Next
         End With
         'Pozycjonuję na pierwszym elemęcie w Liście
-        DataGridView_List.Rows(0).Selected = True
-        ' Brings the selected first row into view. GetFirstRow(Selected) returns 0 here.
-        DataGridView_List.FirstDisplayedScrollingRowIndex = DataGridView_List.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+        If (DataGridView_List.RowCount > 0) Then
+            DataGridView_List.Rows(0).Selected = True
+            ' Brings the selected first row into view. GetFirstRow(Selected) returns 0 here.
+            DataGridView_List.FirstDisplayedScrollingRowIndex = DataGridView_List.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+        End If
     End Sub
 
     ''' <summary>
