@@ -69,7 +69,7 @@ Partial Module Language_STD
             txt = "Tile vertical"
             If LanguageMain_Get_Word("MasterForm_Language", "TileVerticalToolStripMenuItem.Text") <> "" Then txt = LanguageMain_Get_Word("MasterForm_Language", "TileVerticalToolStripMenuItem.Text")
             .ToolStripMenuItem_TileVertical.Text = txt
-            txt = "Cloase all"
+            txt = "Close all"
             If LanguageMain_Get_Word("MasterForm_Language", "CloseAllToolStripMenuItem.Text") <> "" Then txt = LanguageMain_Get_Word("MasterForm_Language", "CloseAllToolStripMenuItem.Text")
             .ToolStripMenuItem_CloseAll.Text = txt
             txt = "Arrange icon"
