@@ -3,7 +3,7 @@ Partial Public Class Lista_00
 
     'Form_Event
     '**************************************************************************************************************************************************
-    Private Sub Lista_00_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
+    Private Sub Lista_00_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Refreshes the shortcut keys each time this form regains focus, since another form may
         ' have changed them.
         Klawisze()
