@@ -409,6 +409,7 @@ ExitLine:
         Dim i As Integer = 0
         Dim d_Dim1 As Double = 0
         Dim i_Temp As Integer = 0
+        Dim d_Max As Double = 0
 
         If Me.DataGridView_PipeItems.RowCount > 0 Then
             For i = 0 To Me.DataGridView_PipeItems.RowCount - 1
@@ -439,7 +440,8 @@ ExitLine:
                 ' each band includes its upper bound: 60.3 gives 50 and 60.4 gives 65. A value of
                 ' 0 or less, or above 4020, leaves the current result unchanged, and with no rows
                 ' the box shows 0.
-                If d_Dim1 > i_Temp Then
+                If d_Dim1 > d_Max Then
+                    d_Max = d_Dim1
                     If d_Dim1 > 0 And d_Dim1 <= 17.2 Then i_Temp = 10
                     If d_Dim1 > 17.2 And d_Dim1 <= 21.3 Then i_Temp = 15
                     If d_Dim1 > 21.3 And d_Dim1 <= 26.9 Then i_Temp = 20
