@@ -82,7 +82,7 @@ Public Class Lista_Obliczen
             .Columns.Clear()
             .Rows.Clear()
 
-            .Font = New System.Drawing.Font(.Font.Size, 10)
+            .Font = New System.Drawing.Font(.Font.FontFamily, 10)
             .AllowUserToAddRows = False
             .AllowUserToDeleteRows = False
             .AllowUserToResizeColumns = False
@@ -97,7 +97,7 @@ Public Class Lista_Obliczen
             .AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCellsExceptHeaders
             .ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
             .ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-            .ColumnHeadersDefaultCellStyle.Font = New System.Drawing.Font(.ColumnHeadersDefaultCellStyle.Font.Size, 10)
+            .ColumnHeadersDefaultCellStyle.Font = New System.Drawing.Font(.ColumnHeadersDefaultCellStyle.Font.FontFamily, 10)
             .ColumnHeadersDefaultCellStyle.Font = New Font(.ColumnHeadersDefaultCellStyle.Font, FontStyle.Bold)
             .ColumnHeadersHeight = 50
             .RowTemplate.MinimumHeight = 50
@@ -340,6 +340,7 @@ Exit_Sub:
     ''' </summary>
     Private Sub Button_OK_Click(sender As Object, e As EventArgs) Handles Button_OK.Click, DataGridView_List.DoubleClick
         Dim i As Int32 = DataGridView_List.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+        If i < 0 Then Exit Sub
         Dim Item_Type_String As String = DataGridView_List.Item("Item_Type", i).Value
         If Item_Type_String = Obliczenia_Rura_01.Item_Type Then
             With Obliczenia_Rura_01
