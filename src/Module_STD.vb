@@ -703,7 +703,7 @@ Module Module_STD
             ' Each word is tried on the current line with a leading space, which PrintText_STD
             ' trims when printing.
             Size = e.Graphics.MeasureString(Text_01(M) & " " & Slowo(I), TextSTD)
-            If Size.Width <= Cell_Width Then
+            If Size.Width <= Cell_Width OrElse String.IsNullOrEmpty(Text_01(M)) Then
                 Text_01(M) = Text_01(M) & " " & Slowo(I)
                 Spacja_Z = I
                 I = I + 1
@@ -743,6 +743,7 @@ Module Module_STD
         ' 1.5 becomes 2 and gives 8 points, while 0.5 becomes 0, so a dashed line does not move
         ' Cur_Y.
         Print_Form.Cur_Y = Print_Form.Y_0 + Convert_MMToPoint(Drukarz.Width)
+        Drukarz.Dispose()
     End Sub
 
     ''' <summary>
@@ -833,8 +834,8 @@ Module Module_STD
             ' Seamless = 0 is True when Seamless is False.
             If Seamless = 0 Then I = Format((Thickness * 12.5) / 100, "###0.00")
             If Seamless Then
-                If Thickness <= 10 Then I = "-0.35"
-                If Thickness > 10 Then I = "-0.5"
+                If Thickness <= 10 Then I = -0.35
+                If Thickness > 10 Then I = -0.5
             End If
         End If
         FittingThicknessTolerance = I
@@ -992,7 +993,15 @@ Msg_01: MsgBox("Error during export to XLS File", vbCritical)
         End With
         Exit Sub
 
-Msg_Err: MsgBox("Error during inport to XLS File", vbCritical)
+Msg_Err: On Error GoTo -1
+        On Error Resume Next
+        If XL IsNot Nothing Then
+            XL.Workbooks.Close()
+            XL.DisplayAlerts = True
+            XL.Quit()
+            XL = Nothing
+        End If
+        MsgBox("Error during inport to XLS File", vbCritical)
     End Sub
     ''' <summary>
     ''' Rebuilds BoltTightening_List from the flange rows of the pipe item grid, one entry per
