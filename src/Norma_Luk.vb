@@ -768,6 +768,13 @@ Skip:
         TextBox_En1_Tol.Text = FittingThicknessTolerance(ComboBox_D1.Text, ComboBox_En1.Text, Not (ComboBox_WeldingType.SelectedIndex = 0))
     End Sub
 
+    Private Sub ComboBox_WeldingType_SelectedindexChange(sender As Object, e As EventArgs) Handles ComboBox_WeldingType.SelectedIndexChanged
+        ' Tolerances depend on the welding type, so they follow it once a thickness is chosen.
+        If ComboBox_En1.SelectedIndex < 0 Then Exit Sub
+        TextBox_D1_Tol.Text = FittingDiameterTolerance(ComboBox_D1.Text, ComboBox_En1.Text, Not (ComboBox_WeldingType.SelectedIndex = 0))
+        TextBox_En1_Tol.Text = FittingThicknessTolerance(ComboBox_D1.Text, ComboBox_En1.Text, Not (ComboBox_WeldingType.SelectedIndex = 0))
+    End Sub
+
     Private Sub Button_PDF_Click(sender As Object, e As EventArgs) Handles Button_PDF.Click
         Dim PDF_Dir_Norm As String = Master_Folder + PDF_Dir
         Dim PDF_Item_File As String
