@@ -276,8 +276,8 @@ Partial Public Class Norma_Material
         End With
 
         With Me.ComboBox_Name_01
-            ' Needs at least one material, otherwise setting index 0 fails.
-            .SelectedIndex = (0)
+            ' The first material is selected when there is one.
+            If .Items.Count > 0 Then .SelectedIndex = (0)
         End With
 
     End Sub
@@ -302,7 +302,7 @@ Partial Public Class Norma_Material
         End With
 
         With Me.ComboBox_Name_01
-            .SelectedIndex = (0)
+            If .Items.Count > 0 Then .SelectedIndex = (0)
         End With
 
     End Sub
@@ -369,7 +369,7 @@ Partial Public Class Norma_Material
         End If
 
         ' The standard passed in by the caller is reselected if it is still in the list. Otherwise
-        ' the first entry is used, which needs a non-empty list.
+        ' the first entry is used; with no entry the material list is emptied too.
         With Me.ComboBox_Standard
             For i = 0 To (.Items.Count - 1)
                 If Me.ComboBox_Standard.Items(i) = Standard_Set Then
@@ -379,7 +379,7 @@ Partial Public Class Norma_Material
             Next
         End With
 
-        Me.ComboBox_Standard.SelectedIndex = (0)
+        If Me.ComboBox_Standard.Items.Count > 0 Then Me.ComboBox_Standard.SelectedIndex = (0) Else ReDim MaterialSTD(0)
 
     End Sub
 
