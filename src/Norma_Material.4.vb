@@ -44,6 +44,7 @@ Partial Public Class Norma_Material
 
             For i = 0 To UBound(MaterialTable) - 1
 
+                If MaterialTable(i).Temp <= TS And T_Min < MaterialTable(i).Temp Then
                 If MaterialTable(i).Thickness = "T<=16" And en <= 16 Then
                     T_Min = MaterialTable(i).Temp
                     Rp_Min = MaterialTable(i).Rp02
@@ -60,6 +61,7 @@ Partial Public Class Norma_Material
                     T_Min = MaterialTable(i).Temp
                     Rp_Min = MaterialTable(i).Rp02
                     Rm_Min = MaterialTable(i).RmMin
+                End If
                 End If
 
             Next
@@ -404,6 +406,7 @@ Partial Public Class Norma_Material
             Next
 
             For i = 0 To UBound(MaterialTable) - 1
+                If MaterialTable(i).Temp >= TS And T_Max > MaterialTable(i).Temp Then
                 If MaterialTable(i).Thickness = "T<=12" And en <= 12 Then
                     T_Max = MaterialTable(i).Temp
                     Rp_Max = MaterialTable(i).Rp02
@@ -443,6 +446,7 @@ Partial Public Class Norma_Material
                     T_Max = MaterialTable(i).Temp
                     Rp_Max = MaterialTable(i).Rp02
                     Rm_Max = MaterialTable(i).RmMin
+                End If
                 End If
 
             Next
