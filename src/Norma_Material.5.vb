@@ -331,6 +331,11 @@ Partial Public Class Norma_Material
                         Rp_Min = MaterialTable(i).Rp02
                         Rm_Min = MaterialTable(i).RmMin
                     End If
+                    If (MaterialTable(i).Thickness = "T<=30") And en <= 30 Then
+                        T_Min = MaterialTable(i).Temp
+                        Rp_Min = MaterialTable(i).Rp02
+                        Rm_Min = MaterialTable(i).RmMin
+                    End If
                     If (MaterialTable(i).Thickness = "30<T<=50") And en > 30 And en <= 50 Then
                         T_Min = MaterialTable(i).Temp
                         Rp_Min = MaterialTable(i).Rp02
@@ -397,6 +402,11 @@ Partial Public Class Norma_Material
                     End If
 
                     If (MaterialTable(i).Thickness = "T<=20") And en <= 20 Then
+                        T_Max = MaterialTable(i).Temp
+                        Rp_Max = MaterialTable(i).Rp02
+                        Rm_Max = MaterialTable(i).RmMin
+                    End If
+                    If (MaterialTable(i).Thickness = "T<=30") And en <= 30 Then
                         T_Max = MaterialTable(i).Temp
                         Rp_Max = MaterialTable(i).Rp02
                         Rm_Max = MaterialTable(i).RmMin
