@@ -860,9 +860,9 @@ HandleError:
         Dim MyIndex As Integer = 0
         Get_Reducer_Length = 0
         For MyIndex = 0 To UBound(ReducerSize) - 1
-            ' Matches on D1 and D2 only. The first such row wins, whichever type or model it
-            ' belongs to, and 0 is returned when none matches.
-            If ReducerSize(MyIndex).D1 = CType(ComboBox_D1.Text, Double) AndAlso ReducerSize(MyIndex).D2 = CType(ComboBox_D2.Text, Double) Then
+            ' Matches on the selected type and model, D1 and D2. The first such row wins, and 0
+            ' is returned when none matches.
+            If ReducerSize(MyIndex).Type = Get_Reducer_Type_Index(ComboBox_ReducerType.Text) AndAlso ReducerSize(MyIndex).Model = Get_Reducer_Model_Index(ComboBox_ReducerModel.Text) AndAlso ReducerSize(MyIndex).D1 = CType(ComboBox_D1.Text, Double) AndAlso ReducerSize(MyIndex).D2 = CType(ComboBox_D2.Text, Double) Then
                 Get_Reducer_Length = ReducerSize(MyIndex).L1
                 Exit Function
             End If
@@ -875,7 +875,7 @@ HandleError:
         Get_Reducer_Alpha = 0
         For MyIndex = 0 To UBound(ReducerSize) - 1
             ' Same matching rule as Get_Reducer_Length, returning the row's Alpha.
-            If ReducerSize(MyIndex).D1 = CType(ComboBox_D1.Text, Double) AndAlso ReducerSize(MyIndex).D2 = CType(ComboBox_D2.Text, Double) Then
+            If ReducerSize(MyIndex).Type = Get_Reducer_Type_Index(ComboBox_ReducerType.Text) AndAlso ReducerSize(MyIndex).Model = Get_Reducer_Model_Index(ComboBox_ReducerModel.Text) AndAlso ReducerSize(MyIndex).D1 = CType(ComboBox_D1.Text, Double) AndAlso ReducerSize(MyIndex).D2 = CType(ComboBox_D2.Text, Double) Then
                 Get_Reducer_Alpha = ReducerSize(MyIndex).Alpha
                 Exit Function
             End If
@@ -912,9 +912,16 @@ HandleError:
     'Ustalanie tolerancji redukcji
     Private Sub ComboBox_En1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_En1.SelectedIndexChanged
         ' The third argument is True for any welding type other than the first in the list. Both
-        ' boxes are recomputed only when the En1 selection changes.
+        ' boxes are recomputed when the En1 or welding type selection changes.
         Me.TextBox_D1_Tol.Text = FittingDiameterTolerance(CType(Me.ComboBox_D1.Text, Double), CType(Me.ComboBox_En1.Text, Double), Not Me.ComboBox_WeldingType.SelectedIndex = 0)
         Me.TextBox_En1_Tol.Text = FittingThicknessTolerance(CType(Me.ComboBox_D1.Text, Double), CType(Me.ComboBox_En1.Text, Double), Not Me.ComboBox_WeldingType.SelectedIndex = 0)
+    End Sub
+
+    'Ustalanie tolerancji redukcji po zmianie rodzaju przyłączenia
+    Private Sub ComboBox_WeldingType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_WeldingType.SelectedIndexChanged
+        If Me.ComboBox_En1.SelectedIndex >= 0 Then
+            Call ComboBox_En1_SelectedIndexChanged(sender, e)
+        End If
     End Sub
 
     'Ustalanie Grubość ścianki redukcji
@@ -938,7 +945,7 @@ HandleError:
             'Type
             .Reducer_Type_Set = Get_Reducer_Type_Index(ComboBox_ReducerType.Text)
             'Model
-            .ComboBox_Model.SelectedIndex = ComboBox_ReducerModel.SelectedIndex
+            .ComboBox_Model.SelectedIndex = Get_Reducer_Model_Index(ComboBox_ReducerModel.Text)
             'D1
             .TextBox_D1.Text = ComboBox_D1.Text
             'En1
