@@ -791,10 +791,14 @@ ErrorHandler:
         '
         TextBox_D1_Tol.Text = FittingDiameterTolerance(ComboBox_D1.Text, ComboBox_En1.Text, (ComboBox_WeldingType.SelectedIndex <> 0))
         ' This line and the one above pass the welding type as True for any index other than 0.
-        ' The handler is wired to En1 and D2 changes only, so the tolerances follow those, not a
-        ' later welding change on its own.
+        ' The handler is wired to En1 and D2 changes, and is also called on a welding change
+        ' once a thickness is selected.
         TextBox_En1_Tol.Text = FittingThicknessTolerance(ComboBox_D1.Text, ComboBox_En1.Text, (ComboBox_WeldingType.SelectedIndex <> 0))
         '
+    End Sub
+    '======================================================================================================
+    Private Sub ComboBox_WeldingType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox_WeldingType.SelectedIndexChanged
+        If ComboBox_En1.SelectedIndex >= 0 Then ComboBox_En1_SelectedIndexChanged(sender, e)
     End Sub
     '======================================================================================================
     Private Sub ComboBox_D2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox_D2.SelectedIndexChanged
@@ -816,10 +820,8 @@ ErrorHandler:
             .TextBox_ItemStandard.Text = ComboBox_Standard.Text
             '
             .Tee_Type_Set = Get_Tee_Type_Index(ComboBox_TeeType.Text)
-            ' Stores the model's list position, while Load_Tee_Model reads ModelIndex_Set back as
-            ' a model code through Get_Tee_Model_Name. The two agree only when that position
-            ' equals the code.
-            .Tee_Model_Set = ComboBox_TeeModel.SelectedIndex
+            ' Stores the model code, which Load_Tee_Model reads back through Get_Tee_Model_Name.
+            .Tee_Model_Set = Get_Tee_Model_Index(ComboBox_TeeModel.Text)
             '
             .TextBox_D1.Text = ComboBox_D1.Text
             .TextBox_En1.Text = ComboBox_En1.Text
