@@ -286,7 +286,7 @@ Public Class Norma_Uszczelka
     '-- ładowanie wartości PN uszczelek
     Public Sub Load_GasketPN()
 
-        Dim PrefPN As Integer = 0
+        Dim PrefPN As Double = 0
         Dim ComboVal As Integer = 0
 
         With ComboBox_PN
@@ -294,7 +294,7 @@ Public Class Norma_Uszczelka
             For i = 0 To UBound(GasketSize) - 1
                 ' A PN is added only when larger than the last one added, so records must be in
                 ' ascending PN order; a lower PN after a higher one is not listed. PrefPN is
-                ' Integer, so a fractional PN is rounded on assignment, e.g. 6.3 is listed as 6.
+                ' Double, so a fractional PN such as 6.3 is listed as it is.
                 If GasketSize(i).PN > PrefPN Then
                     PrefPN = GasketSize(i).PN
                     .Items.Add(PrefPN)
