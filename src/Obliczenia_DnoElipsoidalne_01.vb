@@ -1043,6 +1043,7 @@ Koniec:
         H01 = TextBox_H1.Text
         H02 = TextBox_H2.Text
         C1 = TextBox_C1.Text
+        K_Factor = (D1 - (2 * en)) / H02
         ' This runs before the material fields are converted, so the geometry message is updated
         ' even while the material data is still empty.
         Geometry_Condition = Warunki_Geometryczne()
