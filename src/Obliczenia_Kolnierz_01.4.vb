@@ -18,7 +18,7 @@ Partial Public Class Obliczenia_Kolnierz_01
             ' loaded into the grid is lost here.
             .Rows.Clear()
             .Columns.Clear()
-            .Font = New Font(.Font.Size, 10)
+            .Font = New Font(.Font.FontFamily, 10)
             .AllowUserToAddRows = False
             .AllowUserToDeleteRows = False
             ' Users cannot drag column edges or row borders, so widths and heights come only from
@@ -30,7 +30,7 @@ Partial Public Class Obliczenia_Kolnierz_01
             .MultiSelect = False
             .SelectionMode = DataGridViewSelectionMode.FullRowSelect
 
-            .ColumnHeadersDefaultCellStyle.Font = New Font(.ColumnHeadersDefaultCellStyle.Font.Size, 10)
+            .ColumnHeadersDefaultCellStyle.Font = New Font(.ColumnHeadersDefaultCellStyle.Font.FontFamily, 10)
             ' Built from the header font set on the line above, so it keeps that size; swapping
             ' the two lines would let the size line replace the bold font and drop the bold style.
             .ColumnHeadersDefaultCellStyle.Font = New Font(.ColumnHeadersDefaultCellStyle.Font, FontStyle.Bold)
