@@ -218,7 +218,7 @@ Partial Public Class Obliczenia_Kolnierz_01
         TextBox_TestCondition.ForeColor = Control.DefaultForeColor
 
         ''Główna pętla rur i kołnierzy
-        If Flange_01_Status + Flange_11_Status = True Then
+        If Flange_01_Status Or Flange_11_Status Then
 
             ''Pierwsza pętla kołnierzy ustawia odpowiednie zmienne
             For i = 0 To DataGridView_ItemList.RowCount - 1
