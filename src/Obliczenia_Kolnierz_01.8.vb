@@ -164,6 +164,7 @@ Partial Public Class Obliczenia_Kolnierz_01
         ' The dialog is chosen by the "Z" type code of the selected row. Both "0" and "2" open the
         ' flange dialog.
         RowSelect = DataGridView_ItemList.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+        If RowSelect < 0 Then Exit Sub
 
         If DataGridView_ItemList.Item("Z", RowSelect).Value.ToString = "0" Or DataGridView_ItemList.Item("Z", RowSelect).Value.ToString = "2" Then
             With Wymiary_Kolnierz
@@ -211,6 +212,7 @@ Partial Public Class Obliczenia_Kolnierz_01
         Dim RowSelect As Integer = 0
         If DataGridView_ItemList.RowCount > 0 Then
             RowSelect = DataGridView_ItemList.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+            If RowSelect < 0 Then Exit Sub
             ' After removing a row, the row above it is selected. If the first row was removed,
             ' the new first row is selected instead.
             DataGridView_ItemList.Rows.RemoveAt(RowSelect)
