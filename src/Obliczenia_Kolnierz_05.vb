@@ -310,14 +310,14 @@ Public Class Obliczenia_Kolnierz_05
         DataGridView_ItemList.Rows.Clear()
         DataGridView_ItemList.Columns.Clear()
 
-        DataGridView_ItemList.Font = New Font(DataGridView_ItemList.Font.Size, 10)
+        DataGridView_ItemList.Font = New Font(DataGridView_ItemList.Font.FontFamily, 10)
         DataGridView_ItemList.AllowUserToAddRows = False
         DataGridView_ItemList.AllowUserToDeleteRows = False
         DataGridView_ItemList.AllowUserToResizeColumns = False
         DataGridView_ItemList.AllowUserToResizeRows = False
         DataGridView_ItemList.MultiSelect = False
         DataGridView_ItemList.SelectionMode = DataGridViewSelectionMode.FullRowSelect
-        DataGridView_ItemList.ColumnHeadersDefaultCellStyle.Font = New Font(DataGridView_ItemList.ColumnHeadersDefaultCellStyle.Font.Size, 10)
+        DataGridView_ItemList.ColumnHeadersDefaultCellStyle.Font = New Font(DataGridView_ItemList.ColumnHeadersDefaultCellStyle.Font.FontFamily, 10)
         DataGridView_ItemList.ColumnHeadersDefaultCellStyle.Font = New Font(DataGridView_ItemList.ColumnHeadersDefaultCellStyle.Font, Drawing.FontStyle.Bold)
         DataGridView_ItemList.ColumnHeadersHeight = 50
         DataGridView_ItemList.RowTemplate.MinimumHeight = 50
@@ -1891,6 +1891,8 @@ Line_Error:
         If DataGridView_ItemList.RowCount > 0 Then
 
             Row = DataGridView_ItemList.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+            ' Without a selected row, GetFirstRow returns -1 and nothing is removed.
+            If Row < 0 Then Exit Sub
             DataGridView_ItemList.Rows.RemoveAt(Row)
 
         End If
