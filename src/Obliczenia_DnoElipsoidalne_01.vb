@@ -1121,7 +1121,7 @@ Koniec:
     ''' </summary>
     Private Sub TextBox_Item_TextChanged(sender As Object, e As EventArgs) Handles _
         Label_ProcTest.TextChanged, _
-        Label_ProcDesign.TextChanged, TextBox_MaterialStandard.TextChanged, _
+        Label_ProcDesign.TextChanged, TextBox_MaterialStandard.TextChanged, TextBox_MaterialName.TextChanged, _
          TextBox_ItemStandard.TextChanged, TextBox_Item.TextChanged
         Klawisze()    'Ustawienie "Enabled" dla przycisku OK"
     End Sub

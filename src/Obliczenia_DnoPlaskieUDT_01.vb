@@ -871,7 +871,7 @@ Exception01:
     ''' The result labels are included so Klawisze re-runs whenever a utilisation percentage
     ''' changes.
     ''' </summary>
-    Private Sub TextBox_Item_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_Item.TextChanged, TextBox_MaterialStandard.TextChanged, Label_ProcTest.TextChanged, Label_ProcDesign.TextChanged
+    Private Sub TextBox_Item_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_Item.TextChanged, TextBox_MaterialStandard.TextChanged, TextBox_MaterialName.TextChanged, Label_ProcTest.TextChanged, Label_ProcDesign.TextChanged
         Klawisze()
     End Sub
 

@@ -751,7 +751,7 @@ ErrorHandler:
 
     End Sub
 
-    Private Sub TextBox_Item_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Item.TextChanged, TextBox_MaterialStandard.TextChanged, Label_ProcDesign.TextChanged, Label_ProcTest.TextChanged
+    Private Sub TextBox_Item_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Item.TextChanged, TextBox_MaterialStandard.TextChanged, TextBox_MaterialName.TextChanged, Label_ProcDesign.TextChanged, Label_ProcTest.TextChanged
         Klawisze()
     End Sub
 

@@ -250,14 +250,14 @@ Partial Public Class Obliczenia_Kolnierz_01
 
                     If Factor_A = 1 Then
                         If ElongMin >= 35 Then
-                            ' Rp20 / 1.5 is kept only when Rm is 0 or less. Otherwise it is
-                            ' replaced by min(Rm / 3, Rp20 / 1.2). For example, Rp20 = 220 and Rm
-                            ' = 520 give min(173.3, 183.3) = 173.3.
+                            ' The larger of Rp20 / 1.5 and min(Rm / 3, Rp20 / 1.2) is taken, and
+                            ' Rp20 / 1.5 alone when Rm is 0 or less. For example, Rp20 = 220 and
+                            ' Rm = 520 give max(146.7, min(173.3, 183.3)) = 173.3.
                             F_20 = Rp20 / 1.5
                             If Rm > 0 Then
                                 Double_01 = Rm / 3
                                 Double_02 = Rp20 / 1.2
-                                F_20 = Math.Min(Double_01, Double_02)
+                                F_20 = Math.Max(F_20, Math.Min(Double_01, Double_02))
                             End If
                             F_TS = RpTS / 1.5
                             Double_01 = Rp20 * 0.95

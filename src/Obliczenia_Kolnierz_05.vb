@@ -739,13 +739,13 @@ Public Class Obliczenia_Kolnierz_05
             If A_ >= 35 Then
 
                 F_20 = Rpo_ / 1.5
-                ' When Rm is positive, Rp/1.5 is replaced by min(Rm/3, Rp/1.2). Example: Rp 220,
-                ' Rm 520 gives 173.33 and 183.33, so F_20 = 173.33. F_Test is then min(209, 234) =
-                ' 209.
+                ' When Rm is positive, F_20 is the larger of Rp/1.5 and min(Rm/3, Rp/1.2). Example:
+                ' Rp 220, Rm 520 gives max(146.67, min(173.33, 183.33)) = 173.33. F_Test is then
+                ' min(209, 234) = 209.
                 If Rm_ > 0 Then
                     F_20_S_1 = Rm_ / 3
                     F_20_S_2 = Rpo_ / 1.2
-                    F_20 = Math.Min(F_20_S_1, F_20_S_2)
+                    F_20 = Math.Max(F_20, Math.Min(F_20_S_1, F_20_S_2))
                 End If
 
                 F_TS = ((RpoTS_ / 1.5))

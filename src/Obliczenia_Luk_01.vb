@@ -319,7 +319,7 @@ L0:
                     If .TextBox_Rm.Text > 0 Then
                         Wsp_1 = .TextBox_Rm.Text / 3.0
                         Wsp_2 = .TextBox_RPPokojowa.Text / 1.2
-                        F_20 = Math.Min(Wsp_1, Wsp_2)
+                        F_20 = Math.Max(F_20, Math.Min(Wsp_1, Wsp_2))
                     End If
                     F_TS = .TextBox_RPObliczeniowa.Text / 1.5
                     '3645
@@ -754,6 +754,7 @@ L1:
     Private Sub TextBox_Item_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_Item.TextChanged, _
             TextBox_ItemStandard.TextChanged, _
             TextBox_MaterialStandard.TextChanged, _
+            TextBox_MaterialName.TextChanged, _
             Label_ProcDesign.TextChanged, _
             Label_ProcTest.TextChanged
         Klawisze()
@@ -784,8 +785,8 @@ L1:
         D1 = TextBox_D1.Text
         En1 = TextBox_En1.Text
         TextBox_C1.Text = FittingThicknessTolerance(D1, En1, ComboBox_WeldingType.SelectedIndex <> 0)
-        FormCalculationUpdate()
 L0:
+        FormCalculationUpdate()
     End Sub
 
     Public Sub Edit(ByVal SelRow As Integer)

@@ -493,11 +493,11 @@ On1: On Error GoTo Off1
                 F_20 = TextBox_RPPokojowa.Text / 1.5
                 If TextBox_Rm.Text > 0 Then
                     ' Example for elongation of 35 or more: Rm 520 and RPPokojowa 220 give F_20 =
-                    ' min(173.33, 183.33) = 173.33 and F_Test = min(209, 234) = 209. The
-                    ' RPPokojowa/1.5 value set just above is replaced whenever Rm is positive.
+                    ' max(146.67, min(173.33, 183.33)) = 173.33 and F_Test = min(209, 234) = 209.
+                    ' The RPPokojowa/1.5 value set just above stays when it is the larger.
                     RPTS_20 = TextBox_Rm.Text / 3 'Norm part 3 
                     RmTS_20 = TextBox_RPPokojowa.Text / 1.2
-                    F_20 = Math.Min(RPTS_20, RmTS_20)
+                    F_20 = Math.Max(F_20, Math.Min(RPTS_20, RmTS_20))
                 End If
                 F_TS = TextBox_RPObliczeniowa.Text / 1.5
                 RPTS_20 = TextBox_RPPokojowa.Text * 0.95
@@ -952,7 +952,7 @@ Off1:
     ''' These handlers only re-evaluate the OK button. The percentage labels are included because
     ''' their text changes when a calculation finishes or clears.
     ''' </summary>
-    Private Sub TextBox_Item_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Item.TextChanged, TextBox_ItemStandard.TextChanged, Label_ProcDesign.TextChanged, Label_ProcTest.TextChanged, TextBox_MaterialStandard.TextChanged
+    Private Sub TextBox_Item_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Item.TextChanged, TextBox_ItemStandard.TextChanged, Label_ProcDesign.TextChanged, Label_ProcTest.TextChanged, TextBox_MaterialStandard.TextChanged, TextBox_MaterialName.TextChanged
         Klawisze()
     End Sub
 
@@ -965,8 +965,8 @@ Off1:
     End Sub
 
     ''' <summary>
-    ''' En1 and welding type only recompute C1. The full calculation follows through C1's
-    ''' TextChanged, and only when the C1 text actually changes.
+    ''' En1 and welding type recompute C1 and then rerun the full calculation, also when En1 is not
+    ''' a number or C1 stays the same.
     ''' </summary>
     Private Sub TextBox_En1_TextChanged(sender As Object, e As EventArgs) Handles TextBox_En1.TextChanged, ComboBox_WeldingType.SelectedIndexChanged
         Dim D1 As Double = 0
@@ -981,8 +981,9 @@ On1: On Error GoTo Off1
 
         TextBox_C1.Text = FittingThicknessTolerance(D1, En1, ComboBox_WeldingType.SelectedIndex)
 
-' Non-numeric D1 or En1 ends here silently, leaving C1 as it was.
+' Non-numeric D1 or En1 ends here, leaving C1 as it was.
 Off1:
+        FormCalculationUpdate()
     End Sub
 
     ''' <summary>

@@ -552,7 +552,7 @@ koniec:
     ''' The percent labels are included because their text changes when a calculation ends, so OK is
     ''' re-evaluated after each result.
     ''' </summary>
-    Private Sub TextBox_Item_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Item.TextChanged, Label_ProcDesign.TextChanged, Label_ProcTest.TextChanged, TextBox_ItemStandard.TextChanged, TextBox_MaterialStandard.TextChanged
+    Private Sub TextBox_Item_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Item.TextChanged, Label_ProcDesign.TextChanged, Label_ProcTest.TextChanged, TextBox_ItemStandard.TextChanged, TextBox_MaterialStandard.TextChanged, TextBox_MaterialName.TextChanged
         Klawisze()
     End Sub
     ''' <summary>

@@ -358,15 +358,15 @@ Klawisze_EventCode:
         End If
         '================================================================================================================================
         If ComboBox_MaterialType.SelectedIndex = 1 Then
-            ' At an elongation of 35 or more, F_20 becomes min(Rm/3, Rp/1.2). The Rp/1.5 value
-            ' stays only if Rm is 0 or less, which FormCalculationUpdate rejects before calling
-            ' here.
+            ' At an elongation of 35 or more, F_20 is the larger of Rp/1.5 and min(Rm/3, Rp/1.2).
+            ' Rp/1.5 alone stays only if Rm is 0 or less, which FormCalculationUpdate rejects
+            ' before calling here.
             If CDbl(TextBox_AElongation.Text) >= 35 Then
                 F_20 = CDbl(TextBox_RPPokojowa.Text) / 1.5
                 If CDbl(TextBox_Rm.Text) > 0 Then
                     Rm_norm = CDbl(TextBox_Rm.Text) / 3
                     R20_norm = CDbl(TextBox_RPPokojowa.Text) / 1.2
-                    F_20 = Math.Min(Rm_norm, R20_norm)
+                    F_20 = Math.Max(F_20, Math.Min(Rm_norm, R20_norm))
                 End If
                 F_TS = CDbl(TextBox_RPObliczeniowa.Text) / 1.5
 
@@ -738,7 +738,7 @@ FormCalculationUpdate_Event:
     ''' Label_ProcDesign and Label_ProcTest change at the end of each calculation, so the button
     ''' state is checked again once the result is shown.
     ''' </summary>
-    Private Sub TextBox_Item_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Item.TextChanged, Label_ProcDesign.TextChanged, Label_ProcTest.TextChanged, TextBox_ItemStandard.TextChanged
+    Private Sub TextBox_Item_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Item.TextChanged, Label_ProcDesign.TextChanged, Label_ProcTest.TextChanged, TextBox_ItemStandard.TextChanged, TextBox_MaterialName.TextChanged
         Klawisze()
     End Sub
 
@@ -754,8 +754,8 @@ FormCalculationUpdate_Event:
     End Sub
 
     ''' <summary>
-    ''' TextBox_En1 and ComboBox_WeldingType only refresh C1. Recalculation follows only when the C1
-    ''' text actually changes, through the C1 TextChanged handler.
+    ''' TextBox_En1 and ComboBox_WeldingType refresh C1 and then recalculate, also when en1 is not a
+    ''' number or C1 stays the same.
     ''' </summary>
     Private Sub TextBox_En1_TextChanged(sender As Object, e As EventArgs) Handles TextBox_En1.TextChanged, ComboBox_WeldingType.SelectedIndexChanged
         Dim EventCode As New Label
@@ -768,6 +768,7 @@ FormCalculationUpdate_Event:
         ' CBool maps welding type index 0 to False and any other index to True.
         TextBox_C1.Text = FittingThicknessTolerance(Dim_01, Dim_02, CBool(ComboBox_WeldingType.SelectedIndex))
 Label_C1_Event:
+        FormCalculationUpdate()
     End Sub
 #End Region
 
