@@ -98,7 +98,7 @@ Module PrintBoltReport36Qty_STD
         PrintText_MultiLine_STD(2, 4, Print_STD_SetUp.Font_Normal_11, 4, Text_String, e)
 
         Text_String = SpecialChar.Character_04
-        PrintText_STD(1, 1, 7, Print_STD_SetUp.Font_Normal_12, 4, Text_String, Brushes.Black, Brushes.White, False, e)
+        PrintText_STD(1, 1, 7, SpecialChar.Font_Normal_12, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         ' This text names passes IV and V. Pass IV is the last header column and pass V is the
         ' single YES / NO row at the end of the second page, so any change to the passes must keep
         ' this wording in step.
