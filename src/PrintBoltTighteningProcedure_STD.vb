@@ -322,6 +322,7 @@ Module PrintBoltTighteningProcedure_STD
 
         ' ========== Print the picture ==========
         e.Graphics.DrawImage(Picture_Image, OpposingBolt_X, OpposingBolt_Y, Picture_Width, Picture_Height)
+        Picture_Image.Dispose()
 
         ' ========== Record the current position after the image ========== 
         Print_Form.Cur_X = Convert_MMToPoint(Print_Form.Margines_Left)
