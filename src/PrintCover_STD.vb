@@ -111,13 +111,15 @@ Module PrintCover_STD
 
             ' Image.FromFile throws if the file is missing or is not a readable image, which ends
             ' printing of this page.
-            Image_Scale_Factor = Margin_y / Image.FromFile(Master_Form.Active_Form.PictureBox_Logo.ImageLocation).Height
-            Logo_Cap = Image_Scale_Factor * Image.FromFile(Master_Form.Active_Form.PictureBox_Logo.ImageLocation).Width
+            Using Logo_Image As Image = Image.FromFile(Master_Form.Active_Form.PictureBox_Logo.ImageLocation)
+                Image_Scale_Factor = Margin_y / Logo_Image.Height
+                Logo_Cap = Image_Scale_Factor * Logo_Image.Width
 
-            ' The logo is indented 15 mm from the left margin.
-            Cur_X = Convert_MMToPoint(Print_Form.Margines_Left) + Convert_MMToPoint(15)
-            Cur_Y = Print_Form.Cur_Y
-            e.Graphics.DrawImage(Image.FromFile(Master_Form.Active_Form.PictureBox_Logo.ImageLocation), Cur_X, Cur_Y, Logo_Cap, Margin_y)
+                ' The logo is indented 15 mm from the left margin.
+                Cur_X = Convert_MMToPoint(Print_Form.Margines_Left) + Convert_MMToPoint(15)
+                Cur_Y = Print_Form.Cur_Y
+                e.Graphics.DrawImage(Logo_Image, Cur_X, Cur_Y, Logo_Cap, Margin_y)
+            End Using
 
         End If
 
