@@ -136,6 +136,7 @@ Module PrintDishedEnds_STD
         Dim _Y As Long = Print_Form.Y_0
 
         e.Graphics.DrawImage(Obraz_, _X, _Y, Width_, Height_)
+        Obraz_.Dispose()
 
         Print_Form.Cur_X = Convert_MMToPoint(CLng(Print_Form.Margines_Left))
         ' The cursor moves down by the drawn height and back to the left margin. Without this, the
@@ -866,11 +867,11 @@ Module PrintDishedEnds_STD
 
         End If
 
-        ' CInt(True) is -1 and CInt(False) is 0 in Visual Basic, so this sum is -1 only when
-        ' exactly one of DISHEDEND_W7 and DISHEDEND_W8 is True. With both True the sum is -2 and
-        ' the K range row is skipped. The form name row on page one tests each flag for True
+        ' CInt(True) is -1 and CInt(False) is 0 in Visual Basic, so this sum is -2 only when
+        ' both DISHEDEND_W7 and DISHEDEND_W8 are True. In every other flag state the sum is 0 or -1
+        ' and the K range row is skipped. The form name row on page one tests each flag for True
         ' separately, so check both places when changing how these flags are read.
-        If (CInt(Print_Form.DISHEDEND_W7) + CInt(Print_Form.DISHEDEND_W8)) = -1 Then
+        If (CInt(Print_Form.DISHEDEND_W7) + CInt(Print_Form.DISHEDEND_W8)) = -2 Then
             Text_String = "1,7<=K<=2,2"
             PrintText_STD(2, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
