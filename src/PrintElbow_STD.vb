@@ -147,6 +147,7 @@ Module PrintElbow_STD
         ' The image is drawn at the scaled size rather than its natural size. The width and height
         ' passed here must match the offsets used to centre it and to place the text below it.
         e.Graphics.DrawImage(Elbow_Image, X_Tmp, Y_Tmp, Wysokosc_Chapter, Przerwa)
+        Elbow_Image.Dispose()
 
         Print_Form.Cur_X = Convert_MMToPoint(CLng(Print_Form.Margines_Left))
         ' Text after the drawing starts exactly one drawn height below where the drawing began. If
@@ -584,7 +585,7 @@ Module PrintElbow_STD
 
         ' The extrados factor (R1/D1 + 0,25)/(R1/D1 + 0,5) stays below 1. At R1/D1 = 1.5 it gives
         ' 1.75/2.0 = 0.875, which is why emin is normally the intrados value.
-        Text_String = "eext=PSxD1/(2xfTSxZ+PS)*((R/D1)+0,25)/((R1/D1)+0,5)"
+        Text_String = "eext=PSxD1/(2xfTSxZ+PS)*((R1/D1)+0,25)/((R1/D1)+0,5)"
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
