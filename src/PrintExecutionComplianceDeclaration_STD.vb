@@ -107,13 +107,13 @@ Module PrintExecutionComplianceDeclaration_STD
             Text_String = Trim(Master_Form.Active_Form.TextBox_ProjectName.Text)
         End If
         If Master_Form.Active_Form.RichTextBox_ProjectAdress.Text <> "" Then
-            Text_String = Text_String + ", " + Trim(Master_Form.Active_Form.RichTextBox_ProjectAdress.Text)
+            Text_String = Text_String + If(Text_String <> "", ", ", "") + Trim(Master_Form.Active_Form.RichTextBox_ProjectAdress.Text)
         End If
         If Master_Form.Active_Form.TextBox_InvestorName.Text <> "" Then
-            Text_String = Text_String + ", " + Master_Form.Active_Form.TextBox_InvestorName.Text
+            Text_String = Text_String + If(Text_String <> "", ", ", "") + Master_Form.Active_Form.TextBox_InvestorName.Text
         End If
         If Master_Form.Active_Form.RichTextBox_InvestorAdress.Text <> "" Then
-            Text_String = Text_String + ", " + Master_Form.Active_Form.RichTextBox_InvestorAdress.Text
+            Text_String = Text_String + If(Text_String <> "", ", ", "") + Master_Form.Active_Form.RichTextBox_InvestorAdress.Text
         End If
         Call PrintExecutionDeclarationCompliance_Table(0, 0, Row_Height_Client, Print_STD_SetUp.Font_Bold_14,
                                                        5, Text_String,
