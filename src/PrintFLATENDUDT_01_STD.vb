@@ -145,6 +145,7 @@ Module PrintFLATENDUDT_01_STD
         Start_Photo_X = CLng(Print_Form.Page_Szerokosc / 2 - Photo_Print_SzerokoscPoint / 2)
         Start_Photo_Y = Print_Form.Y_0
         e.Graphics.DrawImage(Photo_Print, Start_Photo_X, Start_Photo_Y, Photo_Print_SzerokoscPoint, Photo_Print_WysokoscPoint)
+        Photo_Print.Dispose()
         ' After the picture, the cursor goes back to the left margin and down by the drawn height,
         ' so the next row starts under the drawing instead of over it. Any change to the half-size
         ' scale above must keep this height in step.
