@@ -57,6 +57,7 @@ Partial Module PrintFlangeType01_STD
         dX = (Print_Form.Page_Szerokosc / 2) - (picX / 2)
         dY = Print_Form.Y_0
         e.Graphics.DrawImage(img, dX, dY, picX, picY)
+        img.Dispose()
 
         '=======================================================================
         ' Przesuniecie do czesci zapisu Tekstu pod pkt. nad Rysunkiem
