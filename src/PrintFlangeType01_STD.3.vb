@@ -215,8 +215,8 @@ Partial Module PrintFlangeType01_STD
 
 
         ' If SelectedIndex is neither 0 nor 1, as with -1 when nothing is selected, neither branch
-        ' runs and Text_String still holds the separator set just above, so that separator is
-        ' printed as the value.
+        ' runs and Text_String stays empty, so no value is printed.
+        Text_String = ""
         If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
 
             ' Items holds Objects; this assignment relies on implicit conversion to String. The
