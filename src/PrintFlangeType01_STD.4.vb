@@ -61,6 +61,7 @@ Partial Module PrintFlangeType01_STD
         ' DrawImage does not move the report cursor. The two lines below must advance it, or the
         ' next rows would print over the image.
         e.Graphics.DrawImage(img, X_Local, Y_Local, Image_Width, Image_Heigth)
+        img.Dispose()
 
         ' Later rows start again at the left margin, which is converted from millimetres.
         Print_Form.Cur_X = Convert_MMToPoint(Print_Form.Margines_Left)
