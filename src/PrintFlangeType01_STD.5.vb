@@ -54,6 +54,7 @@ Partial Module PrintFlangeType01_STD
         Y_0 = Print_Form.Y_0
 
         e.Graphics.DrawImage(Img01, X_0, Y_0, Szerokosc, Wysokosc)
+        Img01.Dispose()
 
         ' The cursor returns to the left margin and drops by the drawn height. Rows printed after
         ' this start below the picture instead of over it. This must happen before the next
