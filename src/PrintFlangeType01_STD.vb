@@ -130,6 +130,7 @@ Partial Module PrintFlangeType01_STD
         ' Passing a width and height scales the image to them. DrawImage does not move
         ' Print_Form's cursor.
         e.Graphics.DrawImage(PRINT_Image, PRINT_X_0, PRINT_Y_0, PRINT_Img_Width, PRINT_Img_Height)
+        PRINT_Image.Dispose()
 
         ' The cursor is moved by hand to the left margin, just below the image. Without this, the
         ' following rows would print over the drawing.
