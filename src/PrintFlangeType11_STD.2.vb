@@ -71,6 +71,7 @@ Partial Module PrintFlangeType11_STD
         Yd = Print_Form.Y_0
 
         e.Graphics.DrawImage(StandardFlangePictureBox2, Xd, Yd, W_Image_Bitmap, H_Image_Bitmap)
+        StandardFlangePictureBox2.Dispose()
         ' The cursor returns to the left margin, which is held in millimetres and converted here.
         ' Without this, the next row would start where the text before the picture stopped.
         Print_Form.Cur_X = Convert_MMToPoint(Print_Form.Margines_Left)
