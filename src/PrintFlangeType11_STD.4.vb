@@ -43,6 +43,7 @@ Partial Module PrintFlangeType11_STD
         Dim X_Pic As Int64 = Print_Form.Page_Szerokosc / 2 - Image_tmp_Width / 2
         Dim Y_Pic As Int64 = Print_Form.Y_0
         e.Graphics.DrawImage(Image_Pic, X_Pic, Y_Pic, Image_tmp_Width, Image_tmp_Height)
+        Image_Pic.Dispose()
         ' DrawImage does not move the cursor. Without these two lines the next rows would print
         ' over the picture. The left margin is stored in millimetres, so it is converted first.
         Print_Form.Cur_X = Convert_MMToPoint(Print_Form.Margines_Left)
