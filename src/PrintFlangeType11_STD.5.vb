@@ -51,6 +51,7 @@ Partial Module PrintFlangeType11_STD
         ' Passing a width and height scales the picture to exactly half its pixel size, whatever
         ' resolution is stored in the image. The top edge is the cursor position saved just above.
         e.Graphics.DrawImage(myimage, X_0, Y_0, Szerokosc, Wysokosc)
+        myimage.Dispose()
         '---------------------------------------------
 
         Print_Form.Cur_X = Convert_MMToPoint(Print_Form.Margines_Left)
