@@ -404,7 +404,7 @@ Partial Module PrintFlangeType11_STD
                         Text_String, Brushes.Black, Brushes.White, _
                         False, e)
 
-        Text_String = "Total moment acting upon flange for assembly condition MA"
+        Text_String = "Total moment acting upon flange for assembly condition"
         If LanguagePrint_Get_Word("PrintFlangeType11_Page_07", "BoltMA") <> "" Then Text_String = LanguagePrint_Get_Word("PrintFlangeType11_Page_07", "BoltMA")
         Text_String += " MA [Nm]"
         PrintText_STD( _
