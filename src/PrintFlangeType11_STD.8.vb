@@ -185,7 +185,7 @@ Partial Module PrintFlangeType11_STD
         Text_String = Format(Print_Form.VARIABLE_C17, Print_Form.Accuracy_02)
 
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = "C18=(C5*C7*C12+C2*C8*C14+C3*C8*C10-(C14*C7C3+C8^2*C5+C12*C2*C10))/C16"
+        Text_String = "C18=(C5*C7*C12+C2*C8*C14+C3*C8*C10-(C14*C7*C3+C8^2*C5+C12*C2*C10))/C16"
         PrintText_STD(1, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
