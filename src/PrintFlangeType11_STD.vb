@@ -117,6 +117,7 @@ Partial Module PrintFlangeType11_STD
         ' Passing width and height scales the image into that box rather than drawing it at its
         ' native size.
         e.Graphics.DrawImage(Picture_Flange_01, X0, Y0, Picture_Flange_01_Width, Picture_Flange_01_Hieght)
+        Picture_Flange_01.Dispose()
 
         ' DrawImage does not move the text cursor. Without these two lines, the next text would be
         ' printed over the picture.
