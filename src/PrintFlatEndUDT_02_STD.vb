@@ -142,6 +142,7 @@ Module PrintFLATENDUDT_02_STD
         ' DrawImage scales the picture into the width by height box whose top-left corner is x0,
         ' y0.
         e.Graphics.DrawImage(flatEndImage, x0, y0, width, height)
+        flatEndImage.Dispose()
         'nowe pozycje
         Print_Form.Cur_X = Convert_MMToPoint(Print_Form.Margines_Left)
         ' Text after the picture must start below it. Cur_Y moves down by the drawn height, and
