@@ -25,14 +25,16 @@ Module PrintHeader_STD
         If IfLogo = True Then
             ' The scale keeps the aspect ratio. If 15 mm comes to 42 points and the image is 200
             ' by 100, the ratio is 0.42 and the width is 84.
-            RatioImage = iLogo_Heigth / Image.FromFile(Master_Form.Active_Form.PictureBox_Logo.ImageLocation).Height
-            iLogo_Width = RatioImage * Image.FromFile(Master_Form.Active_Form.PictureBox_Logo.ImageLocation).Width
-            ' This puts the logo's right edge on the right margin.
-            iLogo_Pozycja_Width = Print_Form.Page_Szerokosc - Convert_MMToPoint(Print_Form.Margines_Right) - iLogo_Width
-            ' The logo top uses Cur_Y as left by the first PrintText_STD call, before Cur_Y is
-            ' reset to 0 below.
-            iLogo_Pozycja_Heigth = Print_Form.Cur_Y
-            e.Graphics.DrawImage(Image.FromFile(Master_Form.Active_Form.PictureBox_Logo.ImageLocation), iLogo_Pozycja_Width, iLogo_Pozycja_Heigth, iLogo_Width, iLogo_Heigth)
+            Using LogoImage As Image = Image.FromFile(Master_Form.Active_Form.PictureBox_Logo.ImageLocation)
+                RatioImage = iLogo_Heigth / LogoImage.Height
+                iLogo_Width = RatioImage * LogoImage.Width
+                ' This puts the logo's right edge on the right margin.
+                iLogo_Pozycja_Width = Print_Form.Page_Szerokosc - Convert_MMToPoint(Print_Form.Margines_Right) - iLogo_Width
+                ' The logo top uses Cur_Y as left by the first PrintText_STD call, before Cur_Y is
+                ' reset to 0 below.
+                iLogo_Pozycja_Heigth = Print_Form.Cur_Y
+                e.Graphics.DrawImage(LogoImage, iLogo_Pozycja_Width, iLogo_Pozycja_Heigth, iLogo_Width, iLogo_Heigth)
+            End Using
         End If
 
         Print_Form.Cur_X = Convert_MMToPoint(Print_Form.Margines_Left)
