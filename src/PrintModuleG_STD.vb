@@ -281,9 +281,9 @@ Module PrintModuleG_STD
     Public Sub PrintModuleG_Page_03(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
 
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)
-        ' This compares the combo box text, not its index. Only the "PL" entry gets the last
+        ' This compares the same index as page 2. Every entry except the first gets the last
         ' chapter 4 bullet on this page, translated through key Punktor45.
-        If Print_Form.ComboBox_PrintLanguage.Text = "PL" Then
+        If Print_Form.ComboBox_PrintLanguage.SelectedIndex <> 0 Then
             Text_String = SpecialChar.Character_01
             PrintText_STD(1, 1, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
             Text_String = "carry out the final inspection referred to in point 3.2.1 of Annex I (Directive 2014/68/EU), perform or have performed the proof test referred to in point 3.2.2 of Annex I (Directive 2014/68/EU), and examine the safety devices, if applicable."
