@@ -77,7 +77,7 @@ Module PrintModuleH_STD
         End If
         PrintText_MultiLine_STD(2, 4, Print_STD_SetUp.Font_Normal_11, 4, Text_String, e)
 
-        Text_String = "Conformity based on full quality assurance is the conformity assessment procedure whereby the manufacturer fulfils the obligations laid down in points 2 and 5, and ensures and declares on his sole responsibility that the pressure equipment concerned satisfies the requirements of Directive 2014/68/EN that apply to it."
+        Text_String = "Conformity based on full quality assurance is the conformity assessment procedure whereby the manufacturer fulfils the obligations laid down in points 2 and 5, and ensures and declares on his sole responsibility that the pressure equipment concerned satisfies the requirements of Directive 2014/68/EU that apply to it."
         If LanguagePrint_Get_Word("PrintModuleH_Page_01", "Description1") <> "" Then
             Text_String = LanguagePrint_Get_Word("PrintModuleH_Page_01", "Description1")
         End If
