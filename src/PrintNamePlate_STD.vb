@@ -40,9 +40,11 @@ Module PrintNamePlate_STD
         Dim Width_Point As Integer = Convert_MMToPoint(NamePlate_Width)
         Dim Height_Point As Integer = Convert_MMToPoint(NamePlate_Height)
         If Print_Form.ComboBox_PrintLanguage.Text = "EN" Then
+            NamePlate_PL.Dispose()
             NamePlate_PL = My.Resources.NamePlate_EN
         End If
         If Print_Form.ComboBox_PrintLanguage.Text = "PL" Then
+            NamePlate_PL.Dispose()
             NamePlate_PL = My.Resources.NamePlate_PL
         End If
         ' These are ratios of the box to the image. Below 1 means the image is larger than the box
@@ -84,6 +86,7 @@ Module PrintNamePlate_STD
         Print_Form.X_0 = Convert_MMToPoint(x)
         Print_Form.Y_0 = Convert_MMToPoint(y)
         e.Graphics.DrawImage(NamePlate_PL, Print_Form.X_0, Print_Form.Y_0, Width_Point, Height_Point)
+        NamePlate_PL.Dispose()
         x = 56
         y = 80
         Print_Form.X_0 = Convert_MMToPoint(x)
