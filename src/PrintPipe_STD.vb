@@ -130,6 +130,7 @@ Module PrintPipe_STD
         ' The width and height arguments draw the resource at half its pixel size, matching the
         ' sizes used for centring and for the cursor move below.
         e.Graphics.DrawImage(Image_Pipe, X_Sphere, Y_Sphere, Page_Image_width, Page_Image_height)
+        Image_Pipe.Dispose()
 
         ' Text after the drawing restarts at Print_Form.Margines_Left, passed through
         ' Convert_MMToPoint, not at the X where the picture was drawn.
