@@ -162,6 +162,7 @@ Module PrintPressureTestReport_STD
             Text_String = Language_STD.LanguagePrint_Get_Word("PrintPressureTestReport_Page_01", "TestMedium")
         End If
         PrintBoltReport_BasicDataTable(1, 1, 8, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, True, e)
+        Text_String = ""
         ' Only the first two items of the medium list have a printed wording. Each is taken from
         ' the combo box item and then replaced by its TestPressureType_0x translation if one
         ' exists. Adding a third medium type needs its own branch here.
