@@ -577,7 +577,7 @@ Module PrintPressureTest_STD
         Text_String = SpecialChar.Character_03
         PrintText_STD(1, 1, 7, SpecialChar.Font_Normal_12, 4, Text_String, System.Drawing.Brushes.Black, System.Drawing.Brushes.White, False, e)
 
-        Text_String = "If necessary, dry the pipeline by blowing dry air (dew point approx. 60°C)."
+        Text_String = "If necessary, dry the pipeline by blowing dry air (dew point approx. -60°C)."
         If (LanguagePrint_Get_Word("PrintPressureTest_Page_03", "Point_5_19") <> "") Then
             Text_String = LanguagePrint_Get_Word("PrintPressureTest_Page_03", "Point_5_19")
         End If
@@ -669,7 +669,7 @@ Module PrintPressureTest_STD
         ' The formula is printed as a fixed literal string. It is not translated and is not
         ' evaluated anywhere in this module, so editing it changes only the printed text. It uses
         ' a decimal comma, matching the other numbers in the English defaults.
-        Text_String = "Pend=(p2+1,0)*((273+t1)-(273+t2))-1,0"
+        Text_String = "Pend=(p2+1,0)*((273+t1)/(273+t2))-1,0"
         PrintText_STD(0, 0, 7, Print_STD_SetUp.Font_Normal_11, 5, Text_String, System.Drawing.Brushes.Black, System.Drawing.Brushes.White, False, e)
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", System.Drawing.Brushes.Black, System.Drawing.Brushes.White, False, e)
 
