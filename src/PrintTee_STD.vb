@@ -111,6 +111,7 @@ Module PrintTee_STD
         ' DrawImage with a width and height scales the picture to X_0 by Y_0 instead of using its
         ' native size.
         e.Graphics.DrawImage(ImageToPrint, X_Long, Y_Long, X_0, Y_0)
+        ImageToPrint.Dispose()
 
         ' DrawImage does not move the print cursor, so it is set by hand: X goes back to the left
         ' margin after converting it with Convert_MMToPoint.
@@ -531,7 +532,7 @@ Module PrintTee_STD
         PrintText_STD(2, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         ' This text is printed as it stands and is not parsed. The value printed below is TEE_di
         ' from Print_Form.
-        Text_String = "di=0,14*SQRT((D1*eas)"
+        Text_String = "di=0,14*SQRT(D1*eas)"
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
