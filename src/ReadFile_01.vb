@@ -127,6 +127,7 @@ Public Class ReadFile_01
         Temp_1_F02 = New BinaryReader(Temp_1_F01)
         ReDim Lista_File(0)
 
+        Try
         With Temp_1_F01
             .Position = 0
             ' BinaryReader.ReadString expects length-prefixed strings. The file must therefore be
@@ -140,10 +141,11 @@ Public Class ReadFile_01
                 Lista_File(UBound(Lista_File) - 1) = Temp_1_F02.ReadString
             Loop
         End With
-
+        Finally
         Temp_1_F02.Close()
         Temp_1_F01.Close()
         Temp_1_F01.Dispose()
+        End Try
 
         ' Strings before the "ProjectData" marker are skipped. The markers must appear in the
         ' order ProjectData, PipeConditions, PipeElements, PipeRemarks. If one is absent, the scan
