@@ -206,21 +206,21 @@ Partial Public Class Wymiary_Kolnierz
         If Norma_Kolnierz.Get_Flange_Type_Index(ComboBox_FlangeType.Text) = 0 Then
             ' The text is converted to a number for this comparison. Zero or a negative value
             ' skips the picker and goes to the message below.
-            If TextBox_C1.Text > 0 Then
+            If IsNumeric(TextBox_C1.Text) AndAlso TextBox_C1.Text > 0 Then
                 Norma_Material.en = TextBox_C1.Text
             Else
                 GoTo NoValue
             End If
         End If
         If Norma_Kolnierz.Get_Flange_Type_Index(ComboBox_FlangeType.Text) = 1 Then
-            If TextBox_C4.Text > 0 Then
+            If IsNumeric(TextBox_C4.Text) AndAlso TextBox_C4.Text > 0 Then
                 Norma_Material.en = TextBox_C4.Text
             Else
                 GoTo NoValue
             End If
         End If
         If Norma_Kolnierz.Get_Flange_Type_Index(ComboBox_FlangeType.Text) = 2 Then
-            If TextBox_H3.Text > 0 Then
+            If IsNumeric(TextBox_H3.Text) AndAlso TextBox_H3.Text > 0 Then
                 Norma_Material.en = TextBox_H3.Text
             Else
                 GoTo NoValue
