@@ -128,6 +128,7 @@ Public Class Wymiary_Sruba
     ''' </summary>
     Sub Klawisze()
         Dim L As New Label
+        Dim V As Double
         On Error GoTo L0
 
         Me.Button_OK.Enabled = False
@@ -136,6 +137,8 @@ Public Class Wymiary_Sruba
         If (Me.TextBox_ItemStandard.Text = "") Then Exit Sub
         If (Me.TextBox_BoltSize.Text = "") Then Exit Sub
         If (CDbl(Me.TextBox_Boltdb.Text) <= 0) Then Exit Sub
+        V = CDbl(Me.TextBox_BoltAs.Text)
+        V = CDbl(Me.TextBox_BoltPt.Text)
 
         If (Me.TextBox_MaterialStandard.Text = "") Then Exit Sub
         If (Me.TextBox_MaterialName.Text = "") Then Exit Sub
@@ -322,7 +325,7 @@ L0:
             End With
         End If
     End Sub
-    Private Sub ItemTextBox_TextChanged(sender As Object, e As EventArgs) Handles TextBox_MaterialStandard.TextChanged, TextBox_MaterialName.TextChanged, TextBox_ItemStandard.TextChanged, TextBox_BoltSize.TextChanged, TextBox_Boltdb.TextChanged, TextBox_BoltAs.TextChanged, TextBox_Item.TextChanged, TextBox_RPPokojowa.TextChanged, TextBox_RPObliczeniowa.TextChanged, TextBox_Rm.TextChanged
+    Private Sub ItemTextBox_TextChanged(sender As Object, e As EventArgs) Handles TextBox_MaterialStandard.TextChanged, TextBox_MaterialName.TextChanged, TextBox_ItemStandard.TextChanged, TextBox_BoltSize.TextChanged, TextBox_Boltdb.TextChanged, TextBox_BoltAs.TextChanged, TextBox_BoltPt.TextChanged, TextBox_Item.TextChanged, TextBox_RPPokojowa.TextChanged, TextBox_RPObliczeniowa.TextChanged, TextBox_Rm.TextChanged
         Me.Klawisze()
     End Sub
     Private Sub OKButton_Click(sender As Object, e As EventArgs) Handles Button_OK.Click
