@@ -164,6 +164,51 @@ Public Class Data_Tests
            End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Material_Lookup_Interpolates_Between_The_Rows_Nearest_The_Design_Temperature()
+        UI(Sub()
+               Dim L = New_List()
+               L.TextBox_Temperature.Text = "150"
+               Dim Dat = Master_Folder & "Data\Materials_XX.dat"
+               ' Rows at 20, 100, 200 (and 300) °C: Name, Number, band, Temp, Rp0,2, Rm min, Rm max, A, At, Type.
+               Write_Strings(Dat, "Material",
+                   "S355ML", "1.8834", "T<=16", "20", "355", "470", "630", "22", "0", "0",
+                   "S355ML", "1.8834", "T<=16", "100", "320", "470", "630", "22", "0", "0",
+                   "S355ML", "1.8834", "T<=16", "200", "290", "470", "630", "22", "0", "0",
+                   "S355ML", "1.8834", "T<=16", "300", "240", "470", "630", "22", "0", "0",
+                   "X5CrNi18-10", "1.4301", "T<=75", "20", "210", "520", "720", "45", "0", "1",
+                   "X5CrNi18-10", "1.4301", "T<=75", "100", "157", "450", "720", "45", "0", "1",
+                   "X5CrNi18-10", "1.4301", "T<=75", "200", "127", "400", "720", "45", "0", "1",
+                   "X5CrNi18-10", "1.4301", "T<=75", "300", "110", "380", "720", "45", "0", "1",
+                   "P355NH", "1.0565", "20<T<=40", "20", "345", "490", "630", "22", "0", "0",
+                   "P355NH", "1.0565", "T<=30", "100", "304", "490", "630", "22", "0", "0",
+                   "P355NH", "1.0565", "T<=30", "200", "254", "490", "630", "22", "0", "0", "End")
+               Dim Standards = {"EN 10028-5", "EN 10088-2", "EN 10216-3"}
+               Dim N = UBound(Normy)
+               ReDim Preserve Normy(N + Standards.Length)
+               For k = 0 To Standards.Length - 1
+                   Normy(N + k) = New Baza_Norm With {.NormName = Standards(k), .NormFile = "Materials_XX.dat", .NormDescription = "", .NormItem = "4", .NormMaterial = "0", .NormDim = "1", .PDFFile = ""}
+               Next
+               Try
+                   ' At 150 °C each lies halfway between its rows at 100 and 200 °C.
+                   For Each Test In {({"EN 10028-5", "1.8834", "10", "305", "470"}),
+                                     ({"EN 10088-2", "1.4301", "10", "142", "425"}),
+                                     ({"EN 10216-3", "1.0565", "25", "279", "490"})}
+                       With F().Obliczenia_Rura_01
+                           .Form_Event = "Add" : .Start()
+                           .TextBox_MaterialStandard.Text = Test(0) : .TextBox_MaterialName.Text = Test(1) : .TextBox_En1.Text = Test(2)
+                           .Add_Material()
+                           F().Norma_Material.Add()
+                           Assert.Equal({Test(0), Test(3), Test(4)}, {.TextBox_MaterialStandard.Text, .TextBox_RPObliczeniowa.Text, .TextBox_Rm.Text})
+                       End With
+                   Next
+               Finally
+                   File.Delete(Dat)
+                   MF().Load_Norm()
+               End Try
+           End Sub)
+    End Sub
+
     ''' <summary>Writes strings as the program's files hold them (BinaryWriter.Write(String)).</summary>
     Private Shared Sub Write_Strings(Name As String, ParamArray Items() As String)
         Using w As New BinaryWriter(File.Create(Name))
