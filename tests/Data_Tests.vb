@@ -209,6 +209,33 @@ Public Class Data_Tests
            End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Gasket_Lookup_Offers_A_Fractional_PN_Class_And_Writes_Its_Size()
+        UI(Sub()
+               New_List()
+               Dim Dat = Master_Folder & "Data\Gaskets_XX.dat"
+               Write_Strings(Dat, "Size", "2,5", "IBC", "50", "96", "61", "10", "IBC", "50", "107", "61", "Thickness", "2", "Material")
+               Dim N = UBound(Normy)
+               ReDim Preserve Normy(N + 1)
+               Normy(N) = New Baza_Norm With {.NormName = "XX gaskets", .NormFile = "Gaskets_XX.dat", .NormDescription = "", .NormItem = "6", .NormMaterial = "1", .NormDim = "0", .PDFFile = ""}
+               Try
+                   Dim Joint = F().Obliczenia_Kolnierz_01.MeToForm_Sender
+                   F().Obliczenia_Kolnierz_01.Flange_PN = 2.5 : F().Obliczenia_Kolnierz_01.Flange_DN = 50
+                   F().Wymiary_Uszczelka.Form_Sender = Joint : F().Wymiary_Uszczelka.Form_Event = "Add" : F().Wymiary_Uszczelka.Start()
+                   With F().Norma_Uszczelka
+                       .Form_Sender = Joint : .Standard_Set = "XX gaskets" : .Start() : .Load_Gasket_NormName() : .Show()
+                       .Button_OK.PerformClick()
+                   End With
+                   With F().Wymiary_Uszczelka
+                       Assert.Equal({"XX gaskets", "96", "61"}, {.TextBox_ItemStandard.Text, .TextBox_Uz.Text, .TextBox_Uw.Text})
+                   End With
+               Finally
+                   File.Delete(Dat)
+                   MF().Load_Norm()
+               End Try
+           End Sub)
+    End Sub
+
     ''' <summary>Writes strings as the program's files hold them (BinaryWriter.Write(String)).</summary>
     Private Shared Sub Write_Strings(Name As String, ParamArray Items() As String)
         Using w As New BinaryWriter(File.Create(Name))
