@@ -236,6 +236,24 @@ Public Class Data_Tests
            End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Material_Lookup_Starts_When_No_Standard_Holds_Materials()
+        UI(Sub()
+               New_List()
+               Try
+                   For k = 0 To UBound(Normy) - 1 : Normy(k).NormMaterial = "1" : Next
+                   For Each Sender In {F().Obliczenia_Rura_01.MeToForm_Sender, F().Wymiary_Uszczelka.MeToForm_Sender, F().Obliczenia_Rura_01.MeToForm_Sender}
+                       With F().Norma_Material
+                           .Standard_Set = "" : .Name_Set = "" : .Form_Sender = Sender : .Start()
+                           Assert.Equal(0, .ComboBox_Standard.Items.Count + .ComboBox_Name_01.Items.Count)
+                       End With
+                   Next
+               Finally
+                   MF().Load_Norm()
+               End Try
+           End Sub)
+    End Sub
+
     ''' <summary>Writes strings as the program's files hold them (BinaryWriter.Write(String)).</summary>
     Private Shared Sub Write_Strings(Name As String, ParamArray Items() As String)
         Using w As New BinaryWriter(File.Create(Name))
