@@ -70,7 +70,7 @@ Public Class Lista_Norm
             ' starting empty.
             .Columns.Clear()
             .Rows.Clear()
-            .Font = New Font(.Font.Size, 10)
+            .Font = New Font(.Font.FontFamily, 10)
             .AllowUserToAddRows = False
             .AllowUserToDeleteRows = False
             .AllowUserToResizeColumns = False
@@ -86,7 +86,7 @@ Public Class Lista_Norm
             .AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCellsExceptHeaders
             .ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
             .ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-            .ColumnHeadersDefaultCellStyle.Font = New Font(.ColumnHeadersDefaultCellStyle.Font.Size, 10)
+            .ColumnHeadersDefaultCellStyle.Font = New Font(.ColumnHeadersDefaultCellStyle.Font.FontFamily, 10)
             .ColumnHeadersDefaultCellStyle.Font = New Font(.ColumnHeadersDefaultCellStyle.Font, Drawing.FontStyle.Bold)
             .ColumnHeadersHeight = 50
             .RowTemplate.MinimumHeight = 50
