@@ -472,4 +472,53 @@ Public Class Lookup_Tests
                End Try
            End Sub)
     End Sub
+
+    <Fact>
+    Public Sub Flange_Material_Button_Before_The_Thickness_Asks_For_C1()
+        UI(Sub()
+               New_List()
+               ' The message box the button shows, read and closed by a timer.
+               Dim Message = ""
+               Dim Closer As New Timer With {.Interval = 100}
+               AddHandler Closer.Tick, Sub()
+                                           For Each Box As Form In Application.OpenForms
+                                               If Box.GetType().Name = "MessageBoxForm" Then
+                                                   Message = Box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Box)
+                                                   Box.Close()
+                                                   Exit For
+                                               End If
+                                           Next
+                                       End Sub
+               Closer.Start()
+               ' Type 01 is preselected and C1 still empty when the dialog opens.
+               With F().Wymiary_Kolnierz
+                   .Form_Sender = F().Obliczenia_Kolnierz_01.MeToForm_Sender : .Form_Event = "Add"
+                   Language_STD.Wymiary_Kolnierz_Language() : .Start() : .Show()
+                   .Button_MaterialStandard.PerformClick()
+                   .Close()
+               End With
+               Closer.Dispose()
+               Assert.Equal("Update thickness C1", Message)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Bolt_Dialog_Keeps_OK_Off_Without_Stress_Area_Or_Pitch()
+        UI(Sub()
+               New_List()
+               With F().Wymiary_Sruba
+                   .Form_Sender = F().Obliczenia_Kolnierz_01.MeToForm_Sender : .Form_Event = "Add" : .Start() : Language_STD.Wymiary_Sruba_Language() : .Show()
+                   .TextBox_ItemStandard.Text = "EN ISO 898-1" : .TextBox_BoltSize.Text = "M16" : .TextBox_Boltdb.Text = "16"
+                   .TextBox_BoltAs.Text = "157" : .TextBox_BoltPt.Text = "2"
+                   .TextBox_MaterialStandard.Text = "EN ISO 898-1" : .TextBox_MaterialName.Text = "8.8"
+                   .TextBox_RPPokojowa.Text = "640" : .TextBox_RPObliczeniowa.Text = "590" : .TextBox_Rm.Text = "800"
+                   Assert.True(.Button_OK.Enabled)
+                   .TextBox_BoltAs.Text = ""
+                   Assert.False(.Button_OK.Enabled)
+                   .TextBox_BoltAs.Text = "157" : .TextBox_BoltPt.Text = ""
+                   Assert.False(.Button_OK.Enabled)
+                   .Close()
+               End With
+           End Sub)
+    End Sub
 End Class
