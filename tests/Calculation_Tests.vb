@@ -174,6 +174,62 @@ Public Class Calculation_Tests
            End Sub)
     End Sub
 
+    ''' <summary>Elbow 33,7x2,6 R 38 of P235GH, as Elbow_Add picks it, not yet written.</summary>
+    Private Function Pick_Elbow() As Obliczenia_Luk_01
+        Dim E = F().Obliczenia_Luk_01
+        E.Form_Event = "Add" : Language_STD.Obliczenia_Luk_Language() : E.Start()
+        E.TextBox_Item.Text = "Elbow"
+        Pick_Material(E.MeToForm_Sender, 2.6)
+        With F().Norma_Luk
+            .Form_Sender = E.MeToForm_Sender : .Start() : .Load_Elbow_NormName()
+            Press(F().Norma_Luk, .Button_OK)
+        End With
+        Return E
+    End Function
+
+    <Fact>
+    Public Sub Elbow_Of_Austenitic_Steel_With_A_35_Takes_The_Larger_Room_Temperature_Stress()
+        UI(Sub()
+               New_List("100")
+               Dim E = Pick_Elbow()
+               ' Austenitic, A 35, Rp 320, Rm 580, Rp(TS) 250: f20 = max(320/1,5; min(580/3; 320/1,2))
+               ' = 213,33, fTS = 166,67. Test: max(1,25*100*213,33/166,67 = 160; 1,43*100 = 143).
+               E.ComboBox_MaterialType.SelectedIndex = 1
+               E.TextBox_RPPokojowa.Text = "320" : E.TextBox_RPObliczeniowa.Text = "250"
+               E.TextBox_Rm.Text = "580" : E.TextBox_AElongation.Text = "35"
+               Assert.Equal(160, CDbl(E.TextBox_TestPressure.Text))
+               E.Close()
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Elbow_En1_Cleared_After_A_Valid_Calculation_Disables_OK()
+        UI(Sub()
+               New_List("100")
+               Dim E = Pick_Elbow()
+               Assert.True(E.Button_OK.Enabled)
+               E.TextBox_En1.Text = ""
+               Assert.False(E.Button_OK.Enabled)
+               E.Close()
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Main_Diameter_Is_The_Band_Of_The_Largest_Item()
+        UI(Sub()
+               Dim L = New_List("100")
+               ' Pipe 1 33,7 (DN 25), then Pipe 2 26,9 (DN 20) below it in the list.
+               For Each Pipe In {({"Pipe 1", "33,7"}), ({"Pipe 2", "26,9"})}
+                   Dim R = Add_Pipe(L)
+                   R.TextBox_Item.Text = Pipe(0) : R.TextBox_D1.Text = Pipe(1)
+                   Press(R, R.Button_OK)
+               Next
+               Assert.Equal(2, L.DataGridView_PipeItems.RowCount)
+               Assert.Equal("26,9", L.DataGridView_PipeItems.Item("Dim_01", 1).Value)
+               Assert.Equal("25", L.TextBox_MainDimeter.Text)
+           End Sub)
+    End Sub
+
     <Fact>
     Public Sub Reducer_Add_Computes_The_Larger_End_And_Writes_Row()
         UI(Sub()
