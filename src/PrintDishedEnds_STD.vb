@@ -566,9 +566,9 @@ Module PrintDishedEnds_STD
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         ' Only indexes 0 and 1 assign a value here. With no selection (-1) or any later item,
-        ' Text_String still holds the separator set just above, and that separator is printed as
-        ' the test type. This reads the live combo box on the active form rather than a value kept
+        ' the test type stays empty. This reads the live combo box on the active form rather than a value kept
         ' on Print_Form, so the page shows the form as it is at print time.
+        Text_String = ""
         If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
             Text_String = Master_Form.Active_Form.ComboBox_TestPressureType.Items(0)
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00") <> "" Then

@@ -430,9 +430,9 @@ Module PrintElbow_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        ' Only indexes 0 and 1 set a value. With no selection (-1) or any other index, Text_String
-        ' still holds the separator assigned above, and that separator is printed in the value
-        ' column.
+        ' Only indexes 0 and 1 set a value. With no selection (-1) or any other index, the value
+        ' column stays empty.
+        Text_String = ""
         If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
             ' The combo item's own text is the fallback when the print language has no word for
             ' this entry. That text comes from the form, not from the fixed English defaults used

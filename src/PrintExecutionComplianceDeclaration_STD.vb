@@ -180,6 +180,7 @@ Module PrintExecutionComplianceDeclaration_STD
                                                        True, e)
         ' Only the first two combo entries are mapped. Each prints its print-language translation
         ' when one exists, otherwise the combo item text itself.
+        Text_String = ""
         If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
             Text_String = Master_Form.Active_Form.ComboBox_TestPressureType.Items(0)
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00") <> "" Then

@@ -520,9 +520,9 @@ Module PrintFLATENDUDT_01_STD
         Call PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         Call PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        ' Text_String still holds the separator character here, and only indexes 0 and 1 replace
-        ' it. With no selection (SelectedIndex -1) or a third item, the separator itself is
-        ' printed as the test type.
+        ' Only indexes 0 and 1 set the test type. With no selection (SelectedIndex -1) or a third
+        ' item, it stays empty.
+        Text_String = ""
         If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
             Text_String = CStr(Master_Form.Active_Form.ComboBox_TestPressureType.Items(0))
             ' The combo box item text is the fallback; a non-empty entry under Lista_00_Language

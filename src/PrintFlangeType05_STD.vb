@@ -878,8 +878,8 @@ Module PrintFlangeType05_STD
 
         ' Only indexes 0 and 1 are handled. The combo item text is the default, and a non-empty
         ' language entry for the matching key replaces it. For any other index, including -1 when
-        ' nothing is selected, Text_String still holds the separator set above, and that is what
-        ' the value cell prints.
+        ' nothing is selected, the value cell stays empty.
+        Text_String = ""
         If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
             ' Items returns Object, and this assignment relies on its implicit conversion to
             ' String.

@@ -185,6 +185,7 @@ Partial Module PrintFlangeType11_STD
         Call PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         ' Only indexes 0 and 1 set the value text. Index 0 uses the TestPressureType_00 entry and
         ' index 1 uses TestPressureType_01, so the order of the combo items must match these keys.
+        Text_String = ""
         If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then 'Hydrostatic test
             ' Items returns an Object, which is converted to a String on assignment. It is printed
             ' only when no translation exists.

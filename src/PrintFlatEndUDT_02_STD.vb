@@ -533,6 +533,7 @@ Module PrintFLATENDUDT_02_STD
         Text_String = Print_STD_SetUp.SeparatorChar   '":"
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         'values
+        Text_String = ""
         If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Hydrostaticky_Test Then
             ' The default text is the combo's own item at that index, and a language entry
             ' replaces it when present. Items returns an Object, and Option Strict Off lets it

@@ -417,6 +417,7 @@ Module PrintPipe_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         '
+        Text_String = ""
         If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
             ' The item text from the form's combo box is the default. A non-empty translation
             ' replaces it.

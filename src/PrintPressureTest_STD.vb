@@ -440,8 +440,8 @@ Module PrintPressureTest_STD
         ' the combo box on Master_Form.Active_Form at print time, so that form must exist and hold
         ' a selection while the page prints. Index 0 prints the 30-minute hydraulic text and index
         ' 1 the 10-minute pneumatic text, each with its own translation key suffix. For any other
-        ' index neither branch assigns Text_String, so it still holds the bullet character set
-        ' just above.
+        ' index neither branch assigns Text_String, so the bullet has no text.
+        Text_String = ""
         If (Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0) Then
             Text_String = "Carry out a strength test at PT for 30 minute."
             If (LanguagePrint_Get_Word("PrintPressureTest_Page_02", "Point_5_7_Hydraulic") <> "") Then

@@ -205,8 +205,9 @@ Module PrintProcessData_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        ' A SelectedIndex of -1 or above 1 matches neither branch, and the separator is left in
-        ' Text_String. The combo item text is the fallback when no translation exists.
+        ' A SelectedIndex of -1 or above 1 matches neither branch, and the value stays empty. The
+        ' combo item text is the fallback when no translation exists.
+        Text_String = ""
         If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
             Text_String = CStr(Master_Form.Active_Form.ComboBox_TestPressureType.Items.Item(0))
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00") <> "" Then

@@ -557,6 +557,7 @@ Module PrintReducer_STD
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         ' Only indexes 0 and 1 are handled. The untranslated fallback is the combo box's own item
         ' text, so the printed text follows the form's list when no translation exists.
+        Text_String = ""
         If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
             Text_String = CStr(Master_Form.Active_Form.ComboBox_TestPressureType.Items.Item(0))
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00") <> "" Then

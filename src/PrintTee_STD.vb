@@ -368,8 +368,8 @@ Module PrintTee_STD
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         ' The label follows the active form's combo box, not a value copied into Print_Form. Only
-        ' indexes 0 and 1 set Text_String, so one of those two must be selected when printing.
-        ' Otherwise the row prints whatever Text_String last held.
+        ' indexes 0 and 1 set Text_String. With any other index the value stays empty.
+        Text_String = ""
         If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
             ' Items(0) is an Object assigned to a String, which relies on implicit conversion. It
             ' is replaced by the translated word when the language file has one.
