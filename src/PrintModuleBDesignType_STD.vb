@@ -201,8 +201,7 @@ Module PrintModuleBDesignType_STD
         Call PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)
         ' Item 4.3 is printed here only when the language at index 0 is selected, and always in
         ' the built-in English because this branch does no translation lookup. Page 03 prints the
-        ' same item when the language text is "PL". Keep the two conditions in step when the
-        ' language list changes.
+        ' same item for every other entry ("PL").
         If My.Forms.Print_Form.ComboBox_PrintLanguage.SelectedIndex = 0 Then
             ' Advances from 4.2 to give "4.3.", matching the number page 03 assigns for the same
             ' item.
@@ -223,9 +222,9 @@ Module PrintModuleBDesignType_STD
         Chapter_Integer = 4
         Paragraph_Integer = 3
         ' This is the counterpart of the index-0 branch on page 02. For "PL", item 4.3 opens this
-        ' page instead and uses the Chapter43 translation. The test compares the displayed combo
-        ' text, not the selected index.
-        If (My.Forms.Print_Form.ComboBox_PrintLanguage.Text = "PL") Then
+        ' page instead and uses the Chapter43 translation. The test is the complement of page 02's,
+        ' so the item prints on one of the two pages whatever entry is selected.
+        If (My.Forms.Print_Form.ComboBox_PrintLanguage.SelectedIndex <> 0) Then
             Text_String = Chapter_Integer & "." & Paragraph_Integer & "."
             Call PrintText_STD(1, 1, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
             Text_String = "carry out appropriate examinations to check whether, where the solutions in the relevant harmonised standards have not been applied, the solutions adopted by the manufacturer meet the corresponding essential safety requirements of Directive 2014/68/EU."

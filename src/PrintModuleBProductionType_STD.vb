@@ -284,9 +284,9 @@ Module PrintModuleBProductionType_STD
 
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)
 
-        ' This page tests the combo by its displayed text, while Page_02 tests it by index.
-        ' Renaming the "PL" entry turns this branch off without touching Page_02.
-        If Print_Form.ComboBox_PrintLanguage.Text = "PL" Then
+        ' This is the complement of Page_02's index test, so every entry but the first ("PL")
+        ' prints the two items here.
+        If Print_Form.ComboBox_PrintLanguage.SelectedIndex <> 0 Then
 
             Text_String = "In particular, the notified body shall:"
             ' Looked up under the Page_03 section. The copy of this text on Page_02 has no key at
@@ -404,7 +404,7 @@ Module PrintModuleBProductionType_STD
 
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)
 
-        If Print_Form.ComboBox_PrintLanguage.Text = "PL" Then
+        If Print_Form.ComboBox_PrintLanguage.SelectedIndex <> 0 Then
 
             ' Set outright to 6 because Page_03 did not advance the counter for PL. Outside this
             ' branch the counter is whatever Page_03 left, so chapter 7 below reads 7 only if
@@ -495,7 +495,7 @@ Module PrintModuleBProductionType_STD
 
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)
 
-        If Print_Form.ComboBox_PrintLanguage.Text = "PL" Then
+        If Print_Form.ComboBox_PrintLanguage.SelectedIndex <> 0 Then
 
 
             Text_String = "Each notified body shall inform the other notified bodies concerning the EU-type examination certificates - production type and/or any additions thereto which it has refused, withdrawn, suspended or otherwise restricted, and, upon request, concerning the certificates and/or additions thereto which it has issued."

@@ -6,7 +6,7 @@ Imports System.Drawing.Printing
 ''' PrintPageEventArgs it is given. Each entry starts from English default text and replaces it with
 ''' Language_STD.LanguagePrint_Get_Word(section, key) when that returns a non-empty string. Page
 ''' ends move with the print language. Items that end a page when
-''' ComboBox_PrintLanguage.SelectedIndex is 0 open the next page when its Text is "PL". Every page
+''' ComboBox_PrintLanguage.SelectedIndex is 0 open the next page for any other index ("PL"). Every page
 ''' after the first therefore restates Chapter_Integer and Paragraph_Integer, so both layouts number
 ''' alike. The printed numbers must stay as they are, because the procedure text refers to its own
 ''' points (3.1, 3.2, 3.5, 4.1, 4.4, 5.3, 5.4 and others).
@@ -375,7 +375,7 @@ Module PrintModuleH1_STD
         ' "PL" counterpart of the index-0 block at the end of page 2. The item moves here so page
         ' 2 ends one entry earlier for that language. Its English default matches the text printed
         ' on page 2, so both layouts carry the same wording when no translation exists.
-        If Print_Form.ComboBox_PrintLanguage.Text = "PL" Then
+        If Print_Form.ComboBox_PrintLanguage.SelectedIndex <> 0 Then
 
             Text_String = SpecialChar.Character_01
             PrintText_STD(1, 1, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
@@ -524,7 +524,7 @@ Module PrintModuleH1_STD
         ' Under "PL" the 3.5 heading and its first sentence are printed here. Under index 0 they
         ' already ended page 3, and this page continues straight on with the Description10
         ' sentence of 3.5, with no heading of its own.
-        If Print_Form.ComboBox_PrintLanguage.Text = "PL" Then
+        If Print_Form.ComboBox_PrintLanguage.SelectedIndex <> 0 Then
 
             Text_String = Chapter_Integer & "." & Paragraph_Integer & "."
 
@@ -695,7 +695,7 @@ Module PrintModuleH1_STD
 
         ' "PL" counterpart of the two nested items printed at the end of page 4 under index 0. The
         ' rest of the nested list below prints for every language.
-        If Print_Form.ComboBox_PrintLanguage.Text = "PL" Then
+        If Print_Form.ComboBox_PrintLanguage.SelectedIndex <> 0 Then
 
             Text_String = SpecialChar.Character_02
             PrintText_STD(1, 1, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
@@ -841,7 +841,7 @@ Module PrintModuleH1_STD
         ' 4.6 either way.
         Chapter_Integer = 4
         Paragraph_Integer = 4
-        If Print_Form.ComboBox_PrintLanguage.Text = "PL" Then
+        If Print_Form.ComboBox_PrintLanguage.SelectedIndex <> 0 Then
 
             '4.4 
             Text_String = Chapter_Integer & "." & Paragraph_Integer & "."
@@ -1001,7 +1001,7 @@ Module PrintModuleH1_STD
 
         ' "PL" counterpart of the 5.2 heading and first item printed at the end of page 6 under
         ' index 0. Section and keys match page 6, so the wording is identical in both layouts.
-        If Print_Form.ComboBox_PrintLanguage.Text = "PL" Then
+        If Print_Form.ComboBox_PrintLanguage.SelectedIndex <> 0 Then
 
             '5.2 
             Text_String = Chapter_Integer & "." & Paragraph_Integer & "."
@@ -1194,7 +1194,7 @@ Module PrintModuleH1_STD
 
         ' "PL" counterpart of 5.5 from the end of page 7. Spacing between heading and text matches
         ' that block, so both layouts lay out the paragraph the same way.
-        If Print_Form.ComboBox_PrintLanguage.Text = "PL" Then
+        If Print_Form.ComboBox_PrintLanguage.SelectedIndex <> 0 Then
 
             Text_String = Chapter_Integer & "." & Paragraph_Integer & "."
 
