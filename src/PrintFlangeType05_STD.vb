@@ -116,6 +116,7 @@ Module PrintFlangeType05_STD
         ' rounds to even, 214.
         X = CLng((Print_Form.Page_Szerokosc / 2) - (Photo_Width_05 / 2)) : Y = Print_Form.Y_0
         e.Graphics.DrawImage(Photo, X, Y, Photo_Width_05, Photo_Height_05)
+        Photo.Dispose()
         ' The drawing does not advance the cursor by itself. Cur_X goes back to the left margin,
         ' which is held in millimetres and converted with Convert_MMToPoint before the next row is
         ' placed.
@@ -235,6 +236,7 @@ Module PrintFlangeType05_STD
         Print_Form.X_0 = Print_Form.Cur_X : Print_Form.Y_0 = Print_Form.Cur_Y
         X = CLng((Print_Form.Page_Szerokosc / 2) - (Photo_Width_05 / 2)) : Y = Print_Form.Y_0
         e.Graphics.DrawImage(Photo, X, Y, Photo_Width_05, Photo_Height_05)
+        Photo.Dispose()
         Print_Form.Cur_X = Convert_MMToPoint(CLng(Print_Form.Margines_Left))
         Print_Form.Cur_Y = Print_Form.Y_0 + Photo_Height_05
 
@@ -316,6 +318,7 @@ Module PrintFlangeType05_STD
         Print_Form.X_0 = Print_Form.Cur_X : Print_Form.Y_0 = Print_Form.Cur_Y
         X = CLng((Print_Form.Page_Szerokosc / 2) - (Photo_Width_05 / 2)) : Y = Print_Form.Y_0
         e.Graphics.DrawImage(Photo, X, Y, Photo_Width_05, Photo_Height_05)
+        Photo.Dispose()
         Print_Form.Cur_X = Convert_MMToPoint(CLng(Print_Form.Margines_Left))
         Print_Form.Cur_Y = Print_Form.Y_0 + Photo_Height_05
 
@@ -521,6 +524,7 @@ Module PrintFlangeType05_STD
         Print_Form.X_0 = Print_Form.Cur_X : Print_Form.Y_0 = Print_Form.Cur_Y
         X = CLng((Print_Form.Page_Szerokosc / 2) - (Photo_Width_05 / 2)) : Y = Print_Form.Y_0
         e.Graphics.DrawImage(Photo, X, Y, Photo_Width_05, Photo_Height_05)
+        Photo.Dispose()
         Print_Form.Cur_X = Convert_MMToPoint(CLng(Print_Form.Margines_Left))
         Print_Form.Cur_Y = Print_Form.Y_0 + Photo_Height_05
 
@@ -652,6 +656,7 @@ Module PrintFlangeType05_STD
         Print_Form.X_0 = Print_Form.Cur_X : Print_Form.Y_0 = Print_Form.Cur_Y
         X = CLng((Print_Form.Page_Szerokosc / 2) - (Photo_Width_05 / 2)) : Y = Print_Form.Y_0
         e.Graphics.DrawImage(Photo, X, Y, Photo_Width_05, Photo_Height_05)
+        Photo.Dispose()
         Print_Form.Cur_X = Convert_MMToPoint(CLng(Print_Form.Margines_Left))
         Print_Form.Cur_Y = Print_Form.Y_0 + Photo_Height_05
 

@@ -183,6 +183,7 @@ Module PrintReducer_STD
         Dim Zmienna_temp_02_Long As Long = Print_Form.Y_0
 
         e.Graphics.DrawImage(Reducer_Image, Zmienna_temp_01_Long, Zmienna_temp_02_Long, Szerokosc_rzeczywista_TimgGraphics, Wysokosc_rzeczywista_TimgGraphics)
+        Reducer_Image.Dispose()
 
         ' Returns the cursor to the left margin, converted from millimetres, so the next row
         ' starts at the margin rather than at the drawing's left edge.
