@@ -97,21 +97,20 @@ Module PrintDesignComplianceDeclaration_STD
 
             Text_String = ""
             ' Joins the project and investor details with ", ", skipping empty fields. "Plant A"
-            ' and investor "X" give "Plant A, X". If the project name is empty but a later field
-            ' is set, the line starts with ", ".
+            ' and investor "X" give "Plant A, X".
             If Master_Form.Active_Form.TextBox_ProjectName.Text <> "" Then
                 Text_String = Trim(Master_Form.Active_Form.TextBox_ProjectName.Text)
             End If
             ' Only the project fields are trimmed. Line breaks inside either address are kept in
             ' the joined text.
             If Master_Form.Active_Form.RichTextBox_ProjectAdress.Text <> "" Then
-                Text_String = Text_String & ", " & Trim(Master_Form.Active_Form.RichTextBox_ProjectAdress.Text)
+                Text_String = Text_String & If(Text_String <> "", ", ", "") & Trim(Master_Form.Active_Form.RichTextBox_ProjectAdress.Text)
             End If
             If Master_Form.Active_Form.TextBox_InvestorName.Text <> "" Then
-                Text_String = Text_String & ", " & Master_Form.Active_Form.TextBox_InvestorName.Text
+                Text_String = Text_String & If(Text_String <> "", ", ", "") & Master_Form.Active_Form.TextBox_InvestorName.Text
             End If
             If Master_Form.Active_Form.RichTextBox_InvestorAdress.Text <> "" Then
-                Text_String = Text_String & ", " & Master_Form.Active_Form.RichTextBox_InvestorAdress.Text
+                Text_String = Text_String & If(Text_String <> "", ", ", "") & Master_Form.Active_Form.RichTextBox_InvestorAdress.Text
             End If
             Call PrintDesignDeclarationCompliance_Table(0, 0, Row_Height_Client, Print_STD_SetUp.Font_Bold_14, 5, Text_String, Brushes.Black, Brushes.White, True, e)
         '---------------------------------------------------------------------------------------------------------------------------------    
