@@ -119,6 +119,17 @@ Public Class Print_Tests
     End Sub
 
     <Fact>
+    Public Sub Printed_Formulas_Of_The_Elbow_And_Tee_Read_As_Computed()
+        If Run("lpstat", "-v") = "" Then Exit Sub
+        UI(Sub() New_List_With_Items())
+        Dim Text = Run("pdftotext", """" & Print_To_PDF() & """ -")
+        ' Elbow page 3, extrados at design conditions: the bend radius R1 on both sides (Obliczenia_Luk_01: RD/D1).
+        Assert.Contains("eext=PSxD1/(2xfTSxZ+PS)*((R1/D1)+0,25)/((R1/D1)+0,5)", Text)
+        ' Tee page 3: the opening diameter with its brackets balanced.
+        Assert.Contains("di=0,14*SQRT(D1*eas)", Text)
+    End Sub
+
+    <Fact>
     Public Sub PL_Turns_A_New_List_A_Dialog_And_The_Printout_Polish_And_EN_Turns_Them_Back()
         Dim Printer = Run("lpstat", "-v") <> ""
         UI(Sub()
