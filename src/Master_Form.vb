@@ -732,6 +732,7 @@ ErrorHandler:
         If Me.Active_Form.TabControl.SelectedTab.Name = Me.Active_Form.TabPage_PipeItems.Name Then
             ' Edit works on the first selected row only.
             LineNumber = Me.Active_Form.DataGridView_PipeItems.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+            If LineNumber < 0 Then Exit Sub
 
             'Obliczenia - Item
             If Me.Active_Form.DataGridView_PipeItems.Item("Item_Type", LineNumber).Value = Obliczenia_Rura_01.Item_Type Then
@@ -800,6 +801,7 @@ ErrorHandler:
         'Tabcontrol
         If Me.Active_Form.TabControl.SelectedTab.Name = Me.Active_Form.TabPage_Remarks.Name Then
             LineNumber = Me.Active_Form.DataGridView_Remarks.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+            If LineNumber < 0 Then Exit Sub
             Remark.Edit(LineNumber)
             Remark.ShowDialog()
         Else
@@ -831,6 +833,7 @@ ErrorHandler:
             Tablica_ItemName = ""
 
             LineNumber = Me.Active_Form.DataGridView_PipeItems.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+            If LineNumber < 0 Then Exit Sub
             Tablica_ItemName = Me.Active_Form.DataGridView_PipeItems.Item("Item_Name", LineNumber).Value
 
             ' Removes every row whose Item_Name matches the selected row, not just that row. The
@@ -864,6 +867,7 @@ ErrorHandler:
         'Tabcontrol
         If Me.Active_Form.TabControl.SelectedTab.Name = Me.Active_Form.TabPage_Remarks.Name Then
             LineNumber = Me.Active_Form.DataGridView_Remarks.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+            If LineNumber < 0 Then Exit Sub
             Me.Active_Form.DataGridView_Remarks.Rows.RemoveAt(LineNumber)
             Call Me.Active_Form.Numbering_Uwagi()
         End If
