@@ -310,14 +310,14 @@ Public Class Obliczenia_Kolnierz_05
         DataGridView_ItemList.Rows.Clear()
         DataGridView_ItemList.Columns.Clear()
 
-        DataGridView_ItemList.Font = New Font(DataGridView_ItemList.Font.Size, 10)
+        DataGridView_ItemList.Font = New Font(DataGridView_ItemList.Font.FontFamily, 10)
         DataGridView_ItemList.AllowUserToAddRows = False
         DataGridView_ItemList.AllowUserToDeleteRows = False
         DataGridView_ItemList.AllowUserToResizeColumns = False
         DataGridView_ItemList.AllowUserToResizeRows = False
         DataGridView_ItemList.MultiSelect = False
         DataGridView_ItemList.SelectionMode = DataGridViewSelectionMode.FullRowSelect
-        DataGridView_ItemList.ColumnHeadersDefaultCellStyle.Font = New Font(DataGridView_ItemList.ColumnHeadersDefaultCellStyle.Font.Size, 10)
+        DataGridView_ItemList.ColumnHeadersDefaultCellStyle.Font = New Font(DataGridView_ItemList.ColumnHeadersDefaultCellStyle.Font.FontFamily, 10)
         DataGridView_ItemList.ColumnHeadersDefaultCellStyle.Font = New Font(DataGridView_ItemList.ColumnHeadersDefaultCellStyle.Font, Drawing.FontStyle.Bold)
         DataGridView_ItemList.ColumnHeadersHeight = 50
         DataGridView_ItemList.RowTemplate.MinimumHeight = 50
@@ -739,13 +739,13 @@ Public Class Obliczenia_Kolnierz_05
             If A_ >= 35 Then
 
                 F_20 = Rpo_ / 1.5
-                ' When Rm is positive, Rp/1.5 is replaced by min(Rm/3, Rp/1.2). Example: Rp 220,
-                ' Rm 520 gives 173.33 and 183.33, so F_20 = 173.33. F_Test is then min(209, 234) =
-                ' 209.
+                ' When Rm is positive, F_20 is the larger of Rp/1.5 and min(Rm/3, Rp/1.2). Example:
+                ' Rp 220, Rm 520 gives max(146.67, min(173.33, 183.33)) = 173.33. F_Test is then
+                ' min(209, 234) = 209.
                 If Rm_ > 0 Then
                     F_20_S_1 = Rm_ / 3
                     F_20_S_2 = Rpo_ / 1.2
-                    F_20 = Math.Min(F_20_S_1, F_20_S_2)
+                    F_20 = Math.Max(F_20, Math.Min(F_20_S_1, F_20_S_2))
                 End If
 
                 F_TS = ((RpoTS_ / 1.5))
@@ -1891,6 +1891,8 @@ Line_Error:
         If DataGridView_ItemList.RowCount > 0 Then
 
             Row = DataGridView_ItemList.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+            ' Without a selected row, GetFirstRow returns -1 and nothing is removed.
+            If Row < 0 Then Exit Sub
             DataGridView_ItemList.Rows.RemoveAt(Row)
 
         End If

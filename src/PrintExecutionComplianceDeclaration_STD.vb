@@ -107,13 +107,13 @@ Module PrintExecutionComplianceDeclaration_STD
             Text_String = Trim(Master_Form.Active_Form.TextBox_ProjectName.Text)
         End If
         If Master_Form.Active_Form.RichTextBox_ProjectAdress.Text <> "" Then
-            Text_String = Text_String + ", " + Trim(Master_Form.Active_Form.RichTextBox_ProjectAdress.Text)
+            Text_String = Text_String + If(Text_String <> "", ", ", "") + Trim(Master_Form.Active_Form.RichTextBox_ProjectAdress.Text)
         End If
         If Master_Form.Active_Form.TextBox_InvestorName.Text <> "" Then
-            Text_String = Text_String + ", " + Master_Form.Active_Form.TextBox_InvestorName.Text
+            Text_String = Text_String + If(Text_String <> "", ", ", "") + Master_Form.Active_Form.TextBox_InvestorName.Text
         End If
         If Master_Form.Active_Form.RichTextBox_InvestorAdress.Text <> "" Then
-            Text_String = Text_String + ", " + Master_Form.Active_Form.RichTextBox_InvestorAdress.Text
+            Text_String = Text_String + If(Text_String <> "", ", ", "") + Master_Form.Active_Form.RichTextBox_InvestorAdress.Text
         End If
         Call PrintExecutionDeclarationCompliance_Table(0, 0, Row_Height_Client, Print_STD_SetUp.Font_Bold_14,
                                                        5, Text_String,
@@ -180,6 +180,7 @@ Module PrintExecutionComplianceDeclaration_STD
                                                        True, e)
         ' Only the first two combo entries are mapped. Each prints its print-language translation
         ' when one exists, otherwise the combo item text itself.
+        Text_String = ""
         If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
             Text_String = Master_Form.Active_Form.ComboBox_TestPressureType.Items(0)
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00") <> "" Then

@@ -142,6 +142,7 @@ Module PrintFLATENDUDT_02_STD
         ' DrawImage scales the picture into the width by height box whose top-left corner is x0,
         ' y0.
         e.Graphics.DrawImage(flatEndImage, x0, y0, width, height)
+        flatEndImage.Dispose()
         'nowe pozycje
         Print_Form.Cur_X = Convert_MMToPoint(Print_Form.Margines_Left)
         ' Text after the picture must start below it. Cur_Y moves down by the drawn height, and
@@ -532,6 +533,7 @@ Module PrintFLATENDUDT_02_STD
         Text_String = Print_STD_SetUp.SeparatorChar   '":"
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         'values
+        Text_String = ""
         If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Hydrostaticky_Test Then
             ' The default text is the combo's own item at that index, and a language entry
             ' replaces it when present. Items returns an Object, and Option Strict Off lets it

@@ -130,6 +130,7 @@ Module PrintPipe_STD
         ' The width and height arguments draw the resource at half its pixel size, matching the
         ' sizes used for centring and for the cursor move below.
         e.Graphics.DrawImage(Image_Pipe, X_Sphere, Y_Sphere, Page_Image_width, Page_Image_height)
+        Image_Pipe.Dispose()
 
         ' Text after the drawing restarts at Print_Form.Margines_Left, passed through
         ' Convert_MMToPoint, not at the X where the picture was drawn.
@@ -416,6 +417,7 @@ Module PrintPipe_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         '
+        Text_String = ""
         If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
             ' The item text from the form's combo box is the default. A non-empty translation
             ' replaces it.

@@ -183,6 +183,7 @@ Module PrintReducer_STD
         Dim Zmienna_temp_02_Long As Long = Print_Form.Y_0
 
         e.Graphics.DrawImage(Reducer_Image, Zmienna_temp_01_Long, Zmienna_temp_02_Long, Szerokosc_rzeczywista_TimgGraphics, Wysokosc_rzeczywista_TimgGraphics)
+        Reducer_Image.Dispose()
 
         ' Returns the cursor to the left margin, converted from millimetres, so the next row
         ' starts at the margin rather than at the drawing's left edge.
@@ -557,6 +558,7 @@ Module PrintReducer_STD
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         ' Only indexes 0 and 1 are handled. The untranslated fallback is the combo box's own item
         ' text, so the printed text follows the form's list when no translation exists.
+        Text_String = ""
         If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
             Text_String = CStr(Master_Form.Active_Form.ComboBox_TestPressureType.Items.Item(0))
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00") <> "" Then
