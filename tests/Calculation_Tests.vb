@@ -1,5 +1,5 @@
 '------------------------------------------------------------------------------
-' Calculations (issue 4): the item picker and the pipe, elbow, reducer, tee and dished end
+' Calculations: the item picker and the pipe, elbow, reducer, tee and dished end
 ' dialogs, driven as Master_Form's Add/Edit and the dialogs' own buttons drive them.
 ' Data: EN 10216-2 P235GH (T<=16: 20 °C Rp 235, Rm 360, A 25, type 0; 100 °C Rp 198), list at
 ' TS 20, C0 = C2 = 0, hydro test. Type 0 stresses: f20 = min(235/1,5; 360/2,4) = 150,
