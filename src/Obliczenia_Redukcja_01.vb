@@ -563,7 +563,7 @@ Off1:
         Dim D1_I As Double
         Dim D1_Z As Double
         Dim En1 As Double
-        Dim En1Min As Double
+        Dim EnMin As Double
         Dim C0 As Double
         Dim C1 As Double
         Dim C2 As Double
@@ -615,16 +615,15 @@ On1: On Error GoTo Off1
         e1min_TS = CDbl(TextBox_DesignPressure.Text) / 10 * D1 / (2 * F_TS * Z + (CDbl(TextBox_DesignPressure.Text) / 10)) * (1 / Math.Cos(Alfa / 2))
         e2min_TS = CDbl(TextBox_DesignPressure.Text) / 10 * D2 / (2 * F_TS * Z + (CDbl(TextBox_DesignPressure.Text) / 10)) * (1 / Math.Cos(Alfa / 2))
 
-        ' The thicker requirement governs, so En1Min holds the maximum of both ends despite its
-        ' name.
-        En1Min = Math.Max(e1min_TS, e2min_TS)
-        emin_obl = En1Min
+        ' The thicker requirement governs, so EnMin holds the maximum of both ends.
+        EnMin = Math.Max(e1min_TS, e2min_TS)
+        emin_obl = EnMin
 
         With TextBox_EminDesign
-            .Text = Trim(Format(En1Min, Print_Form.Accuracy_02))
+            .Text = Trim(Format(EnMin, Print_Form.Accuracy_02))
         End With
 
-        Eord = En1Min + C0 + C1 + C2
+        Eord = EnMin + C0 + C1 + C2
         eord_obl = Eord
 
         With TextBox_EordDesign
@@ -694,7 +693,7 @@ Off1:
         Dim D1_I As Double
         Dim D1_Z As Double
         Dim En1 As Double
-        Dim En1Min As Double
+        Dim EnMin As Double
         Dim C0 As Double
         Dim C1 As Double
         Dim C2 As Double
@@ -738,14 +737,14 @@ On1: On Error GoTo Off1
         e1min_test = P_Test_Hydro / 10 * D1 / (2 * F_Test * Z + (P_Test_Hydro / 10)) * (1 / Math.Cos(Alfa / 2))
         e2min_test = P_Test_Hydro / 10 * D2 / (2 * F_Test * Z + (P_Test_Hydro / 10)) * (1 / Math.Cos(Alfa / 2))
 
-        En1Min = Math.Max(e1min_test, e2min_test)
-        emin_test = En1Min
+        EnMin = Math.Max(e1min_test, e2min_test)
+        emin_test = EnMin
 
         With TextBox_EminTest
-            .Text = Trim(Format(En1Min, Print_Form.Accuracy_02))
+            .Text = Trim(Format(EnMin, Print_Form.Accuracy_02))
         End With
 
-        Eord = En1Min + C0 + C1 + C2
+        Eord = EnMin + C0 + C1 + C2
         eord_test = Eord
 
         With TextBox_EordTest

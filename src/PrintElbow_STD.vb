@@ -26,8 +26,8 @@ Module PrintElbow_STD
 
         Dim X_Tmp As Long
         Dim Y_Tmp As Long
-        Dim Przerwa As Integer
-        Dim Wysokosc_Chapter As Integer
+        Dim Wysokosc As Integer
+        Dim Szerokosc As Integer
         Dim Elbow_Image As Image
 
         ' Both counters go back to 1 at the top of the first page. Pages 2 and 3 do not reset
@@ -129,10 +129,9 @@ Module PrintElbow_STD
         Elbow_Image = My.Resources.Elbow
         ' The drawing is scaled to half its pixel size in both directions, and the result is
         ' truncated into an Integer by the usual VB rounding, ties going to even. A 800 x 600
-        ' resource is drawn 400 x 300, and a width of 401 gives 200.5, which becomes 200. The name
-        ' Wysokosc_Chapter here holds the drawn width and Przerwa holds the drawn height.
-        Wysokosc_Chapter = Elbow_Image.Width * 0.5
-        Przerwa = Elbow_Image.Height * 0.5
+        ' resource is drawn 400 x 300, and a width of 401 gives 200.5, which becomes 200.
+        Szerokosc = Elbow_Image.Width * 0.5
+        Wysokosc = Elbow_Image.Height * 0.5
 
         ' The cursor is saved before anything else moves it, because the image top and the new
         ' Cur_Y below are both measured from this Y_0.
@@ -141,19 +140,19 @@ Module PrintElbow_STD
 
         ' This centres the drawing across the page. With Page_Szerokosc 600 and a drawn width of
         ' 400, X_Tmp = 300 - 200 = 100, which leaves 100 free on each side.
-        X_Tmp = Print_Form.Page_Szerokosc * 0.5 - Wysokosc_Chapter * 0.5
+        X_Tmp = Print_Form.Page_Szerokosc * 0.5 - Szerokosc * 0.5
         Y_Tmp = Print_Form.Y_0
 
         ' The image is drawn at the scaled size rather than its natural size. The width and height
         ' passed here must match the offsets used to centre it and to place the text below it.
-        e.Graphics.DrawImage(Elbow_Image, X_Tmp, Y_Tmp, Wysokosc_Chapter, Przerwa)
+        e.Graphics.DrawImage(Elbow_Image, X_Tmp, Y_Tmp, Szerokosc, Wysokosc)
         Elbow_Image.Dispose()
 
         Print_Form.Cur_X = Convert_MMToPoint(CLng(Print_Form.Margines_Left))
         ' Text after the drawing starts exactly one drawn height below where the drawing began. If
         ' the half-height scale above changes, this offset changes with it. Cur_X goes back to the
         ' left margin, converted from millimetres to points.
-        Print_Form.Cur_Y = Print_Form.Y_0 + Przerwa
+        Print_Form.Cur_Y = Print_Form.Y_0 + Wysokosc
 
         'Margines dla listy
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)

@@ -48,16 +48,16 @@ Partial Module PrintFlangeType11_STD
         Dim Yd As Long
 
         '--- Flange Cross Section Scheme (from RESOURCES)
-        Dim StandardFlangePictureBox2 As Image
+        Dim Flange_Image As Image
         ' This picture belongs to flange type 11. A copy of this routine for another type must
         ' load that type's picture instead.
-        StandardFlangePictureBox2 = My.Resources.Flange11B
-        W_Image_Bitmap = StandardFlangePictureBox2.Width
+        Flange_Image = My.Resources.Flange11B
+        W_Image_Bitmap = Flange_Image.Width
         ' VB "/" divides as floating point, and storing the result in an Integer rounds to the
         ' nearest value, with ties going to even. For example, a width of 601 gives 300.5, which
         ' is stored as 300. The picture is drawn at half its pixel size.
         W_Image_Bitmap = W_Image_Bitmap / 2
-        H_Image_Bitmap = StandardFlangePictureBox2.Height
+        H_Image_Bitmap = Flange_Image.Height
         H_Image_Bitmap = H_Image_Bitmap / 2
 
         ' The picture's top-left origin is taken from wherever the text above ended.
@@ -70,8 +70,8 @@ Partial Module PrintFlangeType11_STD
         Xd = Print_Form.Page_Szerokosc / 2 - W_Image_Bitmap / 2
         Yd = Print_Form.Y_0
 
-        e.Graphics.DrawImage(StandardFlangePictureBox2, Xd, Yd, W_Image_Bitmap, H_Image_Bitmap)
-        StandardFlangePictureBox2.Dispose()
+        e.Graphics.DrawImage(Flange_Image, Xd, Yd, W_Image_Bitmap, H_Image_Bitmap)
+        Flange_Image.Dispose()
         ' The cursor returns to the left margin, which is held in millimetres and converted here.
         ' Without this, the next row would start where the text before the picture stopped.
         Print_Form.Cur_X = Convert_MMToPoint(Print_Form.Margines_Left)

@@ -31,51 +31,51 @@ Module PrintNamePlate_STD
         '-------------- start LINE --------------
         PrintLine_STD(0, 0, e)
         '-------------- end LINE -----------------
-        Dim NamePlate_PL As Image
+        Dim NamePlate_Image As Image
         ' The Polish image is the default, so any print language other than "EN" or "PL" still
         ' gets the Polish plate.
-        NamePlate_PL = My.Resources.NamePlate_PL
+        NamePlate_Image = My.Resources.NamePlate_PL
 
         Dim Label01 As New Label
         Dim Width_Point As Integer = Convert_MMToPoint(NamePlate_Width)
         Dim Height_Point As Integer = Convert_MMToPoint(NamePlate_Height)
         If Print_Form.ComboBox_PrintLanguage.Text = "EN" Then
-            NamePlate_PL.Dispose()
-            NamePlate_PL = My.Resources.NamePlate_EN
+            NamePlate_Image.Dispose()
+            NamePlate_Image = My.Resources.NamePlate_EN
         End If
         If Print_Form.ComboBox_PrintLanguage.Text = "PL" Then
-            NamePlate_PL.Dispose()
-            NamePlate_PL = My.Resources.NamePlate_PL
+            NamePlate_Image.Dispose()
+            NamePlate_Image = My.Resources.NamePlate_PL
         End If
         ' These are ratios of the box to the image. Below 1 means the image is larger than the box
         ' on that side. Example: a 1000 x 500 px image in a 600 x 460 point box gives 0.6 and
         ' 0.92.
-        Dim ScaleWidth_Double As Double = Width_Point / NamePlate_PL.Width
-        Dim ScaleHeight_Double As Double = Height_Point / NamePlate_PL.Height
+        Dim ScaleWidth_Double As Double = Width_Point / NamePlate_Image.Width
+        Dim ScaleHeight_Double As Double = Height_Point / NamePlate_Image.Height
         ' Each branch scales both sides by the smaller factor below 1, so the plate fits and keeps
         ' its aspect ratio. The example above is drawn at 600 x 300. The Double results are
         ' rounded to whole points when stored.
         If ScaleHeight_Double >= 1 And ScaleWidth_Double < 1 Then
-            Height_Point = ScaleWidth_Double * NamePlate_PL.Height
-            Width_Point = ScaleWidth_Double * NamePlate_PL.Width
+            Height_Point = ScaleWidth_Double * NamePlate_Image.Height
+            Width_Point = ScaleWidth_Double * NamePlate_Image.Width
         ElseIf ScaleWidth_Double >= 1 And ScaleHeight_Double < 1 Then
-            Height_Point = ScaleHeight_Double * NamePlate_PL.Height
-            Width_Point = ScaleHeight_Double * NamePlate_PL.Width
+            Height_Point = ScaleHeight_Double * NamePlate_Image.Height
+            Width_Point = ScaleHeight_Double * NamePlate_Image.Width
         ElseIf ScaleHeight_Double < 1 And ScaleWidth_Double < 1 Then
             ' Equal factors match neither branch, so the box size is kept. That box already has
             ' the image's proportions.
             If ScaleHeight_Double < ScaleWidth_Double Then
-                Height_Point = ScaleHeight_Double * NamePlate_PL.Height
-                Width_Point = ScaleHeight_Double * NamePlate_PL.Width
+                Height_Point = ScaleHeight_Double * NamePlate_Image.Height
+                Width_Point = ScaleHeight_Double * NamePlate_Image.Width
             ElseIf ScaleWidth_Double < ScaleHeight_Double Then
-                Height_Point = ScaleWidth_Double * NamePlate_PL.Height
-                Width_Point = ScaleWidth_Double * NamePlate_PL.Width
+                Height_Point = ScaleWidth_Double * NamePlate_Image.Height
+                Width_Point = ScaleWidth_Double * NamePlate_Image.Width
             End If
         ElseIf ScaleWidth_Double >= 1 And ScaleHeight_Double >= 1 Then
             ' When both factors are 1 or more, the image is drawn at its pixel size, not stretched
             ' to the box.
-            Height_Point = NamePlate_PL.Height
-            Width_Point = NamePlate_PL.Width
+            Height_Point = NamePlate_Image.Height
+            Width_Point = NamePlate_Image.Width
         Else
         End If
         ' This is the plate origin in millimetres on the page. The field positions below are
@@ -85,8 +85,8 @@ Module PrintNamePlate_STD
         y = 60
         Print_Form.X_0 = Convert_MMToPoint(x)
         Print_Form.Y_0 = Convert_MMToPoint(y)
-        e.Graphics.DrawImage(NamePlate_PL, Print_Form.X_0, Print_Form.Y_0, Width_Point, Height_Point)
-        NamePlate_PL.Dispose()
+        e.Graphics.DrawImage(NamePlate_Image, Print_Form.X_0, Print_Form.Y_0, Width_Point, Height_Point)
+        NamePlate_Image.Dispose()
         x = 56
         y = 80
         Print_Form.X_0 = Convert_MMToPoint(x)

@@ -299,13 +299,13 @@ Module PrintProcessData_STD
         ' Blank line so the image does not touch the chapter rule above.
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)
 
-        Dim Bitmap As Image = Master_Form.Active_Form.PictureBox_CEStatus.Image
+        Dim CEStatus_Image As Image = Master_Form.Active_Form.PictureBox_CEStatus.Image
         ' "/" on Integers yields a Double, and assigning it to an Integer rounds half to even. So
         ' the image prints at a quarter of its pixel size: a width of 530 gives 132.5, stored as
         ' 132, while 534 gives 133.5, stored as 134. A Nothing image in PictureBox_CEStatus throws
         ' here.
-        Dim W As Integer = Bitmap.Width / 4
-        Dim H As Integer = Bitmap.Height / 4
+        Dim W As Integer = CEStatus_Image.Width / 4
+        Dim H As Integer = CEStatus_Image.Height / 4
         ' Records the cursor as the image origin. Y_0 is reused below to place the next line under
         ' the image.
         Print_Form.X_0 = Print_Form.Cur_X
@@ -314,7 +314,7 @@ Module PrintProcessData_STD
         ' Page_Szerokosc 600 and W 132, X is 300 - 66 = 234.
         Dim X As Int64 = (Print_Form.Page_Szerokosc / 2) - (W / 2)
         Dim Y As Int64 = Print_Form.Y_0
-        e.Graphics.DrawImage(Bitmap, CSng(X), CSng(Y), CSng(W), CSng(H))
+        e.Graphics.DrawImage(CEStatus_Image, CSng(X), CSng(Y), CSng(W), CSng(H))
 
         ' Returns the cursor to the left margin and moves it down by the drawn image height.
         ' Without this, the next paragraph would print over the CE image, because DrawImage does

@@ -32,7 +32,7 @@ Partial Public Class Print_Form
 
         Dim Template As Integer = 0
         Dim Label_Temp_TempNa_TemplateValue As New Label
-        Dim Label_Temp_TempID_TemplateValue As Integer = 0
+        Dim Template_ID As Integer = 0
 
         'Prehľadávanie v PrintTemplate
         For Template = 0 To UBound(PrintTemplate)
@@ -42,7 +42,7 @@ Partial Public Class Print_Form
 
                 ' Column 0 holds the template name and column 1 its ID; the first matching name
                 ' wins, and 0 is returned when none matches.
-                Label_Temp_TempID_TemplateValue = PrintTemplate(Template, 1)
+                Template_ID = PrintTemplate(Template, 1)
                 Exit For
 
             End If
@@ -50,7 +50,7 @@ Partial Public Class Print_Form
         Next
 
         'Vratenie ID z template
-        Return Label_Temp_TempID_TemplateValue
+        Return Template_ID
 
     End Function
     Public Sub Load_LanguageComboBox()

@@ -8,11 +8,11 @@ Partial Public Class Print_Form
 
     Public Sub PrintScale()
 
-        Dim Page_Szerokosc_int As Single
-        Dim Page_Wysokosc_int As Single
+        Dim A4_Szerokosc As Single
+        Dim A4_Wysokosc As Single
 
-        Page_Szerokosc_int = Convert_MMToPoint(210)
-        Page_Wysokosc_int = Convert_MMToPoint(297)
+        A4_Szerokosc = Convert_MMToPoint(210)
+        A4_Wysokosc = Convert_MMToPoint(297)
 
         Dim X, Y As Single
 
@@ -21,12 +21,12 @@ Partial Public Class Print_Form
 
         ' X stays 1 unless Page_Szerokosc is below the converted A4 width, then becomes their
         ' ratio, under one.
-        If Page_Szerokosc_int > Page_Szerokosc = True Then
-            X = Page_Szerokosc / Page_Szerokosc_int
+        If A4_Szerokosc > Page_Szerokosc = True Then
+            X = Page_Szerokosc / A4_Szerokosc
         End If
 
-        If Page_Wysokosc_int > Page_Wysokosc = True Then
-            Y = Page_Wysokosc / Page_Wysokosc_int
+        If A4_Wysokosc > Page_Wysokosc = True Then
+            Y = Page_Wysokosc / A4_Wysokosc
         End If
 
         ' The smaller ratio wins, so Page_Scale never exceeds one; X 0.8, Y 0.9 gives 0.8.

@@ -200,7 +200,7 @@ Partial Public Class Wymiary_Kolnierz
     Sub Add(SelRow As Integer)
 
         Dim iSelRow As Integer = 0
-        Dim row_No As Integer = 0
+        Dim col_No As Integer = 0
 
         If Form_Sender = Obliczenia_Kolnierz_01.MeToForm_Sender Then
             With Obliczenia_Kolnierz_01
@@ -214,11 +214,11 @@ Partial Public Class Wymiary_Kolnierz
                     iSelRow = SelRow
                 End If
 
-                ' Despite its name, row_No walks the column indexes. Every column except index 0
+                ' col_No walks the column indexes. Every column except index 0
                 ' is reset to "0" first, so columns not written below hold "0" rather than values
                 ' left from the row's earlier contents. Column 0 is left untouched.
-                For row_No = 1 To .DataGridView_ItemList.ColumnCount - 1
-                    .DataGridView_ItemList(row_No, iSelRow).Value = "0"
+                For col_No = 1 To .DataGridView_ItemList.ColumnCount - 1
+                    .DataGridView_ItemList(col_No, iSelRow).Value = "0"
                 Next
 
                 ' Item_Name is taken from the sender's own TextBox_Item (leading dot), while
@@ -293,8 +293,8 @@ Partial Public Class Wymiary_Kolnierz
 
                 ' Same reset as in the first list: columns 1 onward become "0" before the real
                 ' values are written.
-                For row_No = 1 To .DataGridView_ItemList.ColumnCount - 1
-                    .DataGridView_ItemList(row_No, iSelRow).Value = "0"
+                For col_No = 1 To .DataGridView_ItemList.ColumnCount - 1
+                    .DataGridView_ItemList(col_No, iSelRow).Value = "0"
                 Next
 
                 .DataGridView_ItemList.Item("Item_Type", iSelRow).Value = .Item_Type
