@@ -474,7 +474,7 @@ ErrorHandler:
 
         Dim FileHeader As String = ""
         Dim FileVersion As Double = 0
-        Dim lText As Integer = 0
+        Dim Child_Index As Integer = 0
         Dim Tablica(0) As String
 
         Dim Lb As New Label
@@ -484,13 +484,13 @@ ErrorHandler:
         ' A window opened from a file has the full path as its Text. A matching Text means the
         ' file is already open, and that window is brought forward instead of opening a second
         ' copy.
-        For lText = 0 To MdiChildren.Length - 1
+        For Child_Index = 0 To MdiChildren.Length - 1
             'Sprawdzanie czy plik jest otwarty
-            If MdiChildren(lText).Text = FileName Then
-                MdiChildren(lText).Select()
+            If MdiChildren(Child_Index).Text = FileName Then
+                MdiChildren(Child_Index).Select()
                 Exit Sub
             End If
-        Next lText
+        Next Child_Index
 
         'Check File Ver
 

@@ -319,10 +319,10 @@ Partial Public Class Norma_Material
 
         Dim i As Integer = (0)
         Dim MaD As String = (Master_Folder + Data_Dir)
-        Dim FakeItemType As Integer = (0)
+        Dim NormItem_Code As Integer = (0)
 
         Me.ComboBox_Standard.Items.Clear()
-        FakeItemType = (6)
+        NormItem_Code = (6)
 
         If Form_Sender = Obliczenia_Rura_01.MeToForm_Sender _
             Or Form_Sender = Obliczenia_Luk_01.MeToForm_Sender _
@@ -338,30 +338,30 @@ Partial Public Class Norma_Material
             For i = 1 To (UBound(Normy) - 1)
                 ' Only standards with NormMaterial 0 and an existing data file are offered.
                 ' NormItem below 6 selects the set for the calculation forms.
-                If Normy(i).NormMaterial = (0) And Normy(i).NormItem < FakeItemType And My.Computer.FileSystem.FileExists(MaD + Normy(i).NormFile) Then
+                If Normy(i).NormMaterial = (0) And Normy(i).NormItem < NormItem_Code And My.Computer.FileSystem.FileExists(MaD + Normy(i).NormFile) Then
                     Me.ComboBox_Standard.Items.Add(Normy(i).NormName)
                 End If
             Next
 
         End If
 
-        FakeItemType = (6)
+        NormItem_Code = (6)
 
         If Form_Sender = Wymiary_Uszczelka.MeToForm_Sender Then
             For i = 1 To (UBound(Normy) - 1)
                 ' The gasket form gets only the standards with NormItem exactly 6.
-                If Normy(i).NormMaterial = (0) And Normy(i).NormItem = FakeItemType And My.Computer.FileSystem.FileExists(MaD + Normy(i).NormFile) Then
+                If Normy(i).NormMaterial = (0) And Normy(i).NormItem = NormItem_Code And My.Computer.FileSystem.FileExists(MaD + Normy(i).NormFile) Then
                     Me.ComboBox_Standard.Items.Add(Normy(i).NormName)
                 End If
             Next
         End If
 
-        FakeItemType = (7)
+        NormItem_Code = (7)
 
         If Form_Sender = Wymiary_Sruba.MeToForm_Sender Then
             For i = 1 To (UBound(Normy) - 1)
                 ' The bolt form gets only the standards with NormItem exactly 7.
-                If Normy(i).NormMaterial = (0) And Normy(i).NormItem = FakeItemType And My.Computer.FileSystem.FileExists(MaD + Normy(i).NormFile) Then
+                If Normy(i).NormMaterial = (0) And Normy(i).NormItem = NormItem_Code And My.Computer.FileSystem.FileExists(MaD + Normy(i).NormFile) Then
                     Me.ComboBox_Standard.Items.Add(Normy(i).NormName)
                 End If
             Next

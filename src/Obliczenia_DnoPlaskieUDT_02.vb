@@ -287,7 +287,7 @@ ErrorHandler:
     Public Sub Liczymy_Naprezenia_I_Cisnienie()
         Dim ff_20 As Double = 0
         Dim ff_TS As Double = 0
-        Dim fj As Double = 0
+        Dim TestPressure_Lista As Double = 0
 
         Dim Label_Temp As New Label
         On Error GoTo ErrorHandler
@@ -361,16 +361,16 @@ ErrorHandler:
         P_Test_W2 = CDbl(Trim(Format(ff_TS, Print_Form.Accuracy_02)))
         ' A blank or non-numeric test pressure on the main form jumps to ErrorHandler, leaving
         ' P_Test_Hydro at 0 and TextBox_TestPressure with its previous text.
-        fj = CDbl(Master_Form.Active_Form.TextBox_TestPressure.Text)
+        TestPressure_Lista = CDbl(Master_Form.Active_Form.TextBox_TestPressure.Text)
 
         ff_20 = Math.Max(ff_20, ff_TS)
         ' The test pressure is never lower than the one already entered on the main form.
-        P_Test_Hydro = Math.Max(ff_20, fj)
+        P_Test_Hydro = Math.Max(ff_20, TestPressure_Lista)
 
         ' When both main-form selections are at index 1, the main form's value replaces the
         ' formula result.
         If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 And Master_Form.Active_Form.ComboBox_PneumaticType.SelectedIndex = 1 Then
-            P_Test_Hydro = CDbl(Trim(Format(fj, Print_Form.Accuracy_02)))
+            P_Test_Hydro = CDbl(Trim(Format(TestPressure_Lista, Print_Form.Accuracy_02)))
         End If
         TextBox_TestPressure.Text = Trim(Format(P_Test_Hydro, Print_Form.Accuracy_02))
         Exit Sub

@@ -32,7 +32,7 @@ Module PrintExecutionComplianceDeclaration_STD
         '
         ' Δεδομένα
         '
-        Const Language_Print_Peer As String = "PrintExecutionComplianceDeclaration"
+        Const List_Name As String = "PrintExecutionComplianceDeclaration"
 
         ' The only row drawn with empty text and the last flag set to False.
         Call PrintExecutionDeclarationCompliance_Table(0, 0, Row_Height_STD,
@@ -42,8 +42,8 @@ Module PrintExecutionComplianceDeclaration_STD
         Text_String = "Declaration of compliance for piping fabrication, installation and testing"
         ' Every label follows the same rule: the English text is kept unless the lookup returns a
         ' non-empty translation. The lookup is called twice, once to test and once to use.
-        If LanguagePrint_Get_Word(Language_Print_Peer, "Statement") <> "" Then
-            Text_String = LanguagePrint_Get_Word(Language_Print_Peer, "Statement")
+        If LanguagePrint_Get_Word(List_Name, "Statement") <> "" Then
+            Text_String = LanguagePrint_Get_Word(List_Name, "Statement")
         End If
         ' The title is always printed in upper case, whatever casing the translation has. ToUpper
         ' follows the current culture.
@@ -72,8 +72,8 @@ Module PrintExecutionComplianceDeclaration_STD
                                                True, e)
 
         Text_String = "Installed by"
-        If LanguagePrint_Get_Word(Language_Print_Peer, "InstalledBy") <> "" Then
-            Text_String = LanguagePrint_Get_Word(Language_Print_Peer, "InstalledBy")
+        If LanguagePrint_Get_Word(List_Name, "InstalledBy") <> "" Then
+            Text_String = LanguagePrint_Get_Word(List_Name, "InstalledBy")
         End If
         Call PrintExecutionDeclarationCompliance_Table(0, 0, Row_Height_DesignBy,
                                                        Print_STD_SetUp.Font_Normal_12, 4, Text_String, Brushes.Black, Brushes.White,
@@ -91,8 +91,8 @@ Module PrintExecutionComplianceDeclaration_STD
                                                        True, e)
 
         Text_String = "Installed for"
-        If LanguagePrint_Get_Word(Language_Print_Peer, "InstalledFor") <> "" Then
-            Text_String = LanguagePrint_Get_Word(Language_Print_Peer, "InstalledFor")
+        If LanguagePrint_Get_Word(List_Name, "InstalledFor") <> "" Then
+            Text_String = LanguagePrint_Get_Word(List_Name, "InstalledFor")
         End If
         Call PrintExecutionDeclarationCompliance_Table(0, 0, Row_Height_DesignFor,
                                                        Print_STD_SetUp.Font_Normal_12, 4, Text_String, Brushes.Black, Brushes.White,
@@ -154,8 +154,8 @@ Module PrintExecutionComplianceDeclaration_STD
         Text_String = "and Date"
         ' Looked up with LanguageMain_Get_Word rather than LanguagePrint_Get_Word, so the key has
         ' to exist in that table or the English fallback above is printed.
-        If LanguageMain_Get_Word(Language_Print_Peer, "TestPressureDate") <> "" Then
-            Text_String = LanguageMain_Get_Word(Language_Print_Peer, "TestPressureDate")
+        If LanguageMain_Get_Word(List_Name, "TestPressureDate") <> "" Then
+            Text_String = LanguageMain_Get_Word(List_Name, "TestPressureDate")
         End If
         ' Always prefixed with "PT [bar] ". The translated part only replaces the "and Date"
         ' suffix.
@@ -200,8 +200,8 @@ Module PrintExecutionComplianceDeclaration_STD
         ' Design declaration No
         Text_String = "Design examination declaration no./by"
         ' Label comes from LanguageMain_Get_Word, the same as the PT row.
-        If LanguageMain_Get_Word(Language_Print_Peer, "DesignExaminationDeclarationNo") <> "" Then
-            Text_String = LanguageMain_Get_Word(Language_Print_Peer, "DesignExaminationDeclarationNo")
+        If LanguageMain_Get_Word(List_Name, "DesignExaminationDeclarationNo") <> "" Then
+            Text_String = LanguageMain_Get_Word(List_Name, "DesignExaminationDeclarationNo")
         End If
         Call PrintExecutionDeclarationCompliance_Table(12, 12, Row_Height_DeclarationNo,
                                                        Print_STD_SetUp.Font_Normal_12, 4, Text_String, Brushes.Black, Brushes.White,
@@ -214,8 +214,8 @@ Module PrintExecutionComplianceDeclaration_STD
 
         ' DECLARATION
         Text_String = "We hereby declare that the above piping has been fabricated, installed, examined and tested in accordance with EN 13480"
-        If LanguagePrint_Get_Word(Language_Print_Peer, "Declaration") <> "" Then
-            Text_String = LanguagePrint_Get_Word(Language_Print_Peer, "Declaration")
+        If LanguagePrint_Get_Word(List_Name, "Declaration") <> "" Then
+            Text_String = LanguagePrint_Get_Word(List_Name, "Declaration")
         End If
         Call PrintExecutionDeclarationCompliance_Table(0, 0, Row_Height_Declaration,
                                                        Print_STD_SetUp.Font_Bold_14, 5, Text_String, Brushes.Black, Brushes.White,

@@ -10,8 +10,8 @@ Partial Public Class Print_Form
     Public Sub Tablica()
 
         ' i serves both as a loop counter and as the index of the row just added, and each block
-        ' sets it again before use. ccc holds the current column name or caption.
-        Dim i As Integer = 0, ccc As String = ""
+        ' sets it again before use. Caption_String holds the current column name or caption.
+        Dim i As Integer = 0, Caption_String As String = ""
         Dim Dimension_04 As Integer
         Dim Sort_Array() As Integer
         Dim Temp_Sort As Integer
@@ -48,29 +48,29 @@ Partial Public Class Print_Form
             ' Column 0 is the unnamed check column; a fixed width of 30 fits the box.
             .Columns(0).Width = 30
             '
-            ccc = "Chapter"
-            .Columns.Add(ccc, ccc)
-            .Columns(ccc).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(ccc).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+            Caption_String = "Chapter"
+            .Columns.Add(Caption_String, Caption_String)
+            .Columns(Caption_String).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(Caption_String).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
             ' Chapter fills the remaining width while Page and Item_Type size to their content.
             ' With grid-wide auto sizing off and user resizing blocked, these are the only width
             ' rules.
-            .Columns(ccc).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            .Columns(ccc).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(Caption_String).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+            .Columns(Caption_String).SortMode = DataGridViewColumnSortMode.NotSortable
             '
-            ccc = "Page"
-            .Columns.Add(ccc, ccc)
-            .Columns(ccc).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(ccc).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(ccc).AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
-            .Columns(ccc).SortMode = DataGridViewColumnSortMode.NotSortable
+            Caption_String = "Page"
+            .Columns.Add(Caption_String, Caption_String)
+            .Columns(Caption_String).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(Caption_String).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(Caption_String).AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
+            .Columns(Caption_String).SortMode = DataGridViewColumnSortMode.NotSortable
             '
-            ccc = "Item_Type"
-            .Columns.Add(ccc, ccc)
-            .Columns(ccc).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(ccc).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(ccc).AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
-            .Columns(ccc).SortMode = DataGridViewColumnSortMode.NotSortable
+            Caption_String = "Item_Type"
+            .Columns.Add(Caption_String, Caption_String)
+            .Columns(Caption_String).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(Caption_String).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(Caption_String).AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
+            .Columns(Caption_String).SortMode = DataGridViewColumnSortMode.NotSortable
             '
             For i = 0 To .Columns.Count - 1
                 .Columns(i).DefaultCellStyle.Font = Form_STD_NormalFont
@@ -92,21 +92,21 @@ Partial Public Class Print_Form
         ' Row 0 is a heading row inside the data. Each caption uses the language file word when
         ' the lookup returns text and the English literal otherwise, the same pattern used for
         ' every chapter below.
-        ccc = "Chapter"
+        Caption_String = "Chapter"
         If LanguageMain_Get_Word("PrintForm_Tablica", "Chapter") <> "" Then
-            ccc = LanguageMain_Get_Word("PrintForm_Tablica", "Chapter")
+            Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "Chapter")
         End If
-        DataGridView_Lista.Item("Chapter", i).Value = ccc
-        ccc = "Page"
+        DataGridView_Lista.Item("Chapter", i).Value = Caption_String
+        Caption_String = "Page"
         If LanguageMain_Get_Word("PrintForm_Tablica", "Page") <> "" Then
-            ccc = LanguageMain_Get_Word("PrintForm_Tablica", "Page")
+            Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "Page")
         End If
-        DataGridView_Lista.Item("Page", i).Value = ccc
-        ccc = "Item type"
+        DataGridView_Lista.Item("Page", i).Value = Caption_String
+        Caption_String = "Item type"
         If LanguageMain_Get_Word("PrintForm_Tablica", "Item_Type") <> "" Then
-            ccc = LanguageMain_Get_Word("PrintForm_Tablica", "Item_Type")
+            Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "Item_Type")
         End If
-        DataGridView_Lista.Item("Item_Type", i).Value = ccc
+        DataGridView_Lista.Item("Item_Type", i).Value = Caption_String
         ' The heading row is ticked as well, like every row this method adds.
         DataGridView_Lista.Rows(i).Cells(0).Value = True
         '--------------------------------------------------------
@@ -114,11 +114,11 @@ Partial Public Class Print_Form
 
         If PrintStatus_COVER = True Then
             DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-            ccc = "Front page"
+            Caption_String = "Front page"
             If LanguageMain_Get_Word("PrintForm_Tablica", "FrontPage") <> "" Then
-                ccc = LanguageMain_Get_Word("PrintForm_Tablica", "FrontPage")
+                Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "FrontPage")
             End If
-            DataGridView_Lista.Item("Chapter", i).Value = ccc
+            DataGridView_Lista.Item("Chapter", i).Value = Caption_String
             ' Item_Type holds the ChapterItemType value that identifies the chapter kind, while
             ' Chapter holds only the displayed caption.
             DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_Cover
@@ -127,11 +127,11 @@ Partial Public Class Print_Form
 
         If PrintStatus_LIST = True Then
             DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-            ccc = "List of contents"
+            Caption_String = "List of contents"
             If LanguageMain_Get_Word("PrintForm_Tablica", "TableOfContents") <> "" Then
-                ccc = LanguageMain_Get_Word("PrintForm_Tablica", "TableOfContents")
+                Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "TableOfContents")
             End If
-            DataGridView_Lista.Item("Chapter", i).Value = ccc
+            DataGridView_Lista.Item("Chapter", i).Value = Caption_String
             DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_List
             DataGridView_Lista.Rows(i).Cells(0).Value = True
         End If
@@ -141,11 +141,11 @@ Partial Public Class Print_Form
             ' empty category box drops it even when its print status is on.
             If My.Forms.Master_Form.Active_Form.TextBox_PEDCat.Text <> "" Then
                 DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                ccc = "Process data and PED clasification"
+                Caption_String = "Process data and PED clasification"
                 If LanguageMain_Get_Word("PrintForm_Tablica", "ProcessDataPED") <> "" Then
-                    ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ProcessDataPED")
+                    Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ProcessDataPED")
                 End If
-                DataGridView_Lista.Item("Chapter", i).Value = ccc
+                DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                 DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ProcessDataPED
                 DataGridView_Lista.Rows(i).Cells(0).Value = True
             End If
@@ -161,11 +161,11 @@ Partial Public Class Print_Form
             ' plate further down.
             If My.Forms.Master_Form.Active_Form.TextBox_PEDCat.Text = "0" Then
                 DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                ccc = "Conformity assesment procedure - SEP Module"
+                Caption_String = "Conformity assesment procedure - SEP Module"
                 If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleSEPDescription") <> "" Then
-                    ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleSEPDescription")
+                    Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleSEPDescription")
                 End If
-                DataGridView_Lista.Item("Chapter", i).Value = ccc
+                DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                 DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleSEP
                 DataGridView_Lista.Rows(i).Cells(0).Value = True
             End If
@@ -173,11 +173,11 @@ Partial Public Class Print_Form
             If My.Forms.Master_Form.Active_Form.TextBox_PEDCat.Text = My.Forms.Lista_00.PED_Category(1, 0) Then
                 '--------------------------------------------------------
                 DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                ccc = "Conformity assessment procedure - Module A"
+                Caption_String = "Conformity assessment procedure - Module A"
                 If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleADescription") <> "" Then
-                    ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleADescription")
+                    Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleADescription")
                 End If
-                DataGridView_Lista.Item("Chapter", i).Value = ccc
+                DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                 DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleA
                 DataGridView_Lista.Rows(i).Cells(0).Value = True
                 '--------------------------------------------------------
@@ -189,33 +189,33 @@ Partial Public Class Print_Form
                     ' For this category each module index adds one chapter: 0 gives A2, 1 gives
                     ' D1, 2 gives E1.
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Conformity assessment procedure - Module A2"
+                    Caption_String = "Conformity assessment procedure - Module A2"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleA2Description") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleA2Description")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleA2Description")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleA2
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                 End If
                 '--------------------------------------------------------
                 If My.Forms.Master_Form.Active_Form.ComboBox_ModuleType.SelectedIndex = 1 Then
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Conformity assessment procedure - Module D1"
+                    Caption_String = "Conformity assessment procedure - Module D1"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleD1Description") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleD1Description")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleD1Description")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleD1
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                 End If
                 '--------------------------------------------------------
                 If My.Forms.Master_Form.Active_Form.ComboBox_ModuleType.SelectedIndex = 2 Then
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Conformity assessment procedure - Module E1"
+                    Caption_String = "Conformity assessment procedure - Module E1"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleE1Description") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleE1Description")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleE1Description")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleE1
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                     '--------------------------------------------------------
@@ -229,20 +229,20 @@ Partial Public Class Print_Form
                 If My.Forms.Master_Form.Active_Form.ComboBox_ModuleType.SelectedIndex = 0 Then
                     '--------------------------------------------------------
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Conformity assessment procedure - Module B (design type)"
+                    Caption_String = "Conformity assessment procedure - Module B (design type)"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleBDesignTypeDescription") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleBDesignTypeDescription")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleBDesignTypeDescription")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleBDesignType
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                     '--------------------------------------------------------
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Conformity assessment procedure - Module D"
+                    Caption_String = "Conformity assessment procedure - Module D"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleDDescription") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleDDescription")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleDDescription")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleD
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                     '--------------------------------------------------------
@@ -250,20 +250,20 @@ Partial Public Class Print_Form
                 '--------------------------------------------------------
                 If My.Forms.Master_Form.Active_Form.ComboBox_ModuleType.SelectedIndex = 1 Then
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Conformity assessment procedure - Module B (design type)"
+                    Caption_String = "Conformity assessment procedure - Module B (design type)"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleBDesignTypeDescription") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleBDesignTypeDescription")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleBDesignTypeDescription")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleBDesignType
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                     '--------------------------------------------------------
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Conformity assessment procedure - Module F"
+                    Caption_String = "Conformity assessment procedure - Module F"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleFDescription") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleFDescription")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleFDescription")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleF
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                     '--------------------------------------------------------
@@ -271,20 +271,20 @@ Partial Public Class Print_Form
                 '--------------------------------------------------------
                 If My.Forms.Master_Form.Active_Form.ComboBox_ModuleType.SelectedIndex = 2 Then
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Conformity assessment procedure - Module B (production type)"
+                    Caption_String = "Conformity assessment procedure - Module B (production type)"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleBProductionTypeDescription") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleBProductionTypeDescription")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleBProductionTypeDescription")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleBProductionType
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                     '--------------------------------------------------------
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Conformity assessment procedure - Module E"
+                    Caption_String = "Conformity assessment procedure - Module E"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleEDescription") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleEDescription")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleEDescription")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleE
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                     '--------------------------------------------------------
@@ -292,20 +292,20 @@ Partial Public Class Print_Form
                 '--------------------------------------------------------
                 If My.Forms.Master_Form.Active_Form.ComboBox_ModuleType.SelectedIndex = 3 Then
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Conformity assessment procedure - Module B (production type)"
+                    Caption_String = "Conformity assessment procedure - Module B (production type)"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleBProductionTypeDescription") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleBProductionTypeDescription")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleBProductionTypeDescription")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleBProductionType
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                     '--------------------------------------------------------
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Conformity assessment procedure - Module C2"
+                    Caption_String = "Conformity assessment procedure - Module C2"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleC2Description") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleC2Description")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleC2Description")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleC2
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                     '--------------------------------------------------------
@@ -314,11 +314,11 @@ Partial Public Class Print_Form
                 If My.Forms.Master_Form.Active_Form.ComboBox_ModuleType.SelectedIndex = 4 Then
                     '--------------------------------------------------------
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Conformity assessment procedure - Module H"
+                    Caption_String = "Conformity assessment procedure - Module H"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleHDescription") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleHDescription")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleHDescription")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleH
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                     '--------------------------------------------------------
@@ -332,20 +332,20 @@ Partial Public Class Print_Form
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
                     ' For this category indexes 0 and 1 add Module B (production type) followed by
                     ' D or F, while indexes 2 and 3 add a single G or H1 chapter.
-                    ccc = "Conformity assessment procedure - Module B (production type)"
+                    Caption_String = "Conformity assessment procedure - Module B (production type)"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleBProductionTypeDescription") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleBProductionTypeDescription")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleBProductionTypeDescription")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleBProductionType
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                     '--------------------------------------------------------
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Conformity assessment procedure - Module D"
+                    Caption_String = "Conformity assessment procedure - Module D"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleDDescription") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleDDescription")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleDDescription")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleD
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                     '--------------------------------------------------------
@@ -354,20 +354,20 @@ Partial Public Class Print_Form
                 If My.Forms.Master_Form.Active_Form.ComboBox_ModuleType.SelectedIndex = 1 Then
                     '--------------------------------------------------------
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Conformity assessment procedure - Module B (production type)"
+                    Caption_String = "Conformity assessment procedure - Module B (production type)"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleBProductionTypeDescription") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleBProductionTypeDescription")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleBProductionTypeDescription")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleBProductionType
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                     '--------------------------------------------------------
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Conformity assessment procedure - Module F"
+                    Caption_String = "Conformity assessment procedure - Module F"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleFDescription") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleFDescription")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleFDescription")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleF
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                     '--------------------------------------------------------
@@ -376,11 +376,11 @@ Partial Public Class Print_Form
                 If My.Forms.Master_Form.Active_Form.ComboBox_ModuleType.SelectedIndex = 2 Then
                     '--------------------------------------------------------
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Conformity assessment procedure - Module G"
+                    Caption_String = "Conformity assessment procedure - Module G"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleGDescription") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleGDescription")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleGDescription")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleG
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                     '--------------------------------------------------------
@@ -389,11 +389,11 @@ Partial Public Class Print_Form
                 If My.Forms.Master_Form.Active_Form.ComboBox_ModuleType.SelectedIndex = 3 Then
                     '--------------------------------------------------------
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Conformity assessment procedure - Module H1"
+                    Caption_String = "Conformity assessment procedure - Module H1"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "ModuleH1Description") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleH1Description")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ModuleH1Description")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ModuleH1
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                     '--------------------------------------------------------
@@ -428,20 +428,20 @@ Partial Public Class Print_Form
                 If DataGridView_Lista.Item("Item_Type", i).Value = My.Forms.Obliczenia_Kolnierz_01.Item_Type Then
                     '--------------------------------------------------------
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Bolt tightening procedure"
+                    Caption_String = "Bolt tightening procedure"
                     If LanguageMain_Get_Word("PrintBoltTightening_Page_01", "BoltTighteningProcedure") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintBoltTightening_Page_01", "BoltTighteningProcedure")
+                        Caption_String = LanguageMain_Get_Word("PrintBoltTightening_Page_01", "BoltTighteningProcedure")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_BoltTighteningProcedure
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                     '--------------------------------------------------------
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Bolt tightening list"
+                    Caption_String = "Bolt tightening list"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "BoltTighteningList") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "BoltTighteningList")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "BoltTighteningList")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_BoltTighteningList
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                     '--------------------------------------------------------
@@ -508,100 +508,100 @@ Partial Public Class Print_Form
                     ' A zero entry is a removed duplicate, the spare slot after sorting, or a
                     ' flange whose Dim_04 was zero; none of these gets a report row.
                     If Sort_Array(i) <> 0 Then
-                        ' ccc is cleared for each entry, so a count that matches none of the cases
+                        ' Caption_String is cleared for each entry, so a count that matches none of the cases
                         ' adds no row, even though Temp_ItemType may still hold the type from an
                         ' earlier entry.
-                        ccc = ""
+                        Caption_String = ""
                         ' Only bolt counts 4 to 40 in steps of 4 have a report chapter. Each
-                        ' Select Case tests one count, so at most one of them sets ccc; any other
+                        ' Select Case tests one count, so at most one of them sets Caption_String; any other
                         ' count, such as 6, is dropped.
                         Select Case Sort_Array(i)
                             Case 4
-                                ccc = "Report of flange-bolt connection - 4 qty. of bolts"
+                                Caption_String = "Report of flange-bolt connection - 4 qty. of bolts"
                                 If LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport4Qty") <> "" Then
-                                    ccc = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport4Qty")
+                                    Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport4Qty")
                                 End If
                                 Temp_ItemType = ChapterItemType_BoltReport4Qty
                         End Select
                         Select Case Sort_Array(i)
                             Case 8
-                                ccc = "Report of flange-bolt connection - 8 qty. of bolts"
+                                Caption_String = "Report of flange-bolt connection - 8 qty. of bolts"
                                 If LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport8Qty") <> "" Then
-                                    ccc = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport8Qty")
+                                    Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport8Qty")
                                 End If
                                 Temp_ItemType = ChapterItemType_BoltReport8Qty
                         End Select
                         Select Case Sort_Array(i)
                             Case 12
-                                ccc = "Report of flange-bolt connection - 12 qty. of bolts"
+                                Caption_String = "Report of flange-bolt connection - 12 qty. of bolts"
                                 If LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport12Qty") <> "" Then
-                                    ccc = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport12Qty")
+                                    Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport12Qty")
                                 End If
                                 Temp_ItemType = ChapterItemType_BoltReport12Qty
                         End Select
                         Select Case Sort_Array(i)
                             Case 16
-                                ccc = "Report of flange-bolt connection - 16 qty. of bolts"
+                                Caption_String = "Report of flange-bolt connection - 16 qty. of bolts"
                                 If LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport16Qty") <> "" Then
-                                    ccc = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport16Qty")
+                                    Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport16Qty")
                                 End If
                                 Temp_ItemType = ChapterItemType_BoltReport16Qty
                         End Select
                         Select Case Sort_Array(i)
                             Case 20
-                                ccc = "Report of flange-bolt connection - 20 qty. of bolts"
+                                Caption_String = "Report of flange-bolt connection - 20 qty. of bolts"
                                 If LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport20Qty") <> "" Then
-                                    ccc = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport20Qty")
+                                    Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport20Qty")
                                 End If
                                 Temp_ItemType = ChapterItemType_BoltReport20Qty
                         End Select
                         Select Case Sort_Array(i)
                             Case 24
-                                ccc = "Report of flange-bolt connection - 24 qty. of bolts"
+                                Caption_String = "Report of flange-bolt connection - 24 qty. of bolts"
                                 If LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport24Qty") <> "" Then
-                                    ccc = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport24Qty")
+                                    Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport24Qty")
                                 End If
                                 Temp_ItemType = ChapterItemType_BoltReport24Qty
                         End Select
                         Select Case Sort_Array(i)
                             Case 28
-                                ccc = "Report of flange-bolt connection - 28 qty. of bolts"
+                                Caption_String = "Report of flange-bolt connection - 28 qty. of bolts"
                                 If LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport28Qty") <> "" Then
-                                    ccc = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport28Qty")
+                                    Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport28Qty")
                                 End If
                                 Temp_ItemType = ChapterItemType_BoltReport28Qty
                         End Select
                         Select Case Sort_Array(i)
                             Case 32
-                                ccc = "Report of flange-bolt connection - 32 qty. of bolts"
+                                Caption_String = "Report of flange-bolt connection - 32 qty. of bolts"
                                 If LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport32Qty") <> "" Then
-                                    ccc = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport32Qty")
+                                    Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport32Qty")
                                 End If
                                 Temp_ItemType = ChapterItemType_BoltReport32Qty
                         End Select
                         Select Case Sort_Array(i)
                             Case 36
-                                ccc = "Report of flange-bolt connection - 36 qty. of bolts"
+                                Caption_String = "Report of flange-bolt connection - 36 qty. of bolts"
                                 If LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport36Qty") <> "" Then
-                                    ccc = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport36Qty")
+                                    Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport36Qty")
                                 End If
                                 Temp_ItemType = ChapterItemType_BoltReport36Qty
                         End Select
                         Select Case Sort_Array(i)
                             Case 40
-                                ccc = "Report of flange-bolt connection - 40 qty. of bolts"
+                                Caption_String = "Report of flange-bolt connection - 40 qty. of bolts"
                                 If LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport40Qty") <> "" Then
-                                    ccc = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport40Qty")
+                                    Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "BoltReport40Qty")
                                 End If
                                 Temp_ItemType = ChapterItemType_BoltReport40Qty
                         End Select
 
-                        If ccc <> "" Then
+                        If Caption_String <> "" Then
                             DataGridView_Lista.Rows.Add()
                             ' Dimension_04 is reused here as the index of the new row. The outer
                             ' loop runs on i, so this does not disturb it.
                             Dimension_04 = DataGridView_Lista.RowCount - 1
-                            DataGridView_Lista.Item("Chapter", Dimension_04).Value = ccc
+                            DataGridView_Lista.Item("Chapter", Dimension_04).Value = Caption_String
                             DataGridView_Lista.Item("Item_Type", Dimension_04).Value = Temp_ItemType
                             DataGridView_Lista.Rows(Dimension_04).Cells(0).Value = True
                         End If
@@ -620,43 +620,43 @@ Partial Public Class Print_Form
                 My.Forms.Master_Form.Active_Form.Calculation_OfWeldsScope()
                 '--------------------------------------------------------
                 DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                ccc = "Test determinations"
+                Caption_String = "Test determinations"
                 If LanguageMain_Get_Word("PrintForm_Tablica", "TestDetermination") <> "" Then
-                    ccc = LanguageMain_Get_Word("PrintForm_Tablica", "TestDetermination")
+                    Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "TestDetermination")
                 End If
-                DataGridView_Lista.Item("Chapter", i).Value = ccc
+                DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                 DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_TestDetermination
                 DataGridView_Lista.Rows(i).Cells(0).Value = True
                 '--------------------------------------------------------
                 If PrintStatus_DesignValidation = True Then
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Design validation"
+                    Caption_String = "Design validation"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "DesignValidation") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "DesignValidation")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "DesignValidation")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_DesignValidation
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                 End If
                 '--------------------------------------------------------
                 If PrintStatus_FinalDocumentation = True Then
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Final documentation"
+                    Caption_String = "Final documentation"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "FinalDocumentation") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "FinalDocumentation")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "FinalDocumentation")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_FinalDocumentation
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                 End If
                 '--------------------------------------------------------
                 If PrintStatus_ScopeOfWeldTest = True Then
                     DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                    ccc = "Scope of weld test"
+                    Caption_String = "Scope of weld test"
                     If LanguageMain_Get_Word("PrintForm_Tablica", "ScopeOfWeldTest") <> "" Then
-                        ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ScopeOfWeldTest")
+                        Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ScopeOfWeldTest")
                     End If
-                    DataGridView_Lista.Item("Chapter", i).Value = ccc
+                    DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                     DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ScopeOfWeldTest
                     DataGridView_Lista.Rows(i).Cells(0).Value = True
                 End If
@@ -665,55 +665,55 @@ Partial Public Class Print_Form
         '--------------------------------------------------------------------------
         If PrintStatus_PressureTestProcedure = True Then
             DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-            ccc = "Pressure test procedure"
+            Caption_String = "Pressure test procedure"
             If LanguageMain_Get_Word("PrintForm_Tablica", "PressureTestProcedure") <> "" Then
-                ccc = LanguageMain_Get_Word("PrintForm_Tablica", "PressureTestProcedure")
+                Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "PressureTestProcedure")
             End If
-            DataGridView_Lista.Item("Chapter", i).Value = ccc
+            DataGridView_Lista.Item("Chapter", i).Value = Caption_String
             DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_PressureTestProcedure
             DataGridView_Lista.Rows(i).Cells(0).Value = True
         End If
 
         If PrintStatus_PressureTestReport = True Then
             DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-            ccc = "Pressure test report"
+            Caption_String = "Pressure test report"
             If LanguageMain_Get_Word("PrintForm_Tablica", "PressureTestReport") <> "" Then
-                ccc = LanguageMain_Get_Word("PrintForm_Tablica", "PressureTestReport")
+                Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "PressureTestReport")
             End If
-            DataGridView_Lista.Item("Chapter", i).Value = ccc
+            DataGridView_Lista.Item("Chapter", i).Value = Caption_String
             DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_PressureTestReport
             DataGridView_Lista.Rows(i).Cells(0).Value = True
         End If
 
         If PrintStatus_PressureTestAppendix = True Then
             DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-            ccc = "Pressure test appendix"
+            Caption_String = "Pressure test appendix"
             If LanguageMain_Get_Word("PrintForm_Tablica", "PressureTestAppendix") <> "" Then
-                ccc = LanguageMain_Get_Word("PrintForm_Tablica", "PressureTestAppendix")
+                Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "PressureTestAppendix")
             End If
-            DataGridView_Lista.Item("Chapter", i).Value = ccc
+            DataGridView_Lista.Item("Chapter", i).Value = Caption_String
             DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_PressureTestAppendix
             DataGridView_Lista.Rows(i).Cells(0).Value = True
         End If
         '--------------------------------------------------------------------------
         If PrintStatus_DesignComplianceDeclaration = True Then
             DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-            ccc = "Declaration of design compliance"
+            Caption_String = "Declaration of design compliance"
             If LanguageMain_Get_Word("PrintForm_Tablica", "DesignComplianceDeclaration") <> "" Then
-                ccc = LanguageMain_Get_Word("PrintForm_Tablica", "DesignComplianceDeclaration")
+                Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "DesignComplianceDeclaration")
             End If
-            DataGridView_Lista.Item("Chapter", i).Value = ccc
+            DataGridView_Lista.Item("Chapter", i).Value = Caption_String
             DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_DesignComplianceDeclaration
             DataGridView_Lista.Rows(i).Cells(0).Value = True
         End If
         '-------------------------------
         If PrintStatus_ExecutionComplianceDeclaration = True Then
             DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-            ccc = "Declaration of execution compliance"
+            Caption_String = "Declaration of execution compliance"
             If LanguageMain_Get_Word("PrintForm_Tablica", "ExecutionComplianceDeclaration") <> "" Then
-                ccc = LanguageMain_Get_Word("PrintForm_Tablica", "ExecutionComplianceDeclaration")
+                Caption_String = LanguageMain_Get_Word("PrintForm_Tablica", "ExecutionComplianceDeclaration")
             End If
-            DataGridView_Lista.Item("Chapter", i).Value = ccc
+            DataGridView_Lista.Item("Chapter", i).Value = Caption_String
             DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_ExecutionComplianceDeclaration
             DataGridView_Lista.Rows(i).Cells(0).Value = True
         End If
@@ -723,11 +723,11 @@ Partial Public Class Print_Form
             ' the SEP module.
             If My.Forms.Master_Form.Active_Form.TextBox_PEDCat.Text <> "0" Then
                 DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
-                ccc = "Name plate"
+                Caption_String = "Name plate"
                 If LanguageMain_Get_Word("PrintGlobalString", "NamePlate") <> "" Then
-                    ccc = LanguageMain_Get_Word("PrintGlobalString", "NamePlate")
+                    Caption_String = LanguageMain_Get_Word("PrintGlobalString", "NamePlate")
                 End If
-                DataGridView_Lista.Item("Chapter", i).Value = ccc
+                DataGridView_Lista.Item("Chapter", i).Value = Caption_String
                 DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_NamePlate
                 DataGridView_Lista.Rows(i).Cells(0).Value = True
             End If
@@ -738,8 +738,8 @@ Partial Public Class Print_Form
             DataGridView_Lista.Rows.Add() : i = DataGridView_Lista.RowCount - 1
             ' The remarks chapter takes its caption from the remarks tab text rather than the
             ' language lookup. It appears only when the remarks grid has at least one row.
-            ccc = My.Forms.Master_Form.Active_Form.TabPage_Remarks.Text
-            DataGridView_Lista.Item("Chapter", i).Value = ccc
+            Caption_String = My.Forms.Master_Form.Active_Form.TabPage_Remarks.Text
+            DataGridView_Lista.Item("Chapter", i).Value = Caption_String
             DataGridView_Lista.Item("Item_Type", i).Value = ChapterItemType_Remarks
             DataGridView_Lista.Rows(i).Cells(0).Value = True
         End If

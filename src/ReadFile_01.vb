@@ -120,31 +120,31 @@ Public Class ReadFile_01
         Dim TemItem As Integer = 0
         Dim TemCount As Integer = 0
 
-        Dim Temp_1_F01 As FileStream
-        Dim Temp_1_F02 As BinaryReader
+        Dim File_Stream As FileStream
+        Dim File_Reader As BinaryReader
 
-        Temp_1_F01 = New FileStream(FileName, FileMode.Open, FileAccess.Read)
-        Temp_1_F02 = New BinaryReader(Temp_1_F01)
+        File_Stream = New FileStream(FileName, FileMode.Open, FileAccess.Read)
+        File_Reader = New BinaryReader(File_Stream)
         ReDim Lista_File(0)
 
         Try
-        With Temp_1_F01
+        With File_Stream
             .Position = 0
             ' BinaryReader.ReadString expects length-prefixed strings. The file must therefore be
             ' a plain sequence of strings as written by BinaryWriter.Write(String); other content
             ' ends in an exception or unreadable text.
-            Do While Temp_1_F01.Length > Temp_1_F01.Position
+            Do While File_Stream.Length > File_Stream.Position
                 ' Each read grows the array by one and stores at UBound - 1, so the top slot is
                 ' always left empty. Three strings in the file give Lista_File(0 to 3), with
                 ' entries at 0 to 2 and slot 3 blank.
                 ReDim Preserve Lista_File(UBound(Lista_File) + 1)
-                Lista_File(UBound(Lista_File) - 1) = Temp_1_F02.ReadString
+                Lista_File(UBound(Lista_File) - 1) = File_Reader.ReadString
             Loop
         End With
         Finally
-        Temp_1_F02.Close()
-        Temp_1_F01.Close()
-        Temp_1_F01.Dispose()
+        File_Reader.Close()
+        File_Stream.Close()
+        File_Stream.Dispose()
         End Try
 
         ' Strings before the "ProjectData" marker are skipped. The markers must appear in the
