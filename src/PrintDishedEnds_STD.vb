@@ -205,7 +205,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_Do), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_Do, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "2.4."
@@ -222,7 +222,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_en), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_en, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "2.5."
@@ -239,7 +239,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_R1), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_R1, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "2.6."
@@ -256,7 +256,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_R2), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_R2, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "2.7."
@@ -273,7 +273,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_H1), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_H1, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "2.8."
@@ -290,7 +290,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_H2), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_H2, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "2.9."
@@ -307,7 +307,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_Di), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_Di, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "2.10."
@@ -341,7 +341,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_C1), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_C1, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "2.12."
@@ -431,7 +431,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_Rp20), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_Rp20, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "3.4."
@@ -448,7 +448,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_RpTS), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_RpTS, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "3.5."
@@ -465,7 +465,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_Rm), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_Rm, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "3.6."
@@ -482,7 +482,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_f20), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_f20, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "3.7."
@@ -499,7 +499,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_fTS), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_fTS, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "3.8."
@@ -516,7 +516,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_fTEST), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_fTEST, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 #Region ""
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)
@@ -623,7 +623,7 @@ Module PrintDishedEnds_STD
         ' The value comes from Print_Form. The formula text is fixed, with comma decimals, and is
         ' not localised, so update it by hand if the rule changes. Example: PS 10, f20 150 and fTS
         ' 120 give 1.25*10*150/120 = 15.625.
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_P_W1), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_P_W1, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
 
@@ -643,7 +643,7 @@ Module PrintDishedEnds_STD
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         ' Example: PS 10 gives 1.43*10 = 14.3. The formula text is fixed and not localised.
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_P_W2), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_P_W2, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "Variant"
@@ -700,7 +700,7 @@ Module PrintDishedEnds_STD
 
         ' These are the same operands as the check below, formatted for display only. With R2 =
         ' 150 and Di = 1000 this prints 150 against 200.
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_R2), Print_Form.Accuracy_01) & "<=" & Format(CDbl(0.2 * Print_Form.DISHEDEND_Di), Print_Form.Accuracy_01)
+        Text_String = Format(Print_Form.DISHEDEND_R2, Print_Form.Accuracy_01) & "<=" & Format(0.2 * Print_Form.DISHEDEND_Di, Print_Form.Accuracy_01)
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = Print_STD_SetUp.SeparatorChar
@@ -727,7 +727,7 @@ Module PrintDishedEnds_STD
         Text_String = "R2>=0,06*Di"
         PrintText_STD(2, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_R2), Print_Form.Accuracy_01) & ">=" & Format(CDbl(0.06 * Print_Form.DISHEDEND_Di), Print_Form.Accuracy_01)
+        Text_String = Format(Print_Form.DISHEDEND_R2, Print_Form.Accuracy_01) & ">=" & Format(0.06 * Print_Form.DISHEDEND_Di, Print_Form.Accuracy_01)
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = Print_STD_SetUp.SeparatorChar
@@ -753,7 +753,7 @@ Module PrintDishedEnds_STD
         Text_String = "R2>=2*en"
         PrintText_STD(2, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_R2), Print_Form.Accuracy_01) & ">=" & Format(CDbl(2 * Print_Form.DISHEDEND_en), Print_Form.Accuracy_01)
+        Text_String = Format(Print_Form.DISHEDEND_R2, Print_Form.Accuracy_01) & ">=" & Format(2 * Print_Form.DISHEDEND_en, Print_Form.Accuracy_01)
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = Print_STD_SetUp.SeparatorChar
@@ -777,11 +777,11 @@ Module PrintDishedEnds_STD
         Text_String = "0,001*Di<=en<=0,08*Di"
         PrintText_STD(2, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(0.001 * Print_Form.DISHEDEND_Di), Print_Form.Accuracy_01) &
+        Text_String = Format(0.001 * Print_Form.DISHEDEND_Di, Print_Form.Accuracy_01) &
                       "<=" &
-                      Format(CDbl(Print_Form.DISHEDEND_en), Print_Form.Accuracy_01) &
+                      Format(Print_Form.DISHEDEND_en, Print_Form.Accuracy_01) &
                       "<=" &
-                      Format(CDbl(0.08 * Print_Form.DISHEDEND_Di), Print_Form.Accuracy_01)
+                      Format(0.08 * Print_Form.DISHEDEND_Di, Print_Form.Accuracy_01)
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = Print_STD_SetUp.SeparatorChar
@@ -805,7 +805,7 @@ Module PrintDishedEnds_STD
         Text_String = "R1<=Do"
         PrintText_STD(2, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_R1), Print_Form.Accuracy_01) & "<=" & Format(CDbl(Print_Form.DISHEDEND_Do), Print_Form.Accuracy_01)
+        Text_String = Format(Print_Form.DISHEDEND_R1, Print_Form.Accuracy_01) & "<=" & Format(Print_Form.DISHEDEND_Do, Print_Form.Accuracy_01)
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = Print_STD_SetUp.SeparatorChar
@@ -835,7 +835,7 @@ Module PrintDishedEnds_STD
             Text_String = "en<0,003*Di"
             PrintText_STD(2, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-            Text_String = Format(CDbl(Print_Form.DISHEDEND_en), Print_Form.Accuracy_01) & "<" & Format(CDbl(0.003 * Print_Form.DISHEDEND_Di), Print_Form.Accuracy_01)
+            Text_String = Format(Print_Form.DISHEDEND_en, Print_Form.Accuracy_01) & "<" & Format(0.003 * Print_Form.DISHEDEND_Di, Print_Form.Accuracy_01)
             PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
             Text_String = Print_STD_SetUp.SeparatorChar
@@ -875,7 +875,7 @@ Module PrintDishedEnds_STD
             Text_String = "1,7<=K<=2,2"
             PrintText_STD(2, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-            Text_String = "1,7<=" & Format(CDbl(Print_Form.DISHEDEND_K_Factor), Print_Form.Accuracy_01) & "<=2,2"
+            Text_String = "1,7<=" & Format(Print_Form.DISHEDEND_K_Factor, Print_Form.Accuracy_01) & "<=2,2"
             PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
             Text_String = Print_STD_SetUp.SeparatorChar
@@ -919,7 +919,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_Y_Factor), Print_Form.Accuracy_01)
+        Text_String = Format(Print_Form.DISHEDEND_Y_Factor, Print_Form.Accuracy_01)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)
@@ -930,7 +930,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_Z_Factor), Print_Form.Accuracy_01)
+        Text_String = Format(Print_Form.DISHEDEND_Z_Factor, Print_Form.Accuracy_01)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)
@@ -941,7 +941,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_X_Factor), Print_Form.Accuracy_01)
+        Text_String = Format(Print_Form.DISHEDEND_X_Factor, Print_Form.Accuracy_01)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)
@@ -952,7 +952,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_N_Factor), Print_Form.Accuracy_01)
+        Text_String = Format(Print_Form.DISHEDEND_N_Factor, Print_Form.Accuracy_01)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
 #Region ""
@@ -977,7 +977,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_Beta006_Factor), Print_Form.Accuracy_01)
+        Text_String = Format(Print_Form.DISHEDEND_Beta006_Factor, Print_Form.Accuracy_01)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)
@@ -988,7 +988,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_Beta01_Factor), Print_Form.Accuracy_01)
+        Text_String = Format(Print_Form.DISHEDEND_Beta01_Factor, Print_Form.Accuracy_01)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)
@@ -1000,7 +1000,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_Beta02_Factor), Print_Form.Accuracy_01)
+        Text_String = Format(Print_Form.DISHEDEND_Beta02_Factor, Print_Form.Accuracy_01)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)
@@ -1036,7 +1036,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_Beta_Factor), Print_Form.Accuracy_01)
+        Text_String = Format(Print_Form.DISHEDEND_Beta_Factor, Print_Form.Accuracy_01)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 #End Region
     End Sub
@@ -1088,7 +1088,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_es_TS), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_es_TS, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "ekny=Beta*PS*(0,75*R1+0,2*Di)/fTS"
@@ -1097,7 +1097,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_ekny_TS), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_ekny_TS, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "eknb=(0,75*R1+0,2*Di)*(PS/(111*fTS)*(Di/R2)^0,825)^(1/1,5)"
@@ -1106,7 +1106,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_eknb_TS), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_eknb_TS, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         ' emin is the largest of the three rows above, so the printed emin is never less than es,
@@ -1117,7 +1117,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_emin_TS), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_emin_TS, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
 
@@ -1139,7 +1139,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_eord_TS), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_eord_TS, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "Necessary condition"
@@ -1152,7 +1152,7 @@ Module PrintDishedEnds_STD
 
         PrintText_STD(2, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Trim(Format(CDbl(Print_Form.DISHEDEND_en), Print_Form.Accuracy_02)) & ">" & Trim(Format(CDbl(Print_Form.DISHEDEND_eord_TS), Print_Form.Accuracy_02))
+        Text_String = Trim(Format(Print_Form.DISHEDEND_en, Print_Form.Accuracy_02)) & ">" & Trim(Format(Print_Form.DISHEDEND_eord_TS, Print_Form.Accuracy_02))
 
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
@@ -1189,7 +1189,7 @@ Module PrintDishedEnds_STD
 
         ' Utilisation uses the Accuracy_00 pattern, unlike the thickness rows, which use
         ' Accuracy_02.
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_Factor_TS), Print_Form.Accuracy_00)
+        Text_String = Format(Print_Form.DISHEDEND_Factor_TS, Print_Form.Accuracy_00)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 #End Region
 
@@ -1223,7 +1223,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_es_20), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_es_20, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "ekny=Beta*Ptest*(0,75*R1+0,2*Di)/ftest"
@@ -1232,7 +1232,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_ekny_20), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_ekny_20, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "eknb=(0,75*R1+0,2*Di)*(Ptest/(111*ftest)*(Di/R2)^0,825)^(1/1,5)"
@@ -1241,7 +1241,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_eknb_20), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_eknb_20, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "emin=MAX(es;ekny;eknb)"
@@ -1250,7 +1250,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_emin_20), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_emin_20, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "Minimum ordered thickness with allowances and tolerances"
@@ -1269,7 +1269,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_eord_20), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_eord_20, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "Necessary condition"
@@ -1282,7 +1282,7 @@ Module PrintDishedEnds_STD
 
         PrintText_STD(2, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Trim(Format(CDbl(Print_Form.DISHEDEND_en), Print_Form.Accuracy_02)) & ">" & Trim(Format(CDbl(Print_Form.DISHEDEND_eord_20), Print_Form.Accuracy_02))
+        Text_String = Trim(Format(Print_Form.DISHEDEND_en, Print_Form.Accuracy_02)) & ">" & Trim(Format(Print_Form.DISHEDEND_eord_20, Print_Form.Accuracy_02))
 
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
@@ -1317,7 +1317,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_Factor_20), Print_Form.Accuracy_00)
+        Text_String = Format(Print_Form.DISHEDEND_Factor_20, Print_Form.Accuracy_00)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 #End Region
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)
@@ -1348,7 +1348,7 @@ Module PrintDishedEnds_STD
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
-        Text_String = Format(CDbl(Print_Form.DISHEDEND_MOP), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.DISHEDEND_MOP, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
     End Sub
 

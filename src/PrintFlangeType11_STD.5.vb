@@ -47,7 +47,7 @@ Partial Module PrintFlangeType11_STD
         ' the left edge is 300 - 100 = 200. Szerokosc is already the halved width, so halving it
         ' again here gives half of the drawn width.
         Dim X_0 As Long = CLng(Print_Form.Page_Szerokosc / 2 - Szerokosc / 2)
-        Dim Y_0 As Long = CLng(Print_Form.Y_0)
+        Dim Y_0 As Long = Print_Form.Y_0
         ' Passing a width and height scales the picture to exactly half its pixel size, whatever
         ' resolution is stored in the image. The top edge is the cursor position saved just above.
         e.Graphics.DrawImage(myimage, X_0, Y_0, Szerokosc, Wysokosc)

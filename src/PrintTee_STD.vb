@@ -140,7 +140,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_D1), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_D1, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "2.3."
@@ -151,7 +151,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_en1), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_en1, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "2.4."
@@ -162,7 +162,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_D2), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_D2, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "2.5."
@@ -173,7 +173,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_en2), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_en2, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "2.6."
@@ -208,7 +208,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_C1), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_C1, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "2.9."
@@ -277,7 +277,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_Rp20), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_Rp20, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "3.4."
@@ -288,7 +288,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_RpTS), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_RpTS, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "3.5."
@@ -299,7 +299,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_Rm), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_Rm, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "3.6."
@@ -310,7 +310,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_f20), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_f20, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "3.7."
@@ -321,7 +321,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_fTS), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_fTS, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "3.8."
@@ -332,7 +332,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_fTEST), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_fTEST, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)
@@ -411,7 +411,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_P_W1), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_P_W1, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "Variant"
@@ -425,7 +425,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_P_W2), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_P_W2, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "Variant"
@@ -482,7 +482,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_eas), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_eas, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "5.2."
@@ -495,7 +495,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_D1eq), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_D1eq, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "5.3."
@@ -508,7 +508,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_eab), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_eab, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "5.4."
@@ -521,7 +521,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_D2eq), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_D2eq, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "5.5."
@@ -536,7 +536,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_di), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_di, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "5.6."
@@ -549,7 +549,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_ls), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_ls, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "5.7."
@@ -564,13 +564,13 @@ Module PrintTee_STD
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         ' lb and lb' come from two separate fields, TEE_lb1 and TEE_lb2, and print on two rows
         ' under one title.
-        Text_String = Format(CDbl(Print_Form.TEE_lb1), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_lb1, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = "lb'=0,5*SQRT(D2eq*e2as)"
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_lb2), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_lb2, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "5.8."
@@ -583,7 +583,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_Af), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_Af, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = "5.9."
@@ -596,7 +596,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_Ap), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_Ap, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)
@@ -618,7 +618,7 @@ Module PrintTee_STD
         PrintText_STD(2, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         ' Trim removes any padding the format string adds, so the two values sit tight around
         ' ">=".
-        Text_String = Trim(Format(CDbl(Print_Form.TEE_W1_TS), Print_Form.Accuracy_02)) + ">=" + Trim(Format(CDbl(Print_Form.TEE_W2_TS), Print_Form.Accuracy_02))
+        Text_String = Trim(Format(Print_Form.TEE_W1_TS, Print_Form.Accuracy_02)) + ">=" + Trim(Format(Print_Form.TEE_W2_TS, Print_Form.Accuracy_02))
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
@@ -626,7 +626,7 @@ Module PrintTee_STD
         ' because the test is >=. The verdict can therefore differ from what the rounded figures
         ' above suggest: for example, 1199.996 against 1200 can print as 1200.00>=1200.00 next to
         ' NOT DONE when the format rounds to two places.
-        If CDbl(Print_Form.TEE_W1_TS) >= CDbl(Print_Form.TEE_W2_TS) Then
+        If Print_Form.TEE_W1_TS >= Print_Form.TEE_W2_TS Then
             Text_String = "DONE"
             If LanguagePrint_Get_Word("PrintGlobalString", "CondAprove") <> "" Then Text_String = LanguagePrint_Get_Word("PrintGlobalString", "CondAprove")
         Else
@@ -643,7 +643,7 @@ Module PrintTee_STD
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         ' Utilization uses Accuracy_00, not the Accuracy_02 used for the other values on these
         ' pages.
-        Text_String = Format(CDbl(Print_Form.TEE_Factor_TS), Print_Form.Accuracy_00)
+        Text_String = Format(Print_Form.TEE_Factor_TS, Print_Form.Accuracy_00)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)
@@ -663,12 +663,12 @@ Module PrintTee_STD
         ' the TS pair used by section 6.
         Text_String += " (ftest-Ptest/20)*Af>=Ptest/10*Ap"
         PrintText_STD(2, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Trim(Format(CDbl(Print_Form.TEE_W1_20), Print_Form.Accuracy_02)) + ">=" + Trim(Format(CDbl(Print_Form.TEE_W2_20), Print_Form.Accuracy_02))
+        Text_String = Trim(Format(Print_Form.TEE_W1_20, Print_Form.Accuracy_02)) + ">=" + Trim(Format(Print_Form.TEE_W2_20, Print_Form.Accuracy_02))
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         ' Same rule as the design check: the raw values are compared, and equality counts as DONE.
-        If CDbl(Print_Form.TEE_W1_20) >= CDbl(Print_Form.TEE_W2_20) Then
+        If Print_Form.TEE_W1_20 >= Print_Form.TEE_W2_20 Then
             Text_String = "DONE"
             If LanguagePrint_Get_Word("PrintGlobalString", "CondAprove") <> "" Then Text_String = LanguagePrint_Get_Word("PrintGlobalString", "CondAprove")
         Else
@@ -683,7 +683,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_Factor_20), Print_Form.Accuracy_00)
+        Text_String = Format(Print_Form.TEE_Factor_20, Print_Form.Accuracy_00)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)
@@ -707,7 +707,7 @@ Module PrintTee_STD
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         Text_String = Print_STD_SetUp.SeparatorChar
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
-        Text_String = Format(CDbl(Print_Form.TEE_MOP), Print_Form.Accuracy_02)
+        Text_String = Format(Print_Form.TEE_MOP, Print_Form.Accuracy_02)
         PrintText_STD(4, 4, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
     End Sub
