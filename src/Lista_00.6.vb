@@ -56,7 +56,7 @@ L0:
 
         ' Pneumatic test with pneumatic type 1 uses a fixed factor instead of the items. Example:
         ' PS 10 gives a test pressure of 11.
-        If ComboBox_TestPressureType.SelectedIndex = 1 And ComboBox_PneumaticType.SelectedIndex = 1 Then 'Pneumatic Test Stadard
+        If ComboBox_TestPressureType.SelectedIndex = Module_STD.TestPressureType.Pneumaticky_Test And ComboBox_PneumaticType.SelectedIndex = 1 Then 'Pneumatic Test Stadard
             Ptest = 1.1 * Get_PS()
             Return Ptest
         End If
@@ -88,9 +88,9 @@ L0:
 
 
         ' Hydro test and pneumatic type 1 both use PS unchanged. Any other selection returns 0.
-        If ComboBox_TestPressureType.SelectedIndex = 0 Then ' Hydro_Test
+        If ComboBox_TestPressureType.SelectedIndex = Module_STD.TestPressureType.Hydrostaticky_Test Then ' Hydro_Test
             Pressure = Get_PS()
-        ElseIf ComboBox_TestPressureType.SelectedIndex = 1 Then ' Pnematic test
+        ElseIf ComboBox_TestPressureType.SelectedIndex = Module_STD.TestPressureType.Pneumaticky_Test Then ' Pnematic test
 
             ' Pneumatic type 0 scales PS by each visible row's RPPokojowa / RPObliczeniowa ratio
             ' and keeps the largest. Example: PS 10 with 235 / 200 gives 11.75.
@@ -398,7 +398,7 @@ L0:
         Dim temp As Double = 0
         Dim temp_Test_Pressure As Double = 0
 
-        If ComboBox_TestPressureType.SelectedIndex = 1 Then
+        If ComboBox_TestPressureType.SelectedIndex = Module_STD.TestPressureType.Pneumaticky_Test Then
             Load_PneumaticType()
             ComboBox_PneumaticType.Visible = True
         Else

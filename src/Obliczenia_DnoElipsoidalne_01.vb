@@ -542,7 +542,7 @@ Koniec:
 
         ' When both main-form combo boxes are at index 1, the main-form value replaces the
         ' calculated maximum, even if it is lower.
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 And _
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test And _
             Master_Form.Active_Form.ComboBox_PneumaticType.SelectedIndex = 1 Then
             P_Test_Hydro = Trim(Format(Test_03, Print_Form.Accuracy_02))
         End If

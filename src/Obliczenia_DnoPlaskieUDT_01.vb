@@ -402,7 +402,7 @@ Exception01:
 
         ' When both master combos are at index 1, the master's test pressure replaces the computed
         ' maximum.
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 And Master_Form.Active_Form.ComboBox_PneumaticType.SelectedIndex = 1 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test And Master_Form.Active_Form.ComboBox_PneumaticType.SelectedIndex = 1 Then
             P_Test_Hydro = Trim(Format(P_Test_Master, Print_Form.Accuracy_02))
         End If
 

@@ -369,7 +369,7 @@ ErrorHandler:
 
         ' When both main-form selections are at index 1, the main form's value replaces the
         ' formula result.
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 And Master_Form.Active_Form.ComboBox_PneumaticType.SelectedIndex = 1 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test And Master_Form.Active_Form.ComboBox_PneumaticType.SelectedIndex = 1 Then
             P_Test_Hydro = CDbl(Trim(Format(TestPressure_Lista, Print_Form.Accuracy_02)))
         End If
         TextBox_TestPressure.Text = Trim(Format(P_Test_Hydro, Print_Form.Accuracy_02))

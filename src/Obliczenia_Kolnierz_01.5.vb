@@ -304,7 +304,7 @@ Partial Public Class Obliczenia_Kolnierz_01
 
                     ' When both combos are at index 1, the entered test pressure alone is used,
                     ' even if it is below the computed minima.
-                    If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 And Master_Form.Active_Form.ComboBox_PneumaticType.SelectedIndex = 1 Then
+                    If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test And Master_Form.Active_Form.ComboBox_PneumaticType.SelectedIndex = 1 Then
 
                         P_Test_Hydro = Trim(Format(Double_03, Print_Form.Accuracy_02))
 

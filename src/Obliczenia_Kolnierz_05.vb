@@ -810,7 +810,7 @@ Public Class Obliczenia_Kolnierz_05
 
         ' When both combo boxes on the main form are at index 1, the entered test pressure is used
         ' as it stands. This holds even when it is below the formula values.
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 And Master_Form.Active_Form.ComboBox_PneumaticType.SelectedIndex = 1 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test And Master_Form.Active_Form.ComboBox_PneumaticType.SelectedIndex = 1 Then
 
             P_Test_Hydro = Trim(Format(P_Test_W1_1, Print_Form.Accuracy_02))
 

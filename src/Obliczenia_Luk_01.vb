@@ -360,7 +360,7 @@ L0:
             Pompowanie = Master_Form.Active_Form.TextBox_TestPressure.Text
             Wsp_1 = Math.Max(Wsp_1, Wsp_2)
             P_Test_Hydro = Math.Max(Wsp_1, Pompowanie)
-            If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 And Master_Form.Active_Form.ComboBox_PneumaticType.SelectedIndex = 1 Then
+            If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test And Master_Form.Active_Form.ComboBox_PneumaticType.SelectedIndex = 1 Then
                 P_Test_Hydro = Trim(Format(Pompowanie, Print_Form.Accuracy_02))
             End If
             .TextBox_TestPressure.Text = Trim(Format(P_Test_Hydro, Print_Form.Accuracy_02))

@@ -546,7 +546,7 @@ On1: On Error GoTo Off1
 
         ' When both main-form combos are at index 1, the main form's test pressure alone is used,
         ' even if the formula values are higher.
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 And Master_Form.Active_Form.ComboBox_PneumaticType.SelectedIndex = 1 Then P_Test_Hydro = CDbl(Trim(Format(FTest, Print_Form.Accuracy_02)))
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test And Master_Form.Active_Form.ComboBox_PneumaticType.SelectedIndex = 1 Then P_Test_Hydro = CDbl(Trim(Format(FTest, Print_Form.Accuracy_02)))
 
         With TextBox_TestPressure
             .Text = Trim(Format(P_Test_Hydro, Print_Form.Accuracy_02))

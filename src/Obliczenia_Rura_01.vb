@@ -263,7 +263,7 @@ koniec:
         ' on the main form.
         P_Test_Hydro = Math.Max(RePokojowa, RpProjektowa)
         'WARUNKI PNEUMETYCZNE
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 And Master_Form.Active_Form.ComboBox_PneumaticType.SelectedIndex = 1 Then P_Test_Hydro = Trim(Format(RpProjektowa, Print_Form.Accuracy_02))
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test And Master_Form.Active_Form.ComboBox_PneumaticType.SelectedIndex = 1 Then P_Test_Hydro = Trim(Format(RpProjektowa, Print_Form.Accuracy_02))
         'WYSWIETLANIE WYLICZONEGO CISNIENIA PROBN
         TextBox_TestPressure.Text = Trim(Format(P_Test_Hydro, Print_Form.Accuracy_02))
 KONIEC:

@@ -415,7 +415,7 @@ Klawisze_EventCode:
         P_Test_Hydro = Math.Max(R20_norm, PS_Korba)
         ' For this test and pneumatic type combination the master form value is used alone, even
         ' when it is below both candidates.
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 And Master_Form.Active_Form.ComboBox_PneumaticType.SelectedIndex = 1 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test And Master_Form.Active_Form.ComboBox_PneumaticType.SelectedIndex = 1 Then
             P_Test_Hydro = CDbl(Trim(Format(PS_Korba, Print_Form.Accuracy_02)))                                                     'Test Pneumatyczny
         End If
         TextBox_TestPressure.Text = Trim(Format(P_Test_Hydro, Print_Form.Accuracy_02))

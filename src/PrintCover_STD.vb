@@ -13,7 +13,7 @@ Module PrintCover_STD
     '-----------------------------------------------------------------------------------------------------------------------------------
     Sub Cover(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         ' Only template 0 gets this cover; for any other index this prints nothing.
-        If Print_Form.GetTemplateIndex() = 0 Then
+        If Print_Form.GetTemplateIndex() = eTemplateIndex.STD Then
             Call PrintCover(e)
         End If
     End Sub

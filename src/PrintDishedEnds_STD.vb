@@ -569,14 +569,14 @@ Module PrintDishedEnds_STD
         ' the test type stays empty. This reads the live combo box on the active form rather than a value kept
         ' on Print_Form, so the page shows the form as it is at print time.
         Text_String = ""
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Hydrostaticky_Test Then
             Text_String = Master_Form.Active_Form.ComboBox_TestPressureType.Items(0)
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00") <> "" Then
                 Text_String = LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00")
             End If
         End If
 
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test Then
             Text_String = Master_Form.Active_Form.ComboBox_TestPressureType.Items(1)
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01") <> "" Then
                 Text_String = LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01")

@@ -181,13 +181,13 @@ Module PrintExecutionComplianceDeclaration_STD
         ' Only the first two combo entries are mapped. Each prints its print-language translation
         ' when one exists, otherwise the combo item text itself.
         Text_String = ""
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Hydrostaticky_Test Then
             Text_String = Master_Form.Active_Form.ComboBox_TestPressureType.Items(0)
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00") <> "" Then
                 Text_String = LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00")
             End If
         End If
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test Then
             Text_String = Master_Form.Active_Form.ComboBox_TestPressureType.Items(1)
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01") <> "" Then
                 Text_String = LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01")

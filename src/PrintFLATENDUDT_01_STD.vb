@@ -523,7 +523,7 @@ Module PrintFLATENDUDT_01_STD
         ' Only indexes 0 and 1 set the test type. With no selection (SelectedIndex -1) or a third
         ' item, it stays empty.
         Text_String = ""
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Hydrostaticky_Test Then
             Text_String = CStr(Master_Form.Active_Form.ComboBox_TestPressureType.Items(0))
             ' The combo box item text is the fallback; a non-empty entry under Lista_00_Language
             ' replaces it.
@@ -531,7 +531,7 @@ Module PrintFLATENDUDT_01_STD
                 Text_String = LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00")
             End If
         End If
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test Then
             Text_String = CStr(Master_Form.Active_Form.ComboBox_TestPressureType.Items(1))
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01") <> "" Then
                 Text_String = LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01")

@@ -217,7 +217,7 @@ Partial Module PrintFlangeType01_STD
         ' If SelectedIndex is neither 0 nor 1, as with -1 when nothing is selected, neither branch
         ' runs and Text_String stays empty, so no value is printed.
         Text_String = ""
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Hydrostaticky_Test Then
 
             ' Items holds Objects; this assignment relies on implicit conversion to String. The
             ' item text is only the fallback when the list lookup below returns an empty string.
@@ -233,7 +233,7 @@ Partial Module PrintFlangeType01_STD
 
         End If
 
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test Then
 
             Text_String = Master_Form.Active_Form.ComboBox_TestPressureType.Items(1)
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01") <> "" Then

@@ -885,13 +885,13 @@ Module PrintFlangeType05_STD
         ' language entry for the matching key replaces it. For any other index, including -1 when
         ' nothing is selected, the value cell stays empty.
         Text_String = ""
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Hydrostaticky_Test Then
             ' Items returns Object, and this assignment relies on its implicit conversion to
             ' String.
             Text_String = Master_Form.Active_Form.ComboBox_TestPressureType.Items(0)
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00") <> "" Then Text_String = LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00")
         End If
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test Then
             Text_String = Master_Form.Active_Form.ComboBox_TestPressureType.Items(1)
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01") <> "" Then Text_String = LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01")
         End If

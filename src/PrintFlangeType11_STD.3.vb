@@ -186,13 +186,13 @@ Partial Module PrintFlangeType11_STD
         ' Only indexes 0 and 1 set the value text. Index 0 uses the TestPressureType_00 entry and
         ' index 1 uses TestPressureType_01, so the order of the combo items must match these keys.
         Text_String = ""
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then 'Hydrostatic test
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Hydrostaticky_Test Then 'Hydrostatic test
             ' Items returns an Object, which is converted to a String on assignment. It is printed
             ' only when no translation exists.
             Text_String = Master_Form.Active_Form.ComboBox_TestPressureType.Items(0)   'Hydrostatic test
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00") <> "" Then Text_String = LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00")
         End If
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 Then 'Pneumatic test
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test Then 'Pneumatic test
             Text_String = Master_Form.Active_Form.ComboBox_TestPressureType.Items(1)   'Pneumatic test
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01") <> "" Then Text_String = LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01")
         End If

@@ -418,13 +418,13 @@ Module PrintPipe_STD
         PrintText_STD(3, 3, 7, SpecialChar.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
         '
         Text_String = ""
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Hydrostaticky_Test Then
             ' The item text from the form's combo box is the default. A non-empty translation
             ' replaces it.
             Text_String = (Master_Form.Active_Form.ComboBox_TestPressureType.Items(0))
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00") <> "" Then Text_String = LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00")
         End If
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test Then
             Text_String = (Master_Form.Active_Form.ComboBox_TestPressureType.Items(1))
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01") <> "" Then Text_String = LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01")
         End If

@@ -166,7 +166,7 @@ Module PrintPressureTestReport_STD
         ' Only the first two items of the medium list have a printed wording. Each is taken from
         ' the combo box item and then replaced by its TestPressureType_0x translation if one
         ' exists. Adding a third medium type needs its own branch here.
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Hydrostaticky_Test Then
             ' Items returns an Object, which is assigned to a String. A translated word from the
             ' lookup below replaces the combo text, so the report language can differ from the
             ' screen language.
@@ -175,7 +175,7 @@ Module PrintPressureTestReport_STD
                 Text_String = Language_STD.LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00")
             End If
         End If
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test Then
             Text_String = Master_Form.Active_Form.ComboBox_TestPressureType.Items(1)
             If Language_STD.LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01") <> "" Then
                 Text_String = Language_STD.LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01")

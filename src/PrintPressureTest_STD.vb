@@ -442,7 +442,7 @@ Module PrintPressureTest_STD
         ' 1 the 10-minute pneumatic text, each with its own translation key suffix. For any other
         ' index neither branch assigns Text_String, so the bullet has no text.
         Text_String = ""
-        If (Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0) Then
+        If (Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Hydrostaticky_Test) Then
             Text_String = "Carry out a strength test at PT for 30 minute."
             If (LanguagePrint_Get_Word("PrintPressureTest_Page_02", "Point_5_7_Hydraulic") <> "") Then
                 Text_String = LanguagePrint_Get_Word("PrintPressureTest_Page_02", "Point_5_7_Hydraulic")
@@ -450,7 +450,7 @@ Module PrintPressureTest_STD
         End If
         ' This is a separate If rather than ElseIf. The two indexes are mutually exclusive, so at
         ' most one branch assigns.
-        If (Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1) Then
+        If (Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test) Then
             Text_String = "Carry out a strength test at PT for 10 minute."
             If (LanguagePrint_Get_Word("PrintPressureTest_Page_02", "Point_5_7_Pneumatic") <> "") Then
                 Text_String = LanguagePrint_Get_Word("PrintPressureTest_Page_02", "Point_5_7_Pneumatic")

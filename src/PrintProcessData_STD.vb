@@ -208,13 +208,13 @@ Module PrintProcessData_STD
         ' A SelectedIndex of -1 or above 1 matches neither branch, and the value stays empty. The
         ' combo item text is the fallback when no translation exists.
         Text_String = ""
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Hydrostaticky_Test Then
             Text_String = CStr(Master_Form.Active_Form.ComboBox_TestPressureType.Items.Item(0))
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00") <> "" Then
                 Text_String = LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00")
             End If
         End If
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test Then
             Text_String = CStr(Master_Form.Active_Form.ComboBox_TestPressureType.Items.Item(1))
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01") <> "" Then
                 Text_String = LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01")
@@ -225,7 +225,7 @@ Module PrintProcessData_STD
         ' This row exists only for test type index 1, and it takes a paragraph number when it
         ' does. Test pressure is then 1.13 and inspection pressure 1.14; otherwise they are 1.12
         ' and 1.13.
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test Then
             Paragraph_Integer = Paragraph_Integer + 1
             Text_String = CStr(Chapter_Integer) & "." & CStr(Paragraph_Integer) & "."
             PrintText_STD(1, 1, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)

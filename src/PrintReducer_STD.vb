@@ -559,13 +559,13 @@ Module PrintReducer_STD
         ' Only indexes 0 and 1 are handled. The untranslated fallback is the combo box's own item
         ' text, so the printed text follows the form's list when no translation exists.
         Text_String = ""
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Hydrostaticky_Test Then
             Text_String = CStr(Master_Form.Active_Form.ComboBox_TestPressureType.Items.Item(0))
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00") <> "" Then
                 Text_String = CStr(LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00"))
             End If
         End If
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test Then
             Text_String = CStr(Master_Form.Active_Form.ComboBox_TestPressureType.Items.Item(1))
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01") <> "" Then
                 Text_String = CStr(LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01"))

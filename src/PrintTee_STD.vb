@@ -370,13 +370,13 @@ Module PrintTee_STD
         ' The label follows the active form's combo box, not a value copied into Print_Form. Only
         ' indexes 0 and 1 set Text_String. With any other index the value stays empty.
         Text_String = ""
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 0 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Hydrostaticky_Test Then
             ' Items(0) is an Object assigned to a String, which relies on implicit conversion. It
             ' is replaced by the translated word when the language file has one.
             Text_String = Master_Form.Active_Form.ComboBox_TestPressureType.Items(0)
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00") <> "" Then Text_String = LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_00")
         End If
-        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 Then
+        If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test Then
             Text_String = Master_Form.Active_Form.ComboBox_TestPressureType.Items(1)
             If LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01") <> "" Then Text_String = LanguagePrint_Get_Word("Lista_00_Language", "TestPressureType_01")
         End If

@@ -106,7 +106,7 @@ Partial Public Class Print_Form
                     iNumber_List = Page_Total + 1
                     ' Index 1 of the test pressure type adds one page to the scope of weld test
                     ' chapter before its last page is worked out.
-                    If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = 1 Then ScopeOfWeldTest_PageQty += 1
+                    If Master_Form.Active_Form.ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test Then ScopeOfWeldTest_PageQty += 1
                     Page_Total = iNumber_List + ScopeOfWeldTest_PageQty - 1
                 End If
 

@@ -623,7 +623,7 @@ Public Class ReadFile_01
                     ' Item 14 has just set the test pressure type. The pneumatic subtype stored
                     ' here is applied only when that index is 1 and is otherwise ignored, so items
                     ' 14 and 15 must keep this order.
-                    If .ComboBox_TestPressureType.SelectedIndex = 1 Then
+                    If .ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test Then
                         .ComboBox_PneumaticType.SelectedIndex = List_PipeConditions(Current_Item)
                         .PneumaticTypeCB_Status = .ComboBox_PneumaticType.SelectedIndex
                     End If
@@ -787,7 +787,7 @@ Public Class ReadFile_01
                     End If
                     Label_Item.Text = Temp
 
-                    If .ComboBox_TestPressureType.SelectedIndex = 1 Then
+                    If .ComboBox_TestPressureType.SelectedIndex = TestPressureType.Pneumaticky_Test Then
                         .ComboBox_PneumaticType.SelectedIndex = List_PipeConditions(Current_Item)
                         .PneumaticTypeCB_Status = .ComboBox_PneumaticType.SelectedIndex
                     End If
