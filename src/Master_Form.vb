@@ -74,8 +74,7 @@ Public Class Master_Form
         'Command Line Open File
         If My.Application.CommandLineArgs.Count > 0 Then
             ' Only the first command-line argument is opened as a calculation file.
-            Dim sFileName As String = My.Application.CommandLineArgs.Item(0)
-            Call ReadFile(sFileName)
+            Call ReadFile(My.Application.CommandLineArgs.Item(0))
         End If
     End Sub
 

@@ -945,8 +945,7 @@ Msg_01: MsgBox("Error during export to XLS File", vbCritical)
             ' the last grid column is not read from the sheet.
             For M = 0 To Master_Form.Active_Form.DataGridView_PipeItems.ColumnCount - 3
                 '----------------------------------------------------------------------------
-                Dim myVal As DataGridViewCell = Master_Form.Active_Form.DataGridView_PipeItems.Item(M + 1, L)
-                myVal.Value = RNG.Cells(N, M + 1).Value
+                Master_Form.Active_Form.DataGridView_PipeItems.Item(M + 1, L).Value = RNG.Cells(N, M + 1).Value
                 '----------------------------------------------------------------------------
             Next M
             N = N + 1

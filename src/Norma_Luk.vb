@@ -51,8 +51,6 @@ Public Class Norma_Luk
     Public R1_Set As Double = 0
     Public WeldingIndex_Set As Integer = 0
 
-    Dim InToButtonStatus As Boolean
-
     Private Sub Norma_Luk_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' KeyPreview lets the form see Enter and Escape before the focused control does.
         Me.KeyPreview = True        'Włącz obsługe przechwytywania klawiszy przez procedurę Norma_Luk_KeyDown
@@ -64,8 +62,7 @@ Public Class Norma_Luk
         GetFromList.ItemShowAcces()
 
         'Sprawdź możliwości załadowania danych z zewnąrz (z innych rysunków)
-        InToButtonStatus = GetFromList.ItemCheck
-        Button_InTo.Enabled = InToButtonStatus
+        Button_InTo.Enabled = GetFromList.ItemCheck
 
     End Sub
 

@@ -49,7 +49,6 @@ Public Class Norma_Rura
     ''' </summary>
     Public D1_Set As Double = 0.0
     Public En1_Set As Double = 0.0
-    Private InToButtonStatus As Boolean
     '=== Form Load.
     Private Sub Norma_Rura_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' KeyPreview lets the form see Enter and Escape before the focused control does.
@@ -62,9 +61,7 @@ Public Class Norma_Rura
         GetFromList.FormStatus = Item_Type                                                          '=== Set variable to read Form - To check Buttons visibility.
         GetFromList.ItemShowAcces()                                                                 '=== Run Sub Form to check Buttons visibility.
 
-        InToButtonStatus = GetFromList.ItemCheck                                                    '=== Read from Form To variable.                      
-
-        Button_InTo.Enabled = InToButtonStatus                                                      '=== Set form buttons To status.
+        Button_InTo.Enabled = GetFromList.ItemCheck                                                 '=== Set form buttons To status.
     End Sub
     '=== Form Shown.
     Private Sub Norma_Rura_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown

@@ -1090,9 +1090,7 @@ EndError:
     ''' modified flags.
     ''' </summary>
     Sub Task_Finishing()
-        Dim Temp As String = ""
-
-        Label_Item.Text = Temp
+        Label_Item.Text = ""
 
         If Current_Item > 0 Then
             With Master_Form.Active_Form

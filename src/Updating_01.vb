@@ -84,9 +84,7 @@ Public Class Updating_01
     End Sub
 
     Public Sub Start()
-        Dim Title As String = ""
-
-        Me.Text = Title
+        Me.Text = ""
         Me.PictureBox_UpdateLogo.Image = My.Resources.Document_Refresh_64x64
         ' Counts visible rows only, matching the rows that Item_DisplayRow counts.
         Me.ProgressBar.Maximum = Master_Form.Active_Form.DataGridView_PipeItems.Rows.GetRowCount(DataGridViewElementStates.Visible)
