@@ -151,15 +151,7 @@ Public Class Calculation_Tests
     Public Sub Elbow_Add_Computes_The_Inner_Side_And_Writes_Row()
         UI(Sub()
                Dim L = New_List("100")
-               Dim E = F().Obliczenia_Luk_01
-               E.Form_Event = "Add" : Language_STD.Obliczenia_Luk_Language() : E.Start()
-               E.TextBox_Item.Text = "Elbow"
-               Pick_Material(E.MeToForm_Sender, 2.6)
-               With F().Norma_Luk
-                   Language_STD.Norma_Kolano_Language()
-                   .Form_Sender = E.MeToForm_Sender : .Start() : .Load_Elbow_NormName()
-                   Press(F().Norma_Luk, .Button_OK)
-               End With
+               Dim E = Pick_Elbow()
                ' 33,7x2,6 R 38 (EN 10253-2), C1 = 12,5 % * 2,6 = 0,33. e = 10*33,7/(313,333+10) = 1,0423;
                ' R/D = 1,1276: eint = e*(1,1276-0,25)/(1,1276-0,5) = 1,4575; eord = 1,79 -> 68,7 %.
                ' Test: e = 14,3*33,7/(446,5+14,3) = 1,0458, eint 1,4624, eord 1,7924 -> 68,9 %.
@@ -181,6 +173,7 @@ Public Class Calculation_Tests
         E.TextBox_Item.Text = "Elbow"
         Pick_Material(E.MeToForm_Sender, 2.6)
         With F().Norma_Luk
+            Language_STD.Norma_Kolano_Language()
             .Form_Sender = E.MeToForm_Sender : .Start() : .Load_Elbow_NormName()
             Press(F().Norma_Luk, .Button_OK)
         End With

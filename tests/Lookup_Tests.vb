@@ -477,27 +477,15 @@ Public Class Lookup_Tests
     Public Sub Flange_Material_Button_Before_The_Thickness_Asks_For_C1()
         UI(Sub()
                New_List()
-               ' The message box the button shows, read and closed by a timer.
-               Dim Message = ""
-               Dim Closer As New Timer With {.Interval = 100}
-               AddHandler Closer.Tick, Sub()
-                                           For Each Box As Form In Application.OpenForms
-                                               If Box.GetType().Name = "MessageBoxForm" Then
-                                                   Message = Box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Box)
-                                                   Box.Close()
-                                                   Exit For
-                                               End If
-                                           Next
-                                       End Sub
-               Closer.Start()
                ' Type 01 is preselected and C1 still empty when the dialog opens.
-               With F().Wymiary_Kolnierz
-                   .Form_Sender = F().Obliczenia_Kolnierz_01.MeToForm_Sender : .Form_Event = "Add"
-                   Language_STD.Wymiary_Kolnierz_Language() : .Start() : .Show()
-                   .Button_MaterialStandard.PerformClick()
-                   .Close()
-               End With
-               Closer.Dispose()
+               Dim Message = MsgBox_Text(Sub()
+                                             With F().Wymiary_Kolnierz
+                                                 .Form_Sender = F().Obliczenia_Kolnierz_01.MeToForm_Sender : .Form_Event = "Add"
+                                                 Language_STD.Wymiary_Kolnierz_Language() : .Start() : .Show()
+                                                 .Button_MaterialStandard.PerformClick()
+                                                 .Close()
+                                             End With
+                                         End Sub)
                Assert.Equal("Update thickness C1", Message)
            End Sub)
     End Sub

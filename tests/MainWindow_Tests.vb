@@ -142,24 +142,9 @@ Public Class MainWindow_Tests
            End Sub)
     End Sub
 
-    ''' <summary>Master_Form.ReadFile on a file it refuses: the text of its MsgBox, which a timer reads and closes.</summary>
+    ''' <summary>Master_Form.ReadFile on a file it refuses: the text of its MsgBox.</summary>
     Private Shared Function Refused(FileName As String) As String
-        Dim Message As String = ""
-        Dim Closer As New Windows.Forms.Timer With {.Interval = 100}
-        AddHandler Closer.Tick, Sub()
-                                    For Each Box As Form In Application.OpenForms
-                                        If Box.GetType().Name = "MessageBoxForm" Then
-                                            ' Mono's message box keeps its text in this field.
-                                            Message = Box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Box)
-                                            Box.Close()
-                                            Exit For
-                                        End If
-                                    Next
-                                End Sub
-        Closer.Start()
-        MF().ReadFile(FileName)
-        Closer.Dispose()
-        Return Message
+        Return MsgBox_Text(Sub() MF().ReadFile(FileName))
     End Function
 
     <Fact>

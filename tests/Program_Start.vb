@@ -67,6 +67,26 @@ Public Module Program_Start
         Return True
     End Function
 
+    ''' <summary>Runs work and returns the text of the MsgBox it shows, which a timer reads and closes.</summary>
+    Public Function MsgBox_Text(work As Action) As String
+        Dim Message As String = ""
+        Dim Closer As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler Closer.Tick, Sub()
+                                    For Each Box As Form In Application.OpenForms
+                                        If Box.GetType().Name = "MessageBoxForm" Then
+                                            ' Mono's message box keeps its text in this field.
+                                            Message = Box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Box)
+                                            Box.Close()
+                                            Exit For
+                                        End If
+                                    Next
+                                End Sub
+        Closer.Start()
+        work()
+        Closer.Dispose()
+        Return Message
+    End Function
+
     ''' <summary>Runs work with a stand-in xdg-open first on PATH; returns what it was given, a line each.</summary>
     Public Function Xdg_Open_Calls(work As Action, calls As Integer) As String()
         Dim Bin = Path.Combine(Path.GetTempPath(), "xdg-open-stand-in") & "/", Got = Bin & "calls.txt"
