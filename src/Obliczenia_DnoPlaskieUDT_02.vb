@@ -560,14 +560,12 @@ ErrorHandler:
         Dim C0 As Double
         Dim eordp As Double
         Dim En1 As Double
-        Dim F_Test As Double
         Dim Eordp_Proca As Double
         Dim Procent_Proca As Double
         Dim pbp As Double
 
         Dim Warunek_Temp As String = ""
 
-        F_Test = F_TS
         eordp = 0
         Eordp_Proca = 0
         Procent_Proca = 0
@@ -588,8 +586,8 @@ ErrorHandler:
         'PN-EN 13445-3 Z14 - minimalna wytrzymałość obliczeniowa Re/1,5
         eordp = A_Factor * Du * Math.Sqrt((pbp) / (F_Test / X_Factor))
 
-        ' Same formula and Z_Factor correction as the design case, with the test pressure in place
-        ' of the design pressure.
+        ' Same formula and Z_Factor correction as the design case, with the test pressure and the
+        ' test stress F_Test in place of the design pressure and F_TS.
         emin_test = eordp
         eordp = emin_test / Math.Sqrt(Z_Factor)
         TextBox_EminTest.Text = Trim(Format(eordp, Print_Form.Accuracy_02))

@@ -202,11 +202,12 @@ Public Class Flange_Tests
                    .Form_Sender = U.MeToForm_Sender : .Start() : .Load_Gasket_NormName() : .Show() : .Button_OK.PerformClick()
                End With
                U.Add_Material() : Material_OK()
-               ' DN25 gasket Uz 71, Uw 34: Du = 71 - (71 - 34)/2 = 52,5; f = 223/1,5 in both cases, divided by 1,5:
-               ' design 0,45*52,5*sqrt(0,1/(f/1,5)) = 0,75, test with 0,143 MPa 0,90 mm; utilisation 0,90*100/20 = 4,5 %.
+               ' DN25 gasket Uz 71, Uw 34: Du = 71 - (71 - 34)/2 = 52,5; each stress divided by 1,5 once more:
+               ' design fTS = 223/1,5, 0,45*52,5*sqrt(0,1/(fTS/1,5)) = 0,75; test ftest = 0,95*225 (not fTS, which gave 0,90)
+               ' with 0,143 MPa 0,45*52,5*sqrt(0,143/(ftest/1,5)) = 0,75 mm; utilisation 0,75*100/20 = 3,7 %.
                Assert.Equal("71 34", U.TextBox_Uz.Text & " " & U.TextBox_Uw.Text)
                Assert.Equal("0,75", U.TextBox_EordDesign.Text)
-               Assert.Equal("0,90", U.TextBox_EordTest.Text)
+               Assert.Equal("0,75", U.TextBox_EordTest.Text)
                U.Button_OK.PerformClick()
                Assert.Equal("Blind (ø52,5x20)", Column(L.DataGridView_PipeItems, "Item_Name"))
                Assert.Equal("4%", Column(L.DataGridView_PipeItems, "Item_Utilization"))
