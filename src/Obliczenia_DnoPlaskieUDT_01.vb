@@ -452,8 +452,9 @@ Exception01:
 
         If Di <= Dmax Then GoTo Exception01
 
-        ' Equal En1 and En2 match neither branch, so WarunekTXT stays empty and the check fails.
-        If En1 > En2 Then
+        ' Equal En1 and En2 take the En1 / En2 branch (ratio 1). A ratio above 2.5 leaves
+        ' WarunekTXT empty and the check fails.
+        If En1 >= En2 Then
 
             If En1 / En2 <= 2.5 Then
                 WarunekTXT = "En1 / En2 <= 2,5"

@@ -176,6 +176,9 @@ Public Class Flange_Tests
                Assert.Equal("10%", Column(L.DataGridView_PipeItems, "Item_Utilization"))
                Edit_Row(L, F().Obliczenia_DnoPlaskieUDT_01, "Cover")
                With F().Obliczenia_DnoPlaskieUDT_01
+                   ' En2 as thick as En1: the ratio 1 is within 2,5, and the thickness is that of the first entry.
+                   .TextBox_En2.Text = "10"
+                   Assert.Equal("En1 / En2 <= 2,5 1,63", .TextBox_Condition.Text & " " & .TextBox_EordDesign.Text)
                    .TextBox_En2.Text = "16" : .TextBox_C1.Text = "1" : .TextBox_Dmax.Text = "30"
                    ' An opening of 30: Z = (180 - 30)/180 = 0,8333; emin = 1,634/sqrt(Z) = 1,79, eord = 1,79 + C1 1 = 2,79;
                    ' test 1,945/sqrt(Z) = 2,13, eord 3,13 -> 3,13*100/16 = 19,6 %. MOP on en2 less the allowances:
