@@ -499,11 +499,10 @@ ErrorHandler:
 
         'PN-EN 13445-3 Z14 - minimalna wytrzymałość obliczeniowa Re/1,5
         eords = A_Factor * Du * Math.Sqrt((pob) / (F_Project / X_Factor))
-        ' emin_obl keeps the value before the Z_Factor correction; the text box below shows the
-        ' corrected one.
+        ' With Z_Factor = 0.81 the thickness grows by 1/0.9, e.g. 12.09 becomes 13.43. emin_obl
+        ' keeps the corrected value that the text box shows and the printout lists.
+        eords = eords / Math.Sqrt(Z_Factor)
         emin_obl = eords
-        ' With Z_Factor = 0.81 the thickness grows by 1/0.9, e.g. 12.09 becomes 13.43.
-        eords = emin_obl / Math.Sqrt(Z_Factor)
         TextBox_EminDesign.Text = Trim(Format(eords, Print_Form.Accuracy_02))
 
         ' All three allowances are added; 12.09 plus C0 + C1 + C2 = 1 gives eord 13.09.
@@ -588,8 +587,8 @@ ErrorHandler:
 
         ' Same formula and Z_Factor correction as the design case, with the test pressure and the
         ' test stress F_Test in place of the design pressure and F_TS.
+        eordp = eordp / Math.Sqrt(Z_Factor)
         emin_test = eordp
-        eordp = emin_test / Math.Sqrt(Z_Factor)
         TextBox_EminTest.Text = Trim(Format(eordp, Print_Form.Accuracy_02))
 
         Eordp_Proca = eordp + C0 + C1 + C2

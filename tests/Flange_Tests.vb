@@ -219,6 +219,13 @@ Public Class Flange_Tests
                ' MOP on en1 less the allowances: C1 1 gives (f/1,5)*(19/(0,45*52,5))^2 = 64,104 -> 641,04 bar.
                F().Obliczenia_DnoPlaskieUDT_02.TextBox_C1.Text = "1"
                Assert.Equal(641.04, F().Obliczenia_DnoPlaskieUDT_02.FLATENDUDT_MOP, 2)
+               ' An opening Dmax 10: Z = (34 - 10)/34, and the emin kept for the printout is the one shown,
+               ' with sqrt(Z) as its eord: design 0,750/sqrt(Z) = 0,89 (eord 1,89), test 0,748/sqrt(Z) = 0,89.
+               With F().Obliczenia_DnoPlaskieUDT_02
+                   .TextBox_Dmax.Text = "10"
+                   Assert.Equal("0,89 1,89", .TextBox_EminDesign.Text & " " & .TextBox_EordDesign.Text)
+                   Assert.Equal(0.89, .emin_obl, 2) : Assert.Equal(0.89, .emin_test, 2)
+               End With
                F().Obliczenia_DnoPlaskieUDT_02.Button_OK.PerformClick()
                Assert.Equal(1, L.DataGridView_PipeItems.RowCount)
            End Sub)
