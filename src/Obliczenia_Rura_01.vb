@@ -413,9 +413,9 @@ BLAD:
             TextBox_DesignCondition.Text = warunek_02
             Procent_01 = GrPoRo * 100 / Tol1 : Procent_obl = Procent_01
             Label_ProcDesign.Text = Format(Procent_01, Print_Form.Accuracy_00) + "%"
-            ' Same thin-wall inversion as in branch 1, although the thickness above came from the
-            ' thick-wall formula.
-            PIPE_MOP = (GrDodZu * 2 * F_TS * Z) / (D1 - GrDodZu) : PIPE_MOP = PIPE_MOP * 10
+            ' The thick-wall formula above solved for pressure, p = f*(D1^2 - (D1-2e)^2)/(D1^2 +
+            ' (D1-2e)^2), with e taken as en less C0, C1 and C2, times 10 as in branch 1.
+            PIPE_MOP = F_TS * (D1 ^ 2 - (D1 - 2 * GrDodZu) ^ 2) / (D1 ^ 2 + (D1 - 2 * GrDodZu) ^ 2) : PIPE_MOP = PIPE_MOP * 10
         Else
 BLAD:
             TextBox_DesignCondition.BackColor = NO_Color_Back

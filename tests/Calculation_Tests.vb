@@ -122,6 +122,15 @@ Public Class Calculation_Tests
                    Assert.Equal("Pipe 2", .Item("Item_Description", 0).Value)
                    Assert.Equal("62%", .Item("Item_Utilization", 0).Value)
                End With
+               ' Thick wall 33,7x8 (D1/Di = 1,90), z 1: MOP inverts e = D1/2*(1 - sqrt((f-p)/(f+p))) on
+               ' e = 8 - 0,4 = 7,6, Di 18,5: 156,667*(33,7^2 - 18,5^2)/(33,7^2 + 18,5^2) = 84,107 -> 841,07 bar
+               ' (the thin-wall inversion gave 912,39).
+               R = F().Obliczenia_Rura_01
+               R.Edit(0) : R.ComboBox_Z.SelectedIndex = 0 : R.TextBox_En1.Text = "8"
+               Assert.Equal("D1/Di>1.7", R.TextBox_Condition.Text)
+               Assert.Equal("1,44", R.TextBox_EordDesign.Text)
+               Assert.Equal(841.07, R.PIPE_MOP, 2)
+               R.Close()
            End Sub)
     End Sub
 
