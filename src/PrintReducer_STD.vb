@@ -111,11 +111,11 @@ Module PrintReducer_STD
         ' none of these blocks and falls through to the straight drawing.
         If Print_Form.REDUCER_Geom_Std = "EN 10253-1" Then
 
-            If Print_Form.REDUCER_Type = 3 Then 'REDUCING 02
+            If Print_Form.REDUCER_Type = 3 Then 'REDUCING 01
                 If Print_Form.REDUCER_Model = 0 Then Reducer_Image = My.Resources.ReducerForm01Concentric
                 If Print_Form.REDUCER_Model = 1 Then Reducer_Image = My.Resources.ReducerForm01Eccentric
             End If
-            If Print_Form.REDUCER_Type = 3 Then 'REDUCING 02
+            If Print_Form.REDUCER_Type = 4 Then 'REDUCING 02
                 If Print_Form.REDUCER_Model = 0 Then Reducer_Image = My.Resources.ReducerForm02Concentric
                 If Print_Form.REDUCER_Model = 1 Then Reducer_Image = My.Resources.ReducerForm02Eccentric
             End If
