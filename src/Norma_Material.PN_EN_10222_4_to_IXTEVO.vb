@@ -304,8 +304,8 @@ Partial Public Class Norma_Material
     End Sub
 
     ''' <summary>
-    ''' Only the two Rm text boxes are filled. RPPokojowa, AElongation and MaterialType keep
-    ''' whatever values they had.
+    ''' The first 20-degree row with Thickness "0" fills the two Rm text boxes (the gasket's m and
+    ''' y), RPPokojowa, AElongation and MaterialType, as the other room-temperature lookups do.
     ''' </summary>
     Sub IXTEVO_T20()
         Dim a As Integer
@@ -317,6 +317,9 @@ Partial Public Class Norma_Material
         Next
         TextBox_RmMin.Text = MaterialTable(a).RmMin
         TextBox_RmMax.Text = MaterialTable(a).RmMax
+        RPPokojowa = MaterialTable(a).Rp02
+        AElongation = MaterialTable(a).Al
+        MaterialType = MaterialTable(a).Type
     End Sub
 
 

@@ -211,6 +211,14 @@ Public Class Lookup_Tests
                    Assert.Equal("360", .TextBox_Rm.Text)
                    Assert.Equal("25", .TextBox_AElongation.Text)
                End With
+               ' The dialog again for the pipe, then for a gasket: IXTEVO's row holds m 2,5 and y 20, with Rp0,2 and A 0.
+               F().Obliczenia_Rura_01.Add_Material()
+               With F().Norma_Material
+                   Assert.Equal({235.0, 25.0}, {.RPPokojowa, .AElongation})
+                   .Standard_Set = "IXTEVO" : .Name_Set = "" : .Form_Sender = F().Wymiary_Uszczelka.MeToForm_Sender : .Start()
+                   Assert.Equal({"IXTEVO", "2,5", "20"}, {.ComboBox_Standard.Text, .TextBox_RmMin.Text, .TextBox_RmMax.Text})
+                   Assert.Equal({0.0, 0.0}, {.RPPokojowa, .AElongation})
+               End With
            End Sub)
     End Sub
 
