@@ -982,7 +982,7 @@ Module PrintDishedEnds_STD
 
         PrintText_STD(0, 0, 5, Print_STD_SetUp.Font_Normal_11, 4, "", Brushes.Black, Brushes.White, False, e)
 
-        Text_String = "Beta0,1=N*(-0,3635*Z^3+2,2124*Z^2-3,2937*Z+1,8873)"
+        Text_String = "Beta0,1=N*(-0,1833*Z^3+1,0383*Z^2-1,2943*Z+0,837)"
         PrintText_STD(2, 2, 7, Print_STD_SetUp.Font_Normal_11, 4, Text_String, Brushes.Black, Brushes.White, False, e)
 
         Text_String = Print_STD_SetUp.SeparatorChar

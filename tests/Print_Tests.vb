@@ -119,7 +119,7 @@ Public Class Print_Tests
     End Sub
 
     <Fact>
-    Public Sub Printed_Formulas_Of_The_Elbow_And_Tee_Read_As_Computed()
+    Public Sub Printed_Formulas_Of_The_Elbow_Tee_And_Dished_End_Read_As_Computed()
         If Run("lpstat", "-v") = "" Then Exit Sub
         UI(Sub() New_List_With_Items())
         Dim Text = Run("pdftotext", """" & Print_To_PDF() & """ -")
@@ -127,6 +127,8 @@ Public Class Print_Tests
         Assert.Contains("eext=PSxD1/(2xfTSxZ+PS)*((R1/D1)+0,25)/((R1/D1)+0,5)", Text)
         ' Tee page 3: the opening diameter with its brackets balanced.
         Assert.Contains("di=0,14*SQRT(D1*eas)", Text)
+        ' Dished end page 3: the Beta0,1 row with the polynomial Factor_Calculation (Obliczenia_DnoElipsoidalne_01) uses.
+        Assert.Contains("Beta0,1=N*(-0,1833*Z^3+1,0383*Z^2-1,2943*Z+0,837)", Text)
     End Sub
 
     <Fact>
