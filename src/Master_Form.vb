@@ -678,6 +678,8 @@ ErrorHandler:
 
     Private Sub AddItemToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_AddItem.Click
         Me.Active_Form = Me.ActiveMdiChild
+        ' With no list open (Insert or Ctrl+I still reach this item) there is nothing to add to.
+        If Me.Active_Form Is Nothing Then Exit Sub
 
         'Start
         On Error Resume Next

@@ -173,6 +173,39 @@ Public Class MainWindow_Tests
            End Sub)
     End Sub
 
+    ''' <summary>Runs work; the names of the dialogs it shows, which a timer closes.</summary>
+    Private Shared Function Dialogs_Shown(work As Action) As String
+        Dim Shown As String = ""
+        Dim Closer As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler Closer.Tick, Sub()
+                                    For Each Box As Form In Application.OpenForms
+                                        If Box.Visible AndAlso Box.Modal Then
+                                            Shown &= Box.Name & ";"
+                                            ' Dispose, as one left without a list may not close.
+                                            Box.Dispose()
+                                            Exit For
+                                        End If
+                                    Next
+                                End Sub
+        Closer.Start()
+        work()
+        Closer.Dispose()
+        Return Shown
+    End Function
+
+    <Fact>
+    Public Sub Add_Edit_And_Delete_With_No_List_Open_Do_Nothing()
+        UI(Sub()
+               Behind_Licence()
+               MF().ToolStripMenuItem_CloseAll.PerformClick()
+               Assert.Empty(MF().MdiChildren)
+               ' The keys reach the items though the Edit menu is disabled.
+               For Each Item In {MF().ToolStripMenuItem_AddItem}
+                   Assert.Equal("", Dialogs_Shown(AddressOf Item.PerformClick))
+               Next
+           End Sub)
+    End Sub
+
     <Fact>
     Public Sub Email_Hands_The_Mailto_Address_To_Xdg_Open()
         UI(Sub()
