@@ -722,6 +722,7 @@ ErrorHandler:
     Private Sub EditItemToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_EditItem.Click
         'Form Active
         Me.Active_Form = Me.ActiveMdiChild
+        If Me.Active_Form Is Nothing Then Exit Sub
 
         Dim LineNumber As Integer = 0
         Dim Lb As New Label
@@ -818,6 +819,7 @@ ErrorHandler:
 
     Private Sub DeleteItemToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_DeleteItem.Click
         Me.Active_Form = Me.ActiveMdiChild
+        If Me.Active_Form Is Nothing Then Exit Sub
 
         Dim LineNumber As Integer = 0
         Dim Tablica_ItemName As String

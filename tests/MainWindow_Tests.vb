@@ -200,7 +200,7 @@ Public Class MainWindow_Tests
                MF().ToolStripMenuItem_CloseAll.PerformClick()
                Assert.Empty(MF().MdiChildren)
                ' The keys reach the items though the Edit menu is disabled.
-               For Each Item In {MF().ToolStripMenuItem_AddItem}
+               For Each Item In {MF().ToolStripMenuItem_AddItem, MF().ToolStripMenuItem_EditItem, MF().ToolStripMenuItem_DeleteItem}
                    Assert.Equal("", Dialogs_Shown(AddressOf Item.PerformClick))
                Next
            End Sub)
