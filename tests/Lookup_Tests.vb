@@ -486,7 +486,7 @@ Public Class Lookup_Tests
         UI(Sub()
                New_List()
                ' Type 01 is preselected and C1 still empty when the dialog opens.
-               Dim Message = MsgBox_Text(Sub()
+               Dim Message = Dialog_Text(Sub()
                                              With F().Wymiary_Kolnierz
                                                  .Form_Sender = F().Obliczenia_Kolnierz_01.MeToForm_Sender : .Form_Event = "Add"
                                                  Language_STD.Wymiary_Kolnierz_Language() : .Start() : .Show()

@@ -144,7 +144,7 @@ Public Class MainWindow_Tests
 
     ''' <summary>Master_Form.ReadFile on a file it refuses: the text of its MsgBox.</summary>
     Private Shared Function Refused(FileName As String) As String
-        Return MsgBox_Text(Sub() MF().ReadFile(FileName))
+        Return Dialog_Text(Sub() MF().ReadFile(FileName))
     End Function
 
     <Fact>
@@ -173,26 +173,6 @@ Public Class MainWindow_Tests
            End Sub)
     End Sub
 
-    ''' <summary>Runs work; the names of the dialogs it shows, which a timer closes.</summary>
-    Private Shared Function Dialogs_Shown(work As Action) As String
-        Dim Shown As String = ""
-        Dim Closer As New Windows.Forms.Timer With {.Interval = 100}
-        AddHandler Closer.Tick, Sub()
-                                    For Each Box As Form In Application.OpenForms
-                                        If Box.Visible AndAlso Box.Modal Then
-                                            Shown &= Box.Name & ";"
-                                            ' Dispose, as one left without a list may not close.
-                                            Box.Dispose()
-                                            Exit For
-                                        End If
-                                    Next
-                                End Sub
-        Closer.Start()
-        work()
-        Closer.Dispose()
-        Return Shown
-    End Function
-
     <Fact>
     Public Sub Add_Edit_And_Delete_With_No_List_Open_Do_Nothing()
         UI(Sub()
@@ -201,7 +181,7 @@ Public Class MainWindow_Tests
                Assert.Empty(MF().MdiChildren)
                ' The keys reach the items though the Edit menu is disabled.
                For Each Item In {MF().ToolStripMenuItem_AddItem, MF().ToolStripMenuItem_EditItem, MF().ToolStripMenuItem_DeleteItem}
-                   Assert.Equal("", Dialogs_Shown(AddressOf Item.PerformClick))
+                   Assert.Equal("", Dialog_Text(AddressOf Item.PerformClick))
                Next
            End Sub)
     End Sub

@@ -67,8 +67,9 @@ Public Module Program_Start
         Return True
     End Function
 
-    ''' <summary>Runs work and returns the text of the MsgBox it shows, which a timer reads and closes.</summary>
-    Public Function MsgBox_Text(work As Action) As String
+    ''' <summary>Runs work and returns the text of the MsgBox it shows, or the names of the other modal
+    ''' dialogs it shows, each followed by ";"; a timer reads and closes them.</summary>
+    Public Function Dialog_Text(work As Action) As String
         Dim Message As String = ""
         Dim Closer As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler Closer.Tick, Sub()
@@ -77,6 +78,11 @@ Public Module Program_Start
                                             ' Mono's message box keeps its text in this field.
                                             Message = Box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Box)
                                             Box.Close()
+                                            Exit For
+                                        ElseIf Box.Visible AndAlso Box.Modal Then
+                                            Message &= Box.Name & ";"
+                                            ' Disposed, as one left without a list may not close.
+                                            Box.Dispose()
                                             Exit For
                                         End If
                                     Next
